@@ -1,0 +1,129 @@
+Option Strict On
+Option Explicit On
+Partial Friend Class frmArtshow
+    Inherits System.Windows.Forms.Form
+
+	Dim fDBConnectionOpen As Boolean = False
+	Dim bInitializing As Boolean = False
+	Dim sCurrentArtistLast As String = ""
+	Dim sCurrentArtistFirst As String = ""
+	Dim sCurrentBidderID As String = ""
+	Dim fAInameFilter As Boolean = False
+	Dim bAIAddingArtist As Boolean = False
+	Dim bAIInUpdate As Boolean = False
+	Dim bAInUpdate As Boolean = False
+	Dim bPAddingPiece As Boolean = False
+	Dim bPInUpdate As Boolean = False
+	Dim bPSAddingPrint As Boolean = False
+	Dim bPSInUpdate As Boolean = False
+	Dim bBAddingBidder As Boolean = False
+	Dim bBInUpdate As Boolean = False
+	Dim bBPInUpdate As Boolean = False
+
+#Region "Windows Form Designer generated code "
+	''' <summary>
+	''' Windows Forms needs a single-threaded apartment for OLE features such as the clipboard,
+	''' drag-and-drop and common dialogs. Run blocks until this form closes, and closing it ends the
+	''' application's message loop.
+	''' </summary>
+	<System.STAThread()> Public Shared Sub Main()
+		System.Windows.Forms.Application.Run(New frmArtshow)
+	End Sub
+	Public Sub New()
+		' The control fields stay Nothing until InitializeComponent has run.
+		MyBase.New()
+
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		' Disposing is True only on an explicit Dispose call. From a finalizer, other managed
+		' objects may already be collected, so they are left alone.
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		' The base call runs on both paths so the form's own window handle is always released.
+		MyBase.Dispose(Disposing)
+	End Sub
+
+	''' <summary>
+	''' Assigning a new object to a WithEvents field detaches the Handles-bound handlers from the
+	''' old control and attaches them to the new one, so replacing a control keeps its event wiring.
+	''' </summary>
+	Public WithEvents tAIalley As System.Windows.Forms.TextBox
+	Public WithEvents tAIprints As System.Windows.Forms.TextBox
+	Public WithEvents tAIsearch As System.Windows.Forms.TextBox
+	Public WithEvents bAInameFilter As System.Windows.Forms.Button
+	''' <summary>
+	''' A Windows Forms timer raises Tick on the UI thread, so its handler can touch controls
+	''' directly but also blocks the form while it runs.
+	''' </summary>
+	Public WithEvents Timer1 As System.Windows.Forms.Timer
+	Public WithEvents tAIcommentsshow As System.Windows.Forms.TextBox
+	Public WithEvents tAIlocation As System.Windows.Forms.TextBox
+	Public WithEvents cbAIprintshop As System.Windows.Forms.CheckBox
+	Public WithEvents cbAIwantdoublewide As System.Windows.Forms.CheckBox
+	Public WithEvents cbAIwantlights As System.Windows.Forms.CheckBox
+	Public WithEvents cbAIwantpower As System.Windows.Forms.CheckBox
+	Public WithEvents tAIaward As System.Windows.Forms.TextBox
+	Public WithEvents tAImailinfee As System.Windows.Forms.TextBox
+	Public WithEvents tAIbusiness As System.Windows.Forms.TextBox
+	Public WithEvents tAIartistid As System.Windows.Forms.TextBox
+	Public WithEvents tAIretpostage As System.Windows.Forms.TextBox
+	Public WithEvents tAIfees As System.Windows.Forms.TextBox
+	Public WithEvents tAIpaid As System.Windows.Forms.TextBox
+	Public WithEvents tAItables As System.Windows.Forms.TextBox
+	Public WithEvents tAIpanels As System.Windows.Forms.TextBox
+	Public WithEvents cbAImailin As System.Windows.Forms.CheckBox
+	Public WithEvents bAIdelete As System.Windows.Forms.Button
+	Public WithEvents bAIaddshow As System.Windows.Forms.Button
+	Public WithEvents bAIaddnew As System.Windows.Forms.Button
+	Public WithEvents bAIupdate As System.Windows.Forms.Button
+	Public WithEvents cbAIreleaseaddr As System.Windows.Forms.CheckBox
+	Public WithEvents cbAIreleaseinet As System.Windows.Forms.CheckBox
+	Public WithEvents tAIcomment As System.Windows.Forms.TextBox
+	Public WithEvents tAIagent As System.Windows.Forms.TextBox
+	Public WithEvents tAIweb As System.Windows.Forms.TextBox
+	Public WithEvents tAIemail As System.Windows.Forms.TextBox
+	Public WithEvents tAIfax As System.Windows.Forms.TextBox
+	Public WithEvents tAIphone As System.Windows.Forms.TextBox
+	Public WithEvents tAIcountry As System.Windows.Forms.TextBox
+	Public WithEvents tAIzip As System.Windows.Forms.TextBox
+	Public WithEvents tAIstate As System.Windows.Forms.TextBox
+	Public WithEvents tAIcity As System.Windows.Forms.TextBox
+	Public WithEvents tAIaddress2 As System.Windows.Forms.TextBox
+	Public WithEvents tAIaddress1 As System.Windows.Forms.TextBox
+	Public WithEvents tAIfirstname As System.Windows.Forms.TextBox
+	Public WithEvents tAIlastname As System.Windows.Forms.TextBox
+	Public WithEvents zLabel28 As System.Windows.Forms.Label
+	Public WithEvents zLabel27 As System.Windows.Forms.Label
+	Public WithEvents zLabel26 As System.Windows.Forms.Label
+	Public WithEvents zLabel25 As System.Windows.Forms.Label
+	Public WithEvents zLabel24 As System.Windows.Forms.Label
+	Public WithEvents zLabel23 As System.Windows.Forms.Label
+	Public WithEvents zLabel22 As System.Windows.Forms.Label
+	Public WithEvents zLabel21 As System.Windows.Forms.Label
+	Public WithEvents zLabel19 As System.Windows.Forms.Label
+	Public WithEvents zLabel18 As System.Windows.Forms.Label
+	Public WithEvents zLabel17 As System.Windows.Forms.Label
+	Public WithEvents zLabel16 As System.Windows.Forms.Label
+	Public WithEvents zLabel14 As System.Windows.Forms.Label
+	Public WithEvents zLabel13 As System.Windows.Forms.Label
+	Public WithEvents zLabel12 As System.Windows.Forms.Label
+	Public WithEvents zLabel11 As System.Windows.Forms.Label
+	Public WithEvents zLabel10 As System.Windows.Forms.Label
+	Public WithEvents zLabel9 As System.Windows.Forms.Label
+	Public WithEvents zLabel8 As System.Windows.Forms.Label
+	Public WithEvents zLabel7 As System.Windows.Forms.Label
+	Public WithEvents zLabel6 As System.Windows.Forms.Label
+	Public WithEvents zLabel5 As System.Windows.Forms.Label
+	Public WithEvents zLabel4 As System.Windows.Forms.Label
+	Public WithEvents zLabel3 As System.Windows.Forms.Label
+	Public WithEvents zLabel2 As System.Windows.Forms.Label
+	Public WithEvents zLabel1 As System.Windows.Forms.Label
+	Public WithEvents bPaddpiece As System.Windows.Forms.Button
+#End Region 
+End Class

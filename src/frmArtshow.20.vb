@@ -1,0 +1,541 @@
+Option Explicit On 
+Imports System.Data.SqlClient
+Imports System.Math
+Partial Friend Class frmArtshow
+	Inherits System.Windows.Forms.Form
+
+	' PRINT SHOP SUBS
+	Private Sub LoadArtistPrints()
+		Dim iTry As Integer
+		For iTry = 1 To 5
+			Try
+				daPrintshopArtists.Fill(dsArtshow.PrintshopArtists)
+				Exit For
+			Catch eX As SqlException
+				' A SqlException below severity 20 is shown and ends the attempt; severity 20 and
+				' above is retried silently, up to 5 tries. After 5 such failures nothing is
+				' reported and the table keeps whatever it held.
+				If eX.Class < 20 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+		If gPSpsnames.CurrentRowIndex >= 0 Then
+			UpdatePSGrid(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 0))
+			gPSpsnames.Select(gPSpsnames.CurrentRowIndex)
+		End If
+		If Not bInitializing Then
+			FindPrintshopArtist(sCurrentArtistLast, sCurrentArtistFirst)
+		End If
+	End Sub
+	Private Sub UpdateArtistPrints()
+		Dim CurMgr As CurrencyManager
+		Dim retVal As Integer
+		Dim iTry As Integer
+		' Guards against re-entry while a save is in progress. The flag is reset in Finally even
+		' when the save fails.
+		If bPSInUpdate Then
+			Exit Sub
+		End If
+		Try
+			bPSInUpdate = True
+			For iTry = 1 To 5
+				Try
+					CurMgr = CType(Me.BindingContext(dsArtshow, "ArtistPrints"), CurrencyManager)
+					' Commits the grid's in-progress cell edit into the DataTable; without it the
+					' cell being edited would not be saved.
+					CurMgr.EndCurrentEdit()
+					retVal = daArtistPrints.Update(dsArtshow.ArtistPrints)
+					Exit For
+				Catch eSql As SqlException
+					If eSql.Class < 20 Then
+						MsgBox("Caught exception: " & eSql.Message & vbCrLf & eSql.StackTrace)
+						Exit For
+					End If
+				End Try
+			Next
+		Catch eX As Data.DataException
+			MsgBox("Update Failed: " & eX.Message)
+		Finally
+			bPSInUpdate = False
+		End Try
+		' The current artist's names (column 2 last, column 1 first) are kept so LoadArtistPrints
+		' can find the same artist after a refill. DBNull becomes "".
+		If Not bInitializing Then
+			If gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 2).GetType() Is GetType(DBNull) Then
+				sCurrentArtistLast = ""
+			Else
+				sCurrentArtistLast = CStr(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 2))
+			End If
+			If gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 1).GetType() Is GetType(DBNull) Then
+				sCurrentArtistFirst = ""
+			Else
+				sCurrentArtistFirst = CStr(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 1))
+			End If
+		End If
+	End Sub
+
+
+	Private Sub bPSupdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bPSupdate.Click
+		UpdateArtistPrints()
+	End Sub
+
+	Private Sub bPSaddprint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bPSaddprint.Click
+		Dim newrow As dsArtshow.ArtistPrintsRow
+		Dim lastrow As dsArtshow.ArtistPrintsRow
+		Dim iLastPrintno As Integer = 0
+		Dim i As Integer
+		Dim jcurcell As DataGridCell
+		Dim sPrintshopArtistID As String
+		sPrintshopArtistID = GetPrintshopArtistID()
+		lastrow = Nothing
+		' The new print number is one above the highest in the table, and lastrow is the row
+		' holding that highest number. For prints 1, 2 and 5, the new print is 6 and copies
+		' medium, price and copies from print 5.
+		For Each newrow In dsArtshow.ArtistPrints
+			iLastPrintno = Max(iLastPrintno, newrow.printno)
+			If iLastPrintno = newrow.printno Then
+				lastrow = newrow
+			End If
+		Next
+		iLastPrintno += 1
+		newrow = CType(dsArtshow.ArtistPrints.NewRow, dsArtshow.ArtistPrintsRow)
+		newrow.artistid = sPrintshopArtistID
+		newrow.printno = iLastPrintno
+		newrow.description = ""
+		newrow.SetmediumNull()
+		newrow.numberofcopies = 1
+		newrow.price = 0D
+		newrow.numbersold = 0
+		' if not the first print, pick up a lot of the fields from the last print
+		If iLastPrintno <> 1 Then
+			If Not lastrow.IsmediumNull Then
+				newrow.medium = lastrow.medium
+			End If
+			newrow.price = lastrow.price
+			newrow.numberofcopies = lastrow.numberofcopies
+		End If
+
+		dsArtshow.ArtistPrints.AddArtistPrintsRow(newrow)
+		' Column 0 holds printno; the cursor is moved to column 1 of the new row.
+		For i = 0 To dsArtshow.ArtistPrints.Rows.Count - 1
+			If gPSprints.Item(i, 0) = iLastPrintno Then
+				jcurcell = New DataGridCell(i, 1)
+				gPSprints.CurrentCell = jcurcell
+			End If
+		Next
+	End Sub
+
+	Private Sub bPScontrolsheet_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bPScontrolsheet.Click
+		Dim sArtistID As String
+		Dim dsControlSheet As dsReportData
+		Dim rControlSheet As crPrintshopControl
+		Dim fReportView As frmReportViewer
+		Dim jKeyMask As Integer
+		Dim iTry As Integer
+		jKeyMask = System.Windows.Forms.Control.ModifierKeys
+		' The modifier keys are read once at the click. Ctrl means every artist (after a Yes), and
+		' Shift means preview instead of print, so Ctrl+Shift previews all sheets.
+		If (jKeyMask And (Keys.Control)) <> 0 Then
+			If MsgBox( _
+				"Are you sure you want print all Printshop Control Sheets?", _
+				MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+				Return
+			End If
+			' "%" is passed in place of a single artist ID to select every artist, matching the
+			' prompt above.
+			sArtistID = "%"
+		Else
+			sArtistID = GetPrintshopArtistID()
+		End If
+		dsControlSheet = New dsReportData
+		For iTry = 1 To 5
+			Try
+				' Parameters are set by position, so these indexes must follow the parameter order
+				' in the select commands. Index 0 of daArtistControl is left as it stands.
+				daArtistControl.SelectCommand.Parameters(1).Value = sArtistID
+				daArtistControl.SelectCommand.Parameters(2).Value = pCommission
+				daArtistControl.SelectCommand.Parameters(3).Value = pPrintshopCommission
+				daArtistControl.Fill(dsControlSheet.ArtistControl)
+				daPrintshopControlDetail.SelectCommand.Parameters(0).Value = sArtistID
+				daPrintshopControlDetail.Fill(dsControlSheet.PrintshopControlDetail)
+				Exit For
+			Catch eX As SqlException
+				If eX.Class < 20 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & _
+					eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+		rControlSheet = New crPrintshopControl
+		rControlSheet.SetDataSource(dsControlSheet)
+		rControlSheet.SetParameterValue("conname", pConName)
+		' The commission is a fraction, so 0.1 is shown as "10%" while the raw 0.1 goes to
+		' commissionpct.
+		rControlSheet.SetParameterValue("commissionrate", Format(pPrintshopCommission, "0%"))
+		rControlSheet.SetParameterValue("commissionpct", pPrintshopCommission)
+		rControlSheet.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
+		If (jKeyMask And (Keys.Shift)) <> 0 Then
+			fReportView = New frmReportViewer
+			fReportView.Size = Me.Size
+			fReportView.DesktopLocation = Me.DesktopLocation
+			If (jKeyMask And (Keys.Control)) <> 0 Then
+				fReportView.Text = pConName & " - All Control Sheets"
+				fReportView.rvRptViewer.DisplayGroupTree = True
+			Else
+				fReportView.Text = pConName & " - " & sArtistID & " Control Sheet"
+				fReportView.rvRptViewer.DisplayGroupTree = False
+			End If
+			fReportView.rvRptViewer.ReportSource = rControlSheet
+			fReportView.Show()
+		Else
+			' pNumPrintControls is the copy count for both control sheets and display sheets.
+			rControlSheet.PrintToPrinter(pNumPrintControls, False, 0, 0)
+		End If
+	End Sub
+
+	Private Sub bPSdisplaysheets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bPSdisplaysheets.Click
+		Dim sArtistID As String
+		Dim dsDisplaySheet As dsReportData
+		Dim rDisplaySheet As crPrintshopDisplaySheet
+		Dim fReportView As frmReportViewer
+		Dim jKeyMask As Integer
+		Dim iTry As Integer
+		jKeyMask = System.Windows.Forms.Control.ModifierKeys
+		If (jKeyMask And (Keys.Control)) <> 0 Then
+			If MsgBox( _
+				"Are you sure you want print all Printshop Display Sheets?", _
+				MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+				Return
+			End If
+			sArtistID = "%"
+		Else
+			sArtistID = GetPrintshopArtistID()
+		End If
+		dsDisplaySheet = New dsReportData
+		For iTry = 1 To 5
+			Try
+				daPrintshopDisplaySheets.SelectCommand.Parameters(0).Value = sArtistID
+				daPrintshopDisplaySheets.Fill(dsDisplaySheet.PrintshopDisplaySheets)
+				Exit For
+			Catch eX As SqlException
+				If eX.Class < 20 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & _
+					eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+		rDisplaySheet = New crPrintshopDisplaySheet
+		rDisplaySheet.SetDataSource(dsDisplaySheet)
+		rDisplaySheet.SetParameterValue("conname", pConName)
+		rDisplaySheet.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
+		If (jKeyMask And (Keys.Shift)) <> 0 Then
+			fReportView = New frmReportViewer
+			fReportView.Size = Me.Size
+			fReportView.DesktopLocation = Me.DesktopLocation
+			If (jKeyMask And (Keys.Control)) <> 0 Then
+				fReportView.Text = pConName & " - All Display Sheets"
+				fReportView.rvRptViewer.DisplayGroupTree = True
+			Else
+				fReportView.Text = pConName & " - " & sArtistID & " Display Sheets"
+				fReportView.rvRptViewer.DisplayGroupTree = False
+			End If
+			fReportView.rvRptViewer.ReportSource = rDisplaySheet
+			fReportView.Show()
+		Else
+			rDisplaySheet.PrintToPrinter(pNumPrintControls, False, 0, 0)
+		End If
+	End Sub
+	Private Sub bPSsellprints_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bPSsellprints.Click
+		Dim fPrintshopSale As frmPrintshopSale
+		fPrintshopSale = New frmPrintshopSale
+		fPrintshopSale.DesktopLocation = Me.DesktopLocation
+		fPrintshopSale.pArtshow = Me
+		' The prints grid is reloaded only when the sale dialog returns OK.
+		If fPrintshopSale.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+			UpdatePSGrid(GetPrintshopArtistID)
+		End If
+	End Sub
+	Private Sub tPSsearch_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If tPSsearch.Text <> "" Then
+			FindPrintshopArtist(tPSsearch.Text)
+			' Focus returns to the search box so typing can continue after the grid selection
+			' moves.
+			tPSsearch.Focus()
+		End If
+	End Sub
+
+	Private Sub gPSpsnames_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles gPSpsnames.CurrentCellChanged
+		Dim irow As Integer
+		Dim sartistid As String
+
+		irow = gPSpsnames.CurrentRowIndex
+		sartistid = CStr(gPSpsnames.Item(irow, 0))
+
+		' Saving must come before UpdatePSGrid, which empties the prints table for the newly
+		' chosen artist.
+		UpdateArtistPrints()
+		gPSpsnames.Select(irow)
+
+		UpdatePSGrid(sartistid)
+		gPSprints.Focus()
+	End Sub
+
+	Private Function GetPrintshopArtistID() As String
+		Dim sartistid As String
+
+		sartistid = CStr(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 0))
+		Return sartistid
+
+	End Function
+
+	Private Sub FindPrintshopArtist(ByVal lastname As String, Optional ByVal firstname As String = "")
+		Dim counter As Integer = 0
+		Dim curRow As Integer = -1
+		Dim curlast As Object = "ZZZZZ"
+		Dim sle As String
+		Dim sfe As String
+		Dim collast As Object = 2
+		sle = lastname.ToUpper
+		sfe = firstname.ToUpper
+		' A second character that is a digit marks an artist ID, not a last name. The number is
+		' padded to three digits after the first character, so "A5" becomes "A005" and "A12"
+		' becomes "A012". Column 0 is then searched.
+		If sle.Length > 1 AndAlso Char.IsDigit(sle.Chars(1)) Then
+			If sle.Length = 2 Then
+				sle = sle.Substring(0, 1) & "00" & sle.Substring(1)
+			End If
+			If sle.Length = 3 Then
+				sle = sle.Substring(0, 1) & "0" & sle.Substring(1)
+			End If
+			collast = 0
+		End If
+		For counter = 0 To gPSpsnames.BindingContext(dsArtshow.PrintshopArtists).Count - 1
+			If gPSpsnames.Item(counter, collast).GetType IsNot GetType(DBNull) AndAlso gPSpsnames.Item(counter, collast).ToUpper = sle Then
+				curlast = gPSpsnames.Item(counter, collast).ToUpper
+				' An ID match is exact and final, so first names are not checked.
+				If collast = 0 Then
+					curRow = counter
+					Exit For
+				End If
+				If gPSpsnames.Item(counter, 1).GetType Is GetType(DBNull) Then ' there is no first name
+					If sfe.Length = 0 Then
+						curRow = counter
+						Exit For
+					End If
+				ElseIf gPSpsnames.Item(counter, 1).ToUpper = sfe Then
+					curRow = counter
+					Exit For
+				ElseIf curRow = -1 And gPSpsnames.Item(counter, 1).ToUpper > sfe Then
+					curRow = counter
+				End If
+			End If
+			' With no exact last name, this keeps the row with the smallest last name after the
+			' search. Once any exact last-name match sets curlast to sle, this can no longer fire.
+			' Names sorting at or after "ZZZZZ" are never picked here.
+			If gPSpsnames.Item(counter, collast).ToUpper > sle AndAlso curlast > gPSpsnames.Item(counter, collast).ToUpper Then
+				curlast = gPSpsnames.Item(counter, collast).ToUpper
+				curRow = counter
+			End If
+		Next
+		If curRow >= 0 Then
+			' Pending print edits are saved before moving, because UpdatePSGrid clears
+			' ArtistPrints and would drop them.
+			UpdateArtistPrints()
+			gPSpsnames.UnSelect(gPSpsnames.CurrentRowIndex)
+			gPSpsnames.CurrentRowIndex = curRow
+			gPSpsnames.Select(curRow)
+			UpdatePSGrid(gPSpsnames.Item(curRow, 0))
+		End If
+	End Sub
+
+	Private Sub UpdatePSGrid(ByRef artistid As String)
+		Dim iTry As Integer
+		For iTry = 1 To 5
+			Try
+				' Fill adds to what the table holds, so it is cleared first. ArtistPrints then
+				' holds only this artist's prints, which bPSaddprint relies on for numbering.
+				dsArtshow.ArtistPrints.Clear()
+				daArtistPrints.SelectCommand.Parameters(0).Value = artistid
+				daArtistPrints.Fill(dsArtshow.ArtistPrints)
+				Exit For
+			Catch eX As SqlException
+				If eX.Class < 20 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+	End Sub
+
+	'  BIDDER SUBS
+	Private Sub InitBiddersPage(ByVal bInit As Boolean)
+		Dim cBidderID As System.Windows.Forms.DataGridTextBoxColumn
+		Dim cFirstName As System.Windows.Forms.DataGridTextBoxColumn
+		Dim cLastName As System.Windows.Forms.DataGridTextBoxColumn
+		Dim gBBidderNameTableStyle As System.Windows.Forms.DataGridTableStyle
+		Dim iTry As Integer
+		' Styles and the search handler are set up only when bInit is true. Running that part
+		' again would add a duplicate table style and a second handler.
+		If bInit Then
+			' set up bidder names
+			gBBidderNameTableStyle = New System.Windows.Forms.DataGridTableStyle
+			gBBidderNameTableStyle.MappingName = "BidderNames"
+			gBBidderNameTableStyle.RowHeaderWidth = 15
+			gBBidderNameTableStyle.GridLineColor = System.Drawing.SystemColors.ControlDarkDark
+
+			cBidderID = New System.Windows.Forms.DataGridTextBoxColumn
+			cBidderID.MappingName = "bidderid"
+			cBidderID.HeaderText = "Bidder ID"
+			cBidderID.Width = 55
+			cBidderID.NullText = ""
+			gBBidderNameTableStyle.GridColumnStyles.Add(cBidderID)
+
+			cFirstName = New System.Windows.Forms.DataGridTextBoxColumn
+			cFirstName.MappingName = "firstname"
+			cFirstName.HeaderText = "First Name"
+			cFirstName.Width = 100
+			cFirstName.NullText = ""
+			gBBidderNameTableStyle.GridColumnStyles.Add(cFirstName)
+
+			cLastName = New System.Windows.Forms.DataGridTextBoxColumn
+			cLastName.MappingName = "lastname"
+			cLastName.HeaderText = "Last Name"
+			cLastName.NullText = ""
+			cLastName.Width = 105
+			gBBidderNameTableStyle.GridColumnStyles.Add(cLastName)
+			gBbnames.TableStyles.Add(gBBidderNameTableStyle)
+			AddHandler tBsearch.TextChanged, AddressOf tBsearch_TextChanged
+		End If
+
+		For iTry = 1 To 5
+			Try
+				dsArtshow.BidderNames.Clear()
+				daBidderNames.Fill(dsArtshow.BidderNames)
+				Exit For
+			Catch eX As SqlException
+				If eX.Class < 20 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+
+	End Sub
+
+	Private Sub LoadBidderInfo()
+		Dim iTry As Integer
+		For iTry = 1 To 5
+			Try
+				daBidderNames.Fill(dsArtshow.BidderNames)
+				Exit For
+			Catch eX As SqlException
+				If eX.Class < 20 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+
+		If gBbnames.CurrentRowIndex >= 0 Then
+			UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
+			gBbnames.Select(gBbnames.CurrentRowIndex)
+		End If
+		If Not bInitializing Then
+			FindBidder(sCurrentBidderID)
+		End If
+
+	End Sub
+
+	Private Sub UpdateBidderInfo()
+		Dim CurMgr As CurrencyManager
+		Dim retval As Integer
+		Dim bid As String = ""
+		Dim bfirst As String = ""
+		Dim irow As Integer
+		Dim iTry As Integer
+
+		If bBInUpdate Then
+			Exit Sub
+		End If
+
+		Try
+			bBInUpdate = True
+			For iTry = 1 To 5
+				Try
+					CurMgr = CType(Me.BindingContext(dsArtshow, "BidderInfo"), CurrencyManager)
+					CurMgr.EndCurrentEdit()
+					' Only a row with a non-empty last name is saved. Otherwise the fields are
+					' reloaded for the selected bidder, discarding the blank entry.
+					If dsArtshow.BidderInfo.Rows.Count > 0 Then
+						If Not dsArtshow.BidderInfo(0).IslastnameNull Then
+							bid = dsArtshow.BidderInfo(0).lastname
+						End If
+						If bid <> "" Then
+							If Not dsArtshow.BidderInfo(0).IsfirstnameNull Then
+								bfirst = dsArtshow.BidderInfo(0).firstname
+							End If
+
+							retval = daBidderInfo.Update(dsArtshow.BidderInfo)
+
+							daBidderNames.Fill(dsArtshow.BidderNames)
+							' A newly added bidder is found in the refilled list by an exact first
+							' and last name match, then selected.
+							If bBAddingBidder Then
+								irow = 0
+								For irow = 0 To gBbnames.BindingContext(dsArtshow.BidderNames).Count
+									If gBbnames.Item(irow, 1).ToString = bfirst And gBbnames.Item(irow, 2).ToString = bid Then
+										gBbnames.CurrentRowIndex() = irow
+										Exit For
+									End If
+								Next
+
+
+							End If
+						Else
+							UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
+						End If
+
+					End If
+					Exit For
+				Catch eSql As SqlException
+					If eSql.Class < 20 Then
+						MsgBox("Caught exception: " & eSql.Message & vbCrLf & eSql.StackTrace)
+						Exit For
+					End If
+				End Try
+			Next
+
+		Catch eX As Data.DataException
+			MsgBox("Update Failed: " & eX.Message)
+		Finally
+			' The adding flag is always cleared here, so bBaddnew must set it after calling
+			' UpdateBidderInfo.
+			bBAddingBidder = False
+			bBInUpdate = False
+		End Try
+		sCurrentBidderID = tBbidderid.Text
+
+	End Sub
+
+	Private Sub bBaddnew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBaddnew.Click
+		Dim CurMgr As CurrencyManager
+
+		' The shown bidder is saved before the single BidderInfo row is replaced by a blank one.
+		UpdateBidderInfo()
+		dsArtshow.BidderInfo.Clear()
+		dsArtshow.BidderInfo.AddBidderInfoRow("", "", "", "", "", "", "", "", "", "", "", "", "", "")
+		CurMgr = CType(Me.BindingContext(dsArtshow, "BidderInfo"), CurrencyManager)
+		' Refresh makes the bound fields show the blank row.
+		CurMgr.Refresh()
+		bBAddingBidder = True
+
+	End Sub
+
+	Private Sub bBupdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBupdate.Click
+		UpdateBidderInfo()
+	End Sub
+End Class

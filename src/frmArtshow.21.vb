@@ -1,0 +1,413 @@
+Imports System.Data.SqlClient
+Partial Friend Class frmArtshow
+	Inherits System.Windows.Forms.Form
+
+    Private Sub bBreceipt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBreceipt.Click
+        Dim bidderID As String
+		Dim dsReceipt As dsReportData
+		Dim i As Integer
+		Dim r As crBidderReceipt
+		
+		Dim mods As Keys = System.Windows.Forms.Control.ModifierKeys
+		
+		' Alt selects every bidder: "%" is sent in place of one bidder ID. Shift below previews
+		' instead of printing.
+		If mods And Keys.Alt Then
+			If MsgBox("Are you sure you want print all Bidder Receipts?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            bidderID = "%"
+        Else
+            bidderID = GetBidderID()
+        End If
+
+        ' Fill Data Set
+        dsReceipt = New dsReportData
+		' Up to five attempts. A SqlException of severity 20 or higher is a connection-level error
+		' and is retried silently; a lower severity is shown once and ends the loop. If all five
+		' attempts fail, nothing is shown.
+		For i = 1 To 5
+			Try
+                Me.daBidderReceipt.SelectCommand.Parameters(1).Value = Me.pTaxRate
+                Me.daBidderReceipt.SelectCommand.Parameters(2).Value = bidderID
+                Me.daBidderReceipt.Fill(dsReceipt.BidderReceipt)
+
+                Me.daBidderReceiptDetail.SelectCommand.Parameters(0).Value = bidderID
+				Me.daBidderReceiptDetail.Fill(dsReceipt.BidderReceiptDetail)
+				
+				Exit For
+			Catch ex As System.Data.SqlClient.SqlException
+				If ex.Class < 20 Then
+					MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next i
+		
+		' Set the data source
+		r = New crBidderReceipt
+        r.SetDataSource(dsReceipt)
+        r.SetParameterValue("conname", Me.pConName)
+        ' "p02" multiplies by 100, so 0.0725 shows as 7.25 with a percent sign.
+        r.SetParameterValue("taxrate", Format(pTaxRate, "p02"))
+        r.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
+		
+		If mods And Keys.Shift Then
+            Dim frmViewer As New frmReportViewer
+            frmViewer.Size = Me.Size
+            frmViewer.DesktopLocation = Me.DesktopLocation
+            If mods And Keys.Alt Then
+                frmViewer.Text = Me.pConName & " - All Bidder Recipts"
+                ' The group tree lets the viewer jump between bidders in the combined report.
+                frmViewer.rvRptViewer.DisplayGroupTree = True
+            Else
+                frmViewer.Text = Me.pConName & " - " & bidderID & " Bidder Receipt"
+                frmViewer.rvRptViewer.DisplayGroupTree = False
+            End If
+            frmViewer.rvRptViewer.ReportSource = r
+            frmViewer.Show()
+        Else
+            ' Prints pNumPrintReceipts copies, uncollated; 0 and 0 mean all pages.
+            r.PrintToPrinter(Me.pNumPrintReceipts, False, 0, 0)
+		End If
+	End Sub
+	
+	Private Sub bBcheckout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBcheckout.Click
+		Dim bidderID As String
+		
+		bidderID = GetBidderID()
+        With New frmBidderCheckout
+            .pBidderID = bidderID
+            .pArtshow = Me
+            .ShowDialog(Me)
+        End With
+
+
+	End Sub
+	
+    Private Sub tBsearch_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        If Me.tBsearch.Text = "" Then Exit Sub
+
+        FindBidder(tBsearch.Text)
+        tBsearch.Focus()
+    End Sub
+	
+	Private Sub gBbnames_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles gBbnames.CurrentCellChanged
+		Dim r As Integer
+		Dim bidderID As String
+		
+		r = Me.gBbnames.CurrentRowIndex
+		bidderID = CStr(Me.gBbnames.Item(r, 0))
+
+		UpdateBidderInfo()
+		Me.gBbnames.Select(r)
+		
+		UpdateBFields(bidderID)
+	End Sub
+	
+	Private Function GetBidderID() As String
+		Dim bidderID As String
+		
+		' Column 0 of the names grid holds the bidder ID.
+		bidderID = Me.gBbnames.Item(Me.gBbnames.CurrentRowIndex, 0)
+		GetBidderID = bidderID
+	End Function
+	
+	Private Sub FindBidder(ByVal search As String)
+		Dim i, bestrow As Integer
+		Dim match As String
+		Dim col, r As Integer
+		Dim bidderid As String
+		
+		If search = "" Then
+			Exit Sub
+		End If
+		
+		bestrow = -1
+		match = "ZZZZZ"
+		' Column 2 (last name) is searched unless the text is a bidder number, which searches
+		' column 0.
+		col = 2
+		bidderid = search.ToUpper
+		
+		' A second character that is a digit marks a bidder number rather than a name. It is
+		' padded to one letter plus four digits, so "A7" becomes "A0007" and "A123" becomes
+		' "A0123". Each branch leaves the length at 5, so the later checks don't also fire.
+		If bidderid.Length > 1 Then
+            If System.Char.IsDigit(bidderid.Chars(1)) Then
+                If bidderid.Length = 2 Then
+                    bidderid = bidderid.Substring(0, 1) & "000" & bidderid.Substring(1)
+                End If
+
+                If bidderid.Length = 3 Then
+                    bidderid = bidderid.Substring(0, 1) & "00" & bidderid.Substring(1)
+                End If
+
+                If bidderid.Length = 4 Then
+                    bidderid = bidderid.Substring(0, 1) & "0" & bidderid.Substring(1)
+                End If
+
+                col = 0
+            End If
+        End If
+		
+		For i = 0 To Me.gBbnames.BindingContext.Item(Me.dsArtshow.BidderNames).Count - 1
+			If Me.gBbnames.Item(i, col).ToUpper = bidderid Then
+				bestrow = i
+				Exit For
+			ElseIf Me.gBbnames.Item(i, col).ToUpper > bidderid AndAlso Me.gBbnames.Item(i, col).ToUpper < match Then 
+				match = Me.gBbnames.Item(i, col).ToUpper
+				bestrow = i
+			End If
+		Next 
+		
+		If bestrow >= 0 Then
+			UpdateBidderInfo()
+			Me.gBbnames.UnSelect(Me.gBbnames.CurrentRowIndex)
+			Me.gBbnames.CurrentRowIndex = bestrow
+			Me.gBbnames.Select(bestrow)
+			r = bestrow
+			Me.UpdateBFields(Me.gBbnames.Item(r, 0))
+		End If
+	End Sub
+	
+    Private Sub UpdateBFields(ByRef bidderid As String)
+		Dim i As Integer
+		
+		For i = 1 To 5
+			Try
+				' Fill adds to existing rows, so each table is cleared first to show only this
+				' bidder.
+				Me.dsArtshow.BidderInfo.Clear()
+				Me.daBidderInfo.SelectCommand.Parameters(0).Value = bidderid
+				Me.daBidderInfo.Fill(Me.dsArtshow.BidderInfo)
+				
+				Me.dsArtshow.BidderPieceCnt.Clear()
+				Me.daBidderPieceCnt.SelectCommand.Parameters(0).Value = bidderid
+				Me.daBidderPieceCnt.Fill(Me.dsArtshow.BidderPieceCnt)
+				
+				Exit For
+				
+			Catch ex As SqlException
+				If ex.Class < 20 Then
+					MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next 
+		
+		Me.tBlastname.Focus()	
+	End Sub
+	
+	Private Sub InitPaymentsPage(ByVal bInit As Boolean)
+		Dim b As Binding
+		Dim col As DataGridComboBoxColumn
+		Dim col2 As DataGridTextBoxColumn
+        Dim t As DataGridTableStyle
+
+        ' Styles and Format handlers are added only on the first call; repeating them would attach
+        ' each handler again.
+        If bInit Then
+            t = New DataGridTableStyle
+            ' Must equal the table name, or the grid ignores this style.
+            t.MappingName = "BuyerPayments"
+            t.RowHeaderWidth = 15
+            t.GridLineColor = SystemColors.ControlDarkDark
+
+            col2 = New DataGridTextBoxColumn
+            col2.MappingName = "buyerid"
+            col2.HeaderText = "Buyer ID"
+            col2.Width = 50
+            col2.ReadOnly = True
+            t.GridColumnStyles.Add(col2)
+
+            col2 = New DataGridTextBoxColumn
+            col2.MappingName = "lastname"
+            col2.HeaderText = "Last Name"
+            col2.Width = 100
+            col2.ReadOnly = True
+            ' A payment with no buyer name shows as "Printshop".
+            col2.NullText = "Printshop"
+            t.GridColumnStyles.Add(col2)
+
+            col2 = New DataGridTextBoxColumn
+            col2.MappingName = "firstname"
+            col2.HeaderText = "First Name"
+            col2.Width = 100
+            col2.ReadOnly = True
+            col2.NullText = ""
+            t.GridColumnStyles.Add(col2)
+
+            col2 = New DataGridTextBoxColumn
+            col2.MappingName = "amount"
+            col2.HeaderText = "Amount"
+            col2.Width = 100
+            col2.Alignment = HorizontalAlignment.Right
+            col2.Format = "c02"
+            t.GridColumnStyles.Add(col2)
+
+            col = New DataGridComboBoxColumn
+            col.MappingName = "type"
+            col.HeaderText = "Type"
+            col.Width = 100
+            col.ColumnComboBox.DataSource = dsArtshow.PaymentTypes.DefaultView
+            col.ColumnComboBox.DisplayMember = "pmttype"
+            col.ColumnComboBox.ValueMember = "pmttype"
+            ' Rows take the combo box height so the Type dropdown fits inside a row.
+            t.PreferredRowHeight = col.ColumnComboBox.Height
+            t.GridColumnStyles.Add(col)
+
+            col2 = New DataGridTextBoxColumn
+            col2.MappingName = "pieces"
+            col2.HeaderText = "Pieces"
+            col2.Width = 200
+            col2.Alignment = HorizontalAlignment.Left
+            col2.NullText = ""
+            t.GridColumnStyles.Add(col2)
+
+            col2 = New DataGridTextBoxColumn
+            col2.MappingName = "received"
+            col2.HeaderText = "Received"
+            col2.Width = 150
+            col2.Alignment = HorizontalAlignment.Left
+            col2.NullText = ""
+            col2.ReadOnly = True
+            t.GridColumnStyles.Add(col2)
+
+            col2 = New DataGridTextBoxColumn
+            col2.MappingName = "teller"
+            col2.HeaderText = "Teller"
+            col2.Width = 50
+            col2.Alignment = HorizontalAlignment.Left
+            col2.NullText = ""
+            t.GridColumnStyles.Add(col2)
+
+            Me.gBPpayments.TableStyles.Clear()
+            Me.gBPpayments.TableStyles.Add(t)
+
+            ' Each total box must already have one binding; its Format handler shows the value as
+            ' currency.
+            b = Me.tBPcashTotal.DataBindings(0)
+            AddHandler b.Format, AddressOf DecimalToCurrencyString
+
+            b = Me.tBPcheckTotal.DataBindings(0)
+            AddHandler b.Format, AddressOf DecimalToCurrencyString
+
+            b = Me.tBPcreditTotal.DataBindings(0)
+            AddHandler b.Format, AddressOf DecimalToCurrencyString
+        End If
+
+        ' Applied on every call so a changed setting takes effect without rebuilding the grid.
+        Me.dvBuyerPayments.AllowDelete = Me.pAllowDeletePayment
+
+        LoadPaymentsInfo()
+        If Me.gBPpayments.CurrentRowIndex >= 0 Then
+            Me.gBPpayments.Select(Me.gBPpayments.CurrentRowIndex)
+        End If
+
+	End Sub
+	
+	Private Sub LoadPaymentsInfo()
+		Dim i As Integer
+		
+		For i = 1 To 5
+			Try
+				Me.daBuyerPayments.Fill(Me.dsArtshow.BuyerPayments)
+				' Stats are cleared so the cash, check and credit totals are not doubled by a
+				' second fill.
+				Me.dsArtshow.PaymentStats.Clear()
+				Me.daPaymentStats.Fill(Me.dsArtshow.PaymentStats)
+				Exit For
+			Catch ex As SqlException
+				If ex.Class < 20 Then
+					MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next 
+		
+		' Skipped while the form is initializing.
+		If Not bInitializing Then FindBuyerPayment(sCurrentBidderID)
+	End Sub
+	
+	Private Sub UpdatePaymentsInfo()
+		Dim cm As CurrencyManager
+		Dim rowsAffected As Integer
+		Dim i As Integer
+		Dim sqlEx As SqlException
+		
+		Dim dtEx As DataException
+		
+        ' Guards against re-entry while Update is still running; the Finally below always clears
+        ' it, even after an error.
+        If bBPInUpdate Then Exit Sub
+
+        Try
+            bBPInUpdate = True
+
+            For i = 1 To 5
+                Try
+                    cm = DirectCast(BindingContext(Me.dsArtshow, "BuyerPayments"), CurrencyManager)
+                    ' Commits any cell still being edited so the change is included in the Update.
+                    cm.EndCurrentEdit()
+
+                    rowsAffected = daBuyerPayments.Update(Me.dsArtshow.BuyerPayments)
+
+                    Exit For
+                Catch sqlEx
+                    If sqlEx.Class < 20 Then
+                        MsgBox("Caught exception: " & sqlEx.Message & vbCrLf & sqlEx.StackTrace)
+                        Exit For
+                    End If
+                End Try
+            Next
+        Catch dtEx
+            ' A DataException, such as a constraint violation, ends all attempts with one message.
+            MsgBox("Update Failed: " & dtEx.Message)
+        Finally
+            bBPInUpdate = False
+        End Try
+
+        If Not bInitializing Then
+            If Me.gBPpayments.CurrentRowIndex >= 0 Then
+                ' Remembers the current buyer so FindBuyerPayment can return to it after the next
+                ' reload.
+                sCurrentBidderID = Me.gBPpayments.Item(Me.gBPpayments.CurrentRowIndex, 0)
+            End If
+        End If
+
+	End Sub
+	
+	Private Sub bBPupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bBPupdate.Click
+		UpdatePaymentsInfo()
+	End Sub
+	
+	Private Sub FindBuyerPayment(ByVal bidderid As String)
+		Dim i, bestrow As Integer
+		Dim match, searchfor As String
+		
+		If bidderid = "" Then Exit Sub
+		
+		bestrow = -1
+		match = "ZZZZZ"
+		' No padding here, so the ID must already be in the grid's form.
+		searchfor = bidderid.ToUpper
+		
+		For i = 0 To Me.gBPpayments.BindingContext.Item(Me.dsArtshow.BuyerPayments).Count - 1
+			'if unread row, these aren't set
+			If Me.gBPpayments.Item(i, 0).GetType IsNot GetType(System.DBNull) Then
+				If Me.gBPpayments.Item(i, 0).ToUpper = searchfor Then
+					bestrow = i
+					Exit For
+				ElseIf Me.gBPpayments.Item(i, 0).ToUpper > searchfor AndAlso Me.gBPpayments.Item(i, 0).ToUpper < match Then 
+					match = Me.gBPpayments.Item(i, 0).ToUpper
+					bestrow = i
+				End If
+			End If
+		Next 
+		
+		If bestrow >= 0 Then
+			' Only moves the current row; no fields are reloaded.
+			Me.gBPpayments.UnSelect(Me.gBPpayments.CurrentRowIndex)
+			Me.gBPpayments.CurrentRowIndex = bestrow
+		End If
+	End Sub
+End Class

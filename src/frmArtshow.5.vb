@@ -1,0 +1,10 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+Partial Friend Class frmArtshow
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+#End Region
+
+End Class
