@@ -61,7 +61,7 @@ Partial Friend Class frmArtshow
                 SaveSetting("Artshow", "DataEnv", "Password", pPassword)
 
             Else
-                Me.Close()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Application.Exit))
                 Exit Sub
             End If
 
@@ -75,6 +75,8 @@ Partial Friend Class frmArtshow
         Me.dsArtshow.PaymentTypes.AddPaymentTypesRow("Credit Card")
 
         'init all data pages
+        ' Mono creates a hidden form's child windows late, and its DataGrid refuses a current row until then.
+        Dim hGrid As IntPtr = gAIanames.Handle
         InitTabPages(True)
 
         'setup event handler for tabcontrol
@@ -340,7 +342,7 @@ Partial Friend Class frmArtshow
         Next
 
         ' CurrentRowIndex is -1 when the grid has no rows.
-        If gAIanames.CurrentRowIndex >= 0 Then
+        If gAIanames.CurrentRowIndex >= 0 And gAIanames.BindingContext(gAIanames.DataSource, gAIanames.DataMember).Count > 0 Then
             UpdateAIFields(CInt(gAIanames(gAIanames.CurrentRowIndex, 0)))
             gAIanames.Select(gAIanames.CurrentRowIndex)
         End If

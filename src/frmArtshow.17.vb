@@ -249,8 +249,8 @@ Partial Friend Class frmArtshow
 			Exit For
 		Next 
 		' Row 0 is selected after every refill, so the previous selection is not kept.
-		gAIanames.CurrentRowIndex = 0
-		If gAIanames.CurrentRowIndex >= 0 Then
+		If dsArtshow.ArtistNames.Rows.Count > 0 Then
+			gAIanames.CurrentRowIndex = 0
 			gAIanames.Select(gAIanames.CurrentRowIndex)
 			If gAIanames.Item(gAIanames.CurrentRowIndex, 0) >= 0 Then
 				UpdateAIFields((gAIanames.Item(gAIanames.CurrentRowIndex, 0)))
@@ -484,7 +484,7 @@ Partial Friend Class frmArtshow
 			End Try
 			Exit For
 		Next 
-		If gAartists.CurrentRowIndex >= 0 Then
+		If gAartists.CurrentRowIndex >= 0 And gAartists.BindingContext(gAartists.DataSource, gAartists.DataMember).Count > 0 Then
 			gAartists.Select(gAartists.CurrentRowIndex)
 		End If
 	End Sub

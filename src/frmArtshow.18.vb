@@ -86,7 +86,7 @@ Partial Friend Class frmArtshow
         If Not bInitializing Then
             ' In this grid, column 1 is the last name and column 2 the first name. DBNull is
             ' stored as an empty string. With no current row, the previous names are kept.
-            If (gAartists.CurrentRowIndex >= 0) Then
+            If (gAartists.CurrentRowIndex >= 0 And gAartists.BindingContext(gAartists.DataSource, gAartists.DataMember).Count > 0) Then
                 If (TypeOf gAartists.Item(gAartists.CurrentRowIndex, 1) Is DBNull) Then
                     sCurrentArtistLast = ""
                 Else
@@ -519,7 +519,7 @@ Partial Friend Class frmArtshow
         Next
 
         ' Column 0 is the artist id. The pieces grid is refreshed for the highlighted artist.
-        If gPsnames.CurrentRowIndex >= 0 Then
+        If gPsnames.CurrentRowIndex >= 0 And gPsnames.BindingContext(gPsnames.DataSource, gPsnames.DataMember).Count > 0 Then
             UpdatePGrid(gPsnames(gPsnames.CurrentRowIndex, 0))
             gPsnames.Select(gPsnames.CurrentRowIndex)
         End If
@@ -568,7 +568,7 @@ Partial Friend Class frmArtshow
 
         ' save off the highlighted ArtistLast
         If Not bInitializing Then
-            If (gPsnames.CurrentRowIndex < 0) Then
+            If (gPsnames.CurrentRowIndex < 0 Or gPsnames.BindingContext(gPsnames.DataSource, gPsnames.DataMember).Count = 0) Then
                 sCurrentArtistLast = ""
                 sCurrentArtistFirst = ""
             Else

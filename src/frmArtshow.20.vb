@@ -21,7 +21,7 @@ Partial Friend Class frmArtshow
 				End If
 			End Try
 		Next
-		If gPSpsnames.CurrentRowIndex >= 0 Then
+		If gPSpsnames.CurrentRowIndex >= 0 And gPSpsnames.BindingContext(gPSpsnames.DataSource, gPSpsnames.DataMember).Count > 0 Then
 			UpdatePSGrid(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 0))
 			gPSpsnames.Select(gPSpsnames.CurrentRowIndex)
 		End If
@@ -440,7 +440,7 @@ Partial Friend Class frmArtshow
 			End Try
 		Next
 
-		If gBbnames.CurrentRowIndex >= 0 Then
+		If gBbnames.CurrentRowIndex >= 0 And gBbnames.BindingContext(gBbnames.DataSource, gBbnames.DataMember).Count > 0 Then
 			UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
 			gBbnames.Select(gBbnames.CurrentRowIndex)
 		End If

@@ -299,7 +299,7 @@ Partial Friend Class frmArtshow
         Me.dvBuyerPayments.AllowDelete = Me.pAllowDeletePayment
 
         LoadPaymentsInfo()
-        If Me.gBPpayments.CurrentRowIndex >= 0 Then
+        If Me.gBPpayments.CurrentRowIndex >= 0 And Me.gBPpayments.BindingContext(Me.gBPpayments.DataSource, Me.gBPpayments.DataMember).Count > 0 Then
             Me.gBPpayments.Select(Me.gBPpayments.CurrentRowIndex)
         End If
 
@@ -367,7 +367,7 @@ Partial Friend Class frmArtshow
         End Try
 
         If Not bInitializing Then
-            If Me.gBPpayments.CurrentRowIndex >= 0 Then
+            If Me.gBPpayments.CurrentRowIndex >= 0 And Me.gBPpayments.BindingContext(Me.gBPpayments.DataSource, Me.gBPpayments.DataMember).Count > 0 Then
                 ' Remembers the current buyer so FindBuyerPayment can return to it after the next
                 ' reload.
                 sCurrentBidderID = Me.gBPpayments.Item(Me.gBPpayments.CurrentRowIndex, 0)

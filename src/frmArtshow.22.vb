@@ -58,8 +58,6 @@ Partial Friend Class frmArtshow
             ColumnStyle.Alignment = HorizontalAlignment.Center
             tsStyle.GridColumnStyles.Add(ColumnStyle)
 
-            gSdisplayedartists.TableStyles.Add(tsStyle)
-
             ColumnStyle = New DataGridTextBoxColumn
             ColumnStyle.MappingName = "mailin"
             ColumnStyle.HeaderText = "Mailin"
@@ -67,8 +65,6 @@ Partial Friend Class frmArtshow
             ColumnStyle.NullText = ""
             ColumnStyle.Alignment = HorizontalAlignment.Center
             tsStyle.GridColumnStyles.Add(ColumnStyle)
-
-            gSdisplayedartists.TableStyles.Add(tsStyle)
 
             ColumnStyle = New DataGridTextBoxColumn
             ColumnStyle.MappingName = "availaa"
@@ -236,7 +232,7 @@ LoadStatsTryAgain:
 
         If Not bInitializing Then
 
-            If gSdisplayedartists.CurrentRowIndex >= 0 Then
+            If gSdisplayedartists.CurrentRowIndex >= 0 And gSdisplayedartists.BindingContext(gSdisplayedartists.DataSource, gSdisplayedartists.DataMember).Count > 0 Then
                 ' Column 2 is last name and column 1 is first name, following the column style
                 ' order in InitStatisticsPage. DBNull is stored as "" so the saved value is always
                 ' a string.
@@ -252,7 +248,7 @@ LoadStatsTryAgain:
                 End If
             End If
 
-            If gSuncollectedbuyers.CurrentRowIndex >= 0 Then
+            If gSuncollectedbuyers.CurrentRowIndex >= 0 And gSuncollectedbuyers.BindingContext(gSuncollectedbuyers.DataSource, gSuncollectedbuyers.DataMember).Count > 0 Then
                 ' Column 0 is the bidder ID.
                 sCurrentBidderID = gSuncollectedbuyers.Item(gSuncollectedbuyers.CurrentRowIndex, 0)
             End If

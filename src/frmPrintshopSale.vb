@@ -258,7 +258,7 @@ Public Class frmPrintshopSale
 
 
         'Load the prints of the artist in the current grid row.
-        If gPSnames.CurrentRowIndex >= 0 Then
+        If gPSnames.CurrentRowIndex >= 0 And gPSnames.BindingContext(gPSnames.DataSource, gPSnames.DataMember).Count > 0 Then
             ' CurrentCellChanged has not fired yet, so the current artist's prints are loaded
             ' here.
             UpdatePSGrid(gPSnames(gPSnames.CurrentRowIndex, 0))
