@@ -125,6 +125,7 @@ Public MustInherit Class ProgramTest
 
     <TearDown>
     Public Sub CloseProgram()
+        HoldKeys(Keys.None)
         If Form IsNot Nothing AndAlso Not Form.IsDisposed Then
             Form.Dispose()
         End If
@@ -155,6 +156,19 @@ Public MustInherit Class ProgramTest
         Dim text As FieldInfo = top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(top)))
         responders.Dequeue()(top)
+    End Sub
+
+    ' <summary>
+    ' Holds Shift, Control and Alt as Control.ModifierKeys reads them under Mono (its X11 keyboard's
+    ' key state table), or releases them with Keys.None.
+    ' </summary>
+    Protected Shared Sub HoldKeys(ByVal keys As Keys)
+        Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim board As Object = x11.GetField("Keyboard", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim table As Byte() = CType(board.GetType().GetField("key_state_table", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(board), Byte())
+        table(&H10) = If((keys And Windows.Forms.Keys.Shift) <> 0, CByte(&H80), CByte(0))
+        table(&H11) = If((keys And Windows.Forms.Keys.Control) <> 0, CByte(&H80), CByte(0))
+        table(&H12) = If((keys And Windows.Forms.Keys.Alt) <> 0, CByte(&H80), CByte(0))
     End Sub
 
     Protected Shared Sub Pump(Optional ByVal ms As Integer = 100)
