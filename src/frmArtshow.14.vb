@@ -223,8 +223,8 @@ Partial Friend Class frmArtshow
 		Me.SqlSelectArtistControl.Connection = Me.cnArtshow
 		Me.SqlSelectArtistControl.Parameters.Add(New System.Data.SqlClient.SqlParameter("@RETURN_VALUE", System.Data.SqlDbType.Int, 4, System.Data.ParameterDirection.ReturnValue, False, CType(10, Byte), CType(0, Byte), "", System.Data.DataRowVersion.Current, Nothing))
 		Me.SqlSelectArtistControl.Parameters.Add(New System.Data.SqlClient.SqlParameter("@artistid", System.Data.SqlDbType.NVarChar, 20))
-		Me.SqlSelectArtistControl.Parameters.Add(New System.Data.SqlClient.SqlParameter("@commission", System.Data.SqlDbType.Decimal, 4, System.Data.ParameterDirection.Input, False, CType(7, Byte), CType(0, Byte), "", System.Data.DataRowVersion.Current, Nothing))
-		Me.SqlSelectArtistControl.Parameters.Add(New System.Data.SqlClient.SqlParameter("@pscommission", System.Data.SqlDbType.Decimal, 4, System.Data.ParameterDirection.Input, False, CType(7, Byte), CType(0, Byte), "", System.Data.DataRowVersion.Current, Nothing))
+		Me.SqlSelectArtistControl.Parameters.Add(New System.Data.SqlClient.SqlParameter("@commission", System.Data.SqlDbType.Decimal, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "", System.Data.DataRowVersion.Current, Nothing))
+		Me.SqlSelectArtistControl.Parameters.Add(New System.Data.SqlClient.SqlParameter("@pscommission", System.Data.SqlDbType.Decimal, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "", System.Data.DataRowVersion.Current, Nothing))
 		'	
 		'dsReportData
 		'	
@@ -314,7 +314,7 @@ Partial Friend Class frmArtshow
 		Me.SqlUpdateArtistGrid.Parameters.Add(New System.Data.SqlClient.SqlParameter("@wantlights", System.Data.SqlDbType.[Bit], 1, "wantlights"))
 		Me.SqlUpdateArtistGrid.Parameters.Add(New System.Data.SqlClient.SqlParameter("@wantdoublewide", System.Data.SqlDbType.[Bit], 1, "wantdoublewide"))
 		Me.SqlUpdateArtistGrid.Parameters.Add(New System.Data.SqlClient.SqlParameter("@printshop", System.Data.SqlDbType.[Bit], 1, "printshop"))
-		Me.SqlUpdateArtistGrid.Parameters.Add(New System.Data.SqlClient.SqlParameter("@location", System.Data.SqlDbType.NVarChar, 10, "location"))
+		Me.SqlUpdateArtistGrid.Parameters.Add(New System.Data.SqlClient.SqlParameter("@location", System.Data.SqlDbType.NVarChar, 40, "location"))
 		Me.SqlUpdateArtistGrid.Parameters.Add(New System.Data.SqlClient.SqlParameter("@comment", System.Data.SqlDbType.NVarChar, 60, "comment"))
 		Me.SqlUpdateArtistGrid.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Original_artistid", System.Data.SqlDbType.NVarChar, 4, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "artistid", System.Data.DataRowVersion.Original, Nothing))
 		'	

@@ -324,7 +324,10 @@ Partial Friend Class frmArtshow
 
     Private Sub LoadArtistInfo()
         Dim iRetry As Integer
+        ' Mono's DataGrid breaks on a Fill into its empty list, so then it is bound again after the Fill.
+        Dim fEmpty As Boolean = (Me.dsArtshow.ArtistNames.Count = 0)
 
+        If fEmpty Then gAIanames.DataSource = Nothing
         For iRetry = 1 To 5
             Try
                 If fAInameFilter Then
@@ -340,6 +343,7 @@ Partial Friend Class frmArtshow
                 End If
             End Try
         Next
+        If fEmpty Then gAIanames.DataSource = dvArtistNames
 
         ' CurrentRowIndex is -1 when the grid has no rows.
         If gAIanames.CurrentRowIndex >= 0 And gAIanames.BindingContext(gAIanames.DataSource, gAIanames.DataMember).Count > 0 Then
@@ -359,6 +363,7 @@ Partial Friend Class frmArtshow
         Dim iRows As Integer
         Dim iRetry As Integer
         Dim fMatch As Boolean
+        Dim fEmpty As Boolean
         Dim i As Integer
 
         ' A reentrant call returns at once. The flag is cleared in Finally even when a
@@ -380,12 +385,16 @@ Partial Friend Class frmArtshow
                     iRows = iRows + daArtistShowInfo.Update(Me.dsArtshow.ArtistShowInfo)
                     iRows = iRows + daArtistPayments.Update(Me.dsArtshow.ArtistPayments)
                     ' The names list is refilled so that a new or renamed artist is present for
-                    ' the match below.
+                    ' the match below. Mono's DataGrid breaks on a Fill into its empty list, so
+                    ' then it is bound again after the Fill.
+                    fEmpty = (Me.dsArtshow.ArtistNames.Count = 0)
+                    If fEmpty Then gAIanames.DataSource = Nothing
                     If fAInameFilter Then
                         daArtistNamesInShow.Fill(Me.dsArtshow.ArtistNames)
                     Else
                         daArtistNames.Fill(Me.dsArtshow.ArtistNames)
                     End If
+                    If fEmpty Then gAIanames.DataSource = dvArtistNames
                     Exit For
                 Catch sqlerror As SqlException
                     If sqlerror.Class < 20 Then
@@ -499,8 +508,11 @@ Partial Friend Class frmArtshow
             Try
                 iResult = cmd.ExecuteNonQuery()
                 UpdateAIFields(ainfoid)
+                ' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+                gPsnames.DataSource = Nothing
                 Me.dsArtshow.ArtistShowNames.Clear()
                 daArtistShowNames.Fill(Me.dsArtshow.ArtistShowNames)
+                gPsnames.DataSource = dvArtistShowNames
                 Exit For
             Catch sqlerror As SqlException
                 If sqlerror.Class < 20 Then
@@ -542,6 +554,11 @@ Partial Friend Class frmArtshow
             End Try
         Next
 
+        ' The deleted artist's rows are dropped, so that reselecting an artist saves nothing for them
+        ' (under Mono the bound current row counts as changed).
+        Me.dsArtshow.ArtistInfo.Clear()
+        Me.dsArtshow.ArtistShowInfo.Clear()
+        Me.dsArtshow.ArtistPayments.Clear()
         UpdateArtistNames()
     End Sub
 
@@ -613,8 +630,9 @@ Partial Friend Class frmArtshow
             tAIaward.SelectionStart = 0
             tAIaward.SelectionLength = Len(tAIaward.Text)
             eventArgs.Cancel = True
+        Else
+            UpdateFeeBalance()
         End If
-        UpdateFeeBalance()
     End Sub
 
 

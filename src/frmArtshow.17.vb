@@ -13,9 +13,9 @@ Partial Friend Class frmArtshow
 			tAIretpostage.SelectionStart = 0
 			tAIretpostage.SelectionLength = Len(tAIretpostage.Text)
 			eventArgs.Cancel = True
+		Else
+			UpdateFeeBalance()
 		End If
-		
-		UpdateFeeBalance()
 	End Sub
 	
 	Private Sub tAIfeeadjust_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIadjust.Validating
@@ -25,9 +25,9 @@ Partial Friend Class frmArtshow
 			tAIadjust.SelectionStart = 0
 			tAIadjust.SelectionLength = Len(tAIadjust.Text)
 			eventArgs.Cancel = True
+		Else
+			UpdateFeeBalance()
 		End If
-		
-		UpdateFeeBalance()
 	End Sub
 	
 	Private Sub tAIsearch_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -233,6 +233,8 @@ Partial Friend Class frmArtshow
 	End Sub
 	
 	Private Sub UpdateArtistNames()
+		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+		gAIanames.DataSource = Nothing
 		For retry As Integer = 1 To 5
 			Try
 				dsArtshow.ArtistNames.Clear()
@@ -248,6 +250,7 @@ Partial Friend Class frmArtshow
 			End Try
 			Exit For
 		Next 
+		gAIanames.DataSource = dvArtistNames
 		' Row 0 is selected after every refill, so the previous selection is not kept.
 		If dsArtshow.ArtistNames.Rows.Count > 0 Then
 			gAIanames.CurrentRowIndex = 0
@@ -275,7 +278,7 @@ Partial Friend Class frmArtshow
 		total = 0
 		' With no payment rows the total is zero.
 		For Each pit_row In dsArtshow.ArtistPayments
-			total = total + pit_row.amount
+			If pit_row.RowState <> DataRowState.Deleted Then total = total + pit_row.amount
 		Next 
 		tAIpaid.Text = Format(total, "Currency")
 		UpdateFeeBalance()
@@ -474,6 +477,8 @@ Partial Friend Class frmArtshow
 		' another.
 		gAartists.TableStyles.Clear()
 		gAartists.TableStyles.Add(aTableStyle)
+		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+		gAartists.DataSource = Nothing
 		For retry As Integer = 1 To 5
 			Try
 				dsArtshow.ArtistGrid.Clear()
@@ -484,6 +489,7 @@ Partial Friend Class frmArtshow
 			End Try
 			Exit For
 		Next 
+		gAartists.DataSource = dvArtistGrid
 		If gAartists.CurrentRowIndex >= 0 And gAartists.BindingContext(gAartists.DataSource, gAartists.DataMember).Count > 0 Then
 			gAartists.Select(gAartists.CurrentRowIndex)
 		End If

@@ -10,7 +10,10 @@ Partial Friend Class frmArtshow
     Private Sub LoadArtistGrid()
 
         Dim iCount As Integer
+        ' Mono's DataGrid breaks on a Fill into its empty list, so then it is bound again after the Fill.
+        Dim fEmpty As Boolean = (dsArtshow.ArtistGrid.Count = 0)
 
+        If fEmpty Then gAartists.DataSource = Nothing
         ' Up to five attempts. Only a SqlException of class 20 or higher, the SQL Server range for
         ' fatal or connection-level errors, is retried, and it is retried silently. If all five
         ' attempts fail that way, the loop ends with no message.
@@ -32,6 +35,7 @@ Partial Friend Class frmArtshow
 
             End Try
         Next
+        If fEmpty Then gAartists.DataSource = dvArtistGrid
 
         ' Runs even when the fill failed, and reselects against whatever rows the table still
         ' holds.
@@ -503,6 +507,8 @@ Partial Friend Class frmArtshow
     End Sub
     Private Sub LoadArtistPieces()
         Dim iCount As Integer
+        ' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+        gPsnames.DataSource = Nothing
 
         For iCount = 1 To 5
             Try
@@ -517,6 +523,7 @@ Partial Friend Class frmArtshow
                 End If
             End Try
         Next
+        gPsnames.DataSource = dvArtistShowNames
 
         ' Column 0 is the artist id. The pieces grid is refreshed for the highlighted artist.
         If gPsnames.CurrentRowIndex >= 0 And gPsnames.BindingContext(gPsnames.DataSource, gPsnames.DataMember).Count > 0 Then

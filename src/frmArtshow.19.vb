@@ -13,6 +13,7 @@ Partial Friend Class frmArtshow
 		' Ends with drMaxi on the row holding the highest piece number. New pieces copy its
 		' settings.
 		For Each p As dsArtshow.ArtistPiecesRow In Me.dsArtshow.ArtistPieces
+			If p.RowState = DataRowState.Deleted Then Continue For
 			maxp = Math.Max(maxp, p.pieceno)
 			If maxp = p.pieceno Then
 				drMaxi = p
@@ -53,7 +54,7 @@ Partial Friend Class frmArtshow
 		Me.dsArtshow.ArtistPieces.AddArtistPiecesRow(nr)
 
 		' make row current, rows may be resorted in grid
-		For r = 0 To Me.dsArtshow.ArtistPieces.Rows.Count - 1
+		For r = 0 To dvArtistPieces.Count - 1
 			If gPpieces.Item(r, 0) = newp Then gPpieces.CurrentCell = New DataGridCell(r, 1)
 		Next r
 	End Sub
@@ -283,7 +284,7 @@ Partial Friend Class frmArtshow
 			' Assigning a buyer moves a piece from state "D" to "S". Sold defaults to the minimum
 			' bid only when no price was entered.
 			If p.state = "D" Then p.state = "S"
-			If p.IssoldNull Then p.sold = p.minbid
+			If p.IssoldNull AndAlso Not p.IsminbidNull Then p.sold = p.minbid
 		End If
 	End Sub
 
@@ -353,6 +354,8 @@ Partial Friend Class frmArtshow
 	End Function
 	
 	Private Sub UpdatePGrid(ByRef artistid As String)
+		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+		gPpieces.DataSource = Nothing
 		For tryNbr As Integer = 1 To 5
 			Try
 				' Cleared inside the retry so each attempt starts from an empty table.
@@ -368,6 +371,7 @@ Partial Friend Class frmArtshow
 			End Try
 			Exit For
 		Next
+		gPpieces.DataSource = dvArtistPieces
 	End Sub
 	
 	Private Sub InitPrintShopPage(ByVal bInit As Boolean)
@@ -492,6 +496,7 @@ Partial Friend Class frmArtshow
 		' Print deletion follows the same setting as piece deletion.
 		dvArtistPrints.AllowDelete = pAllowDeletePiece
 
+		gPSpsnames.DataSource = Nothing ' bound again after the Fill, as in LoadArtistPrints
 
 		' load artists who have delivery pieces that need to be updated
 		Dim tryNbr As Integer
@@ -508,6 +513,7 @@ Partial Friend Class frmArtshow
 			End Try
 			Exit For
 		Next
+		gPSpsnames.DataSource = dvPrintshopArtists
 
 	End Sub
 End Class

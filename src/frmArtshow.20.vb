@@ -7,6 +7,9 @@ Partial Friend Class frmArtshow
 	' PRINT SHOP SUBS
 	Private Sub LoadArtistPrints()
 		Dim iTry As Integer
+		' Mono's DataGrid breaks on a Fill while bound (its first row comes before its row list), so
+		' the grid is bound again after the Fill.
+		gPSpsnames.DataSource = Nothing
 		For iTry = 1 To 5
 			Try
 				daPrintshopArtists.Fill(dsArtshow.PrintshopArtists)
@@ -21,6 +24,7 @@ Partial Friend Class frmArtshow
 				End If
 			End Try
 		Next
+		gPSpsnames.DataSource = dvPrintshopArtists
 		If gPSpsnames.CurrentRowIndex >= 0 And gPSpsnames.BindingContext(gPSpsnames.DataSource, gPSpsnames.DataMember).Count > 0 Then
 			UpdatePSGrid(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 0))
 			gPSpsnames.Select(gPSpsnames.CurrentRowIndex)
@@ -94,6 +98,7 @@ Partial Friend Class frmArtshow
 		' holding that highest number. For prints 1, 2 and 5, the new print is 6 and copies
 		' medium, price and copies from print 5.
 		For Each newrow In dsArtshow.ArtistPrints
+			If newrow.RowState = DataRowState.Deleted Then Continue For
 			iLastPrintno = Max(iLastPrintno, newrow.printno)
 			If iLastPrintno = newrow.printno Then
 				lastrow = newrow
@@ -117,9 +122,11 @@ Partial Friend Class frmArtshow
 			newrow.numberofcopies = lastrow.numberofcopies
 		End If
 
+		gPSprints.DataSource = Nothing ' bound again after the add, as after the Fill in UpdatePSGrid
 		dsArtshow.ArtistPrints.AddArtistPrintsRow(newrow)
+		gPSprints.DataSource = dvArtistPrints
 		' Column 0 holds printno; the cursor is moved to column 1 of the new row.
-		For i = 0 To dsArtshow.ArtistPrints.Rows.Count - 1
+		For i = 0 To dvArtistPrints.Count - 1
 			If gPSprints.Item(i, 0) = iLastPrintno Then
 				jcurcell = New DataGridCell(i, 1)
 				gPSprints.CurrentCell = jcurcell
@@ -354,6 +361,7 @@ Partial Friend Class frmArtshow
 
 	Private Sub UpdatePSGrid(ByRef artistid As String)
 		Dim iTry As Integer
+		gPSprints.DataSource = Nothing ' bound again after the Fill, as in LoadArtistPrints
 		For iTry = 1 To 5
 			Try
 				' Fill adds to what the table holds, so it is cleared first. ArtistPrints then
@@ -369,6 +377,7 @@ Partial Friend Class frmArtshow
 				End If
 			End Try
 		Next
+		gPSprints.DataSource = dvArtistPrints
 	End Sub
 
 	'  BIDDER SUBS
@@ -428,6 +437,8 @@ Partial Friend Class frmArtshow
 
 	Private Sub LoadBidderInfo()
 		Dim iTry As Integer
+		' Mono's DataGrid breaks on a Fill into its empty list, so it is unbound while the list is filled.
+		gBbnames.DataSource = Nothing
 		For iTry = 1 To 5
 			Try
 				daBidderNames.Fill(dsArtshow.BidderNames)
@@ -439,6 +450,7 @@ Partial Friend Class frmArtshow
 				End If
 			End Try
 		Next
+		gBbnames.DataSource = dvBidderNames
 
 		If gBbnames.CurrentRowIndex >= 0 And gBbnames.BindingContext(gBbnames.DataSource, gBbnames.DataMember).Count > 0 Then
 			UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
@@ -481,7 +493,12 @@ Partial Friend Class frmArtshow
 
 							retval = daBidderInfo.Update(dsArtshow.BidderInfo)
 
+							' Under Mono a Fill that adds a row moves the grid's current row while the Fill's
+							' reader is open, so the grid is unbound while a new bidder's row is filled, and
+							' bound again at row 0.
+							If bBAddingBidder Then gBbnames.DataSource = Nothing
 							daBidderNames.Fill(dsArtshow.BidderNames)
+							If bBAddingBidder Then BindingContext(dvBidderNames).Position = 0 : gBbnames.DataSource = dvBidderNames
 							' A newly added bidder is found in the refilled list by an exact first
 							' and last name match, then selected.
 							If bBAddingBidder Then

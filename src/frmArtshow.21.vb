@@ -308,6 +308,8 @@ Partial Friend Class frmArtshow
 	Private Sub LoadPaymentsInfo()
 		Dim i As Integer
 		
+		' Mono's DataGrid breaks on a Fill into its empty list, so it is unbound while the list is filled.
+		Me.gBPpayments.DataSource = Nothing
 		For i = 1 To 5
 			Try
 				Me.daBuyerPayments.Fill(Me.dsArtshow.BuyerPayments)
@@ -323,6 +325,7 @@ Partial Friend Class frmArtshow
 				End If
 			End Try
 		Next 
+		Me.gBPpayments.DataSource = Me.dvBuyerPayments
 		
 		' Skipped while the form is initializing.
 		If Not bInitializing Then FindBuyerPayment(sCurrentBidderID)

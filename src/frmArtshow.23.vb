@@ -414,6 +414,8 @@ Partial Friend Class frmArtshow
         Dim curDB As String
         Dim rdrT As SqlDataReader
         Dim DBList As New ArrayList
+        ' Mono's DataGrid breaks on rows added one by one to its list; it is bound again after.
+        gCMDatabases.DataSource = Nothing
         dsArtshow.DatabaseList.Clear()
         Dim DBListRow As dsArtshow.DatabaseListRow
 
@@ -473,6 +475,7 @@ Partial Friend Class frmArtshow
 
         Next
 
+        gCMDatabases.DataSource = dsArtshow.DatabaseList
         ' Row selection is skipped while bInitializing is set.
         If Not bInitializing Then
             ' Update row selection

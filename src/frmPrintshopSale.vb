@@ -238,6 +238,8 @@ Public Class frmPrintshopSale
 
         ' (re)fill the dataset on reconnect.
         Dim i As Integer
+        ' Mono's DataGrid breaks on a Fill while bound, so each grid is bound again after its Fill.
+        gPSnames.DataSource = Nothing
         ' Up to five attempts. Errors below class 20 are shown and stop the loop. Class 20 and
         ' above break the connection, and StateChange reopens it, so those are retried silently.
         ' After five such failures nothing is reported.
@@ -255,6 +257,7 @@ Public Class frmPrintshopSale
                 End If
             End Try
         Next
+        gPSnames.DataSource = dvPrintshopArtists
 
 
         'Load the prints of the artist in the current grid row.
@@ -278,6 +281,7 @@ Public Class frmPrintshopSale
 
     Private Sub UpdatePSGrid(ByRef artistid As String)
         Dim i As Integer
+        gPrints.DataSource = Nothing
         For i = 1 To 5
             Try
                 ' Cleared first so only the chosen artist's prints remain and a retry adds no
@@ -294,6 +298,7 @@ Public Class frmPrintshopSale
                 End If
             End Try
         Next
+        gPrints.DataSource = dvArtistPrints
     End Sub
 
     ''' <summary>
@@ -446,7 +451,9 @@ Public Class frmPrintshopSale
         End If
         Row.price = CType(gPrints(index2, priceCol), Decimal)
 
+        gPrintshopItems.DataSource = Nothing ' bound again after the add, as after a Fill in Load
         Me.dsPrintshop.PrintsSold.AddPrintsSoldRow(Row)
+        gPrintshopItems.DataSource = dvPrintsSold
         ' nTotalSale is kept in step with the rows by hand. Every add or remove of a row must
         ' adjust it by the same price.
         nTotalSale = nTotalSale + Convert.ToDouble(Row.price)
