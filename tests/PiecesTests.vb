@@ -385,7 +385,7 @@ Public Class PiecesTests
         StringAssert.StartsWith("crAuctionList", text)
         StringAssert.DoesNotContain("Noon", text)
         StringAssert.Contains("Moon", text)
-        StringAssert.Contains("Sunrise", text)
+        Assert.Less(text.IndexOf("Moon"), text.IndexOf("Sunrise"), "in auction order")
         Assert.IsEmpty(Errors)
     End Sub
 

@@ -71,7 +71,8 @@ Namespace ReportSource
                         cols.Add(c.ColumnName)
                     Next
                     s.Append(String.Join(vbTab, cols) & vbCrLf)
-                    For Each r As DataRow In t.Select()
+                    For Each r As DataRow In t.Rows
+                        If r.RowState = DataRowState.Deleted Then Continue For
                         s.Append(String.Join(vbTab, Array.ConvertAll(r.ItemArray, AddressOf Convert.ToString)) & vbCrLf)
                     Next
                 Next
