@@ -96,6 +96,17 @@ Partial Friend Class frmArtshow
         Me.Visible = True
         Me.WindowState = FormWindowState.Maximized
     End Sub
+    ' Mono validates every child control when the window closes, where Windows validates the active
+    ' one, so the blank, hidden show fields would keep the program from closing.
+    Private fExiting As Boolean
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If m.Msg = &H10 And Not fExiting Then
+            fExiting = True
+            Application.Exit()
+        Else
+            MyBase.WndProc(m)
+        End If
+    End Sub
     Private Sub cnArtshow_StateChange(ByVal sender As System.Object, ByVal e As System.Data.StateChangeEventArgs) Handles cnArtshow.StateChange
         ' While the flag is True, every change to Closed reopens the connection, including a
         ' deliberate Close.

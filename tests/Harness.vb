@@ -99,7 +99,7 @@ Public MustInherit Class ProgramTest
     Protected Db As String
     Friend Form As frmArtshow
     Protected Shared Messages As New List(Of String)
-    Private Shared responders As New Queue(Of Func(Of Form, Boolean))
+    Protected Shared responders As New Queue(Of Func(Of Form, Boolean))
     Private Shared WithEvents answerTimer As Timer
 
     ' <summary>Exceptions that the program's event handlers let escape to the message loop.</summary>

@@ -1,9 +1,10 @@
-''' <summary>The start: splash, the saved data location, the Data Location dialog.</summary>
+''' <summary>The start: splash, the saved data location, the Data Location dialog; the close.</summary>
 Public Class StartTests
     Inherits ProgramTest
 
     Public Overrides Sub StartProgram()
         Messages.Clear()
+        responders.Clear()
         Db = Harness.CreateDatabase()
     End Sub
 
@@ -49,5 +50,15 @@ Public Class StartTests
         CallHandler("Timer1_Tick")
         Assert.IsTrue(Form.Visible)
         Assert.AreSame(Form.tabArtshow_ArtistInfo, Form.tabArtshow.SelectedTab)
+    End Sub
+
+    <Test>
+    Public Sub ClosingOnANewShowEndsWithoutAsking()
+        MyBase.StartProgram()
+        Answer(Function(f) Reply(f, DialogResult.OK))
+        Form.Close()
+        Pump()
+        Assert.IsEmpty(Messages)
+        Assert.IsTrue(Form.IsDisposed)
     End Sub
 End Class
