@@ -496,7 +496,8 @@ Partial Friend Class frmArtshow
 		' Print deletion follows the same setting as piece deletion.
 		dvArtistPrints.AllowDelete = pAllowDeletePiece
 
-		gPSpsnames.DataSource = Nothing ' bound again after the Fill, as in LoadArtistPrints
+		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+		gPSpsnames.DataSource = Nothing
 
 		' load artists who have delivery pieces that need to be updated
 		Dim tryNbr As Integer

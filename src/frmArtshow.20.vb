@@ -122,7 +122,8 @@ Partial Friend Class frmArtshow
 			newrow.numberofcopies = lastrow.numberofcopies
 		End If
 
-		gPSprints.DataSource = Nothing ' bound again after the add, as after the Fill in UpdatePSGrid
+		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+		gPSprints.DataSource = Nothing
 		dsArtshow.ArtistPrints.AddArtistPrintsRow(newrow)
 		gPSprints.DataSource = dvArtistPrints
 		' Column 0 holds printno; the cursor is moved to column 1 of the new row.
@@ -361,7 +362,8 @@ Partial Friend Class frmArtshow
 
 	Private Sub UpdatePSGrid(ByRef artistid As String)
 		Dim iTry As Integer
-		gPSprints.DataSource = Nothing ' bound again after the Fill, as in LoadArtistPrints
+		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+		gPSprints.DataSource = Nothing
 		For iTry = 1 To 5
 			Try
 				' Fill adds to what the table holds, so it is cleared first. ArtistPrints then

@@ -451,7 +451,8 @@ Public Class frmPrintshopSale
         End If
         Row.price = CType(gPrints(index2, priceCol), Decimal)
 
-        gPrintshopItems.DataSource = Nothing ' bound again after the add, as after a Fill in Load
+        ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+        gPrintshopItems.DataSource = Nothing
         Me.dsPrintshop.PrintsSold.AddPrintsSoldRow(Row)
         gPrintshopItems.DataSource = dvPrintsSold
         ' nTotalSale is kept in step with the rows by hand. Every add or remove of a row must
