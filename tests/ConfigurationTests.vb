@@ -229,14 +229,14 @@ Public Class ConfigurationTests
                    Return Reply(f, DialogResult.OK)
                End Function)
         Answer(Function(f) Reply(f, DialogResult.OK))
-        CallHandler("bCMCreateDB_Click")
+        Form.bCMCreateDB.PerformClick()
         Assert.AreEqual("Creation of NewShow completed.", Messages.Last)
         CollectionAssert.Contains(Listed(), "NewShow|Art Show|False")
         Assert.AreEqual("Art Show", Harness.Scalar("NewShow", "SELECT conname FROM dbo.artshow_config"))
 
         SelectDatabase("NewShow")
         Answer(Function(f) Reply(f, DialogResult.OK))
-        CallHandler("bCMDeleteDB_Click")
+        Form.bCMDeleteDB.PerformClick()
         Assert.AreEqual("Deletion of NewShow completed.", Messages.Last)
         Assert.IsFalse(Listed().Exists(Function(r) r.StartsWith("NewShow|")))
         Assert.IsEmpty(Errors)
@@ -250,7 +250,7 @@ Public Class ConfigurationTests
         ShowConfiguration()
         SelectDatabase(Db)
         Answer(Function(f) Reply(f, DialogResult.OK))
-        CallHandler("bCMExportDB_Click")
+        Form.bCMExportDB.PerformClick()
         Assert.AreEqual("Export of " & Db & " completed.", Messages.Last)
 
         SelectDatabase(target)
@@ -262,7 +262,7 @@ Public Class ConfigurationTests
                    Return Reply(f, DialogResult.OK)
                End Function)
         Answer(Function(f) Reply(f, DialogResult.OK))
-        CallHandler("bCMImportDB_Click")
+        Form.bCMImportDB.PerformClick()
         Assert.AreEqual(target, prefilled)
         Assert.AreEqual("Import of " & target & " from " & Db & " completed.", Messages.Last)
         Assert.AreEqual("Exported Show", Harness.Scalar(target, "SELECT conname FROM dbo.artshow_config"))
@@ -277,8 +277,6 @@ Public Class ConfigurationTests
         Dim locked As String = Harness.CreateDatabase()
         Exec(locked, "UPDATE dbo.artshow_config SET lock_key = @p0", "k")
         ShowConfiguration()
-        Assert.IsFalse(Form.bCMCreateDB.Enabled Or Form.bCMDeleteDB.Enabled Or Form.bCMImportDB.Enabled)
-        Form.pDataSource = System.Net.Dns.GetHostName()
         SelectDatabase(other)
         Assert.IsTrue(Form.bCMCreateDB.Enabled And Form.bCMDeleteDB.Enabled And Form.bCMImportDB.Enabled)
         SelectDatabase(Db)
@@ -286,6 +284,9 @@ Public Class ConfigurationTests
         Assert.IsFalse(Form.bCMDeleteDB.Enabled Or Form.bCMImportDB.Enabled)
         SelectDatabase(locked)
         Assert.IsFalse(Form.bCMDeleteDB.Enabled Or Form.bCMImportDB.Enabled)
+        Form.pDataSource = "localhost"
+        SelectDatabase(other)
+        Assert.IsFalse(Form.bCMCreateDB.Enabled Or Form.bCMDeleteDB.Enabled Or Form.bCMImportDB.Enabled)
         Assert.IsEmpty(Errors)
     End Sub
 
@@ -298,7 +299,7 @@ Public Class ConfigurationTests
                    Return Reply(f, DialogResult.OK)
                End Function)
         Answer(Function(f) Reply(f, DialogResult.OK))
-        CallHandler("bCMCreateDB_Click")
+        Form.bCMCreateDB.PerformClick()
         Assert.AreEqual("Invalid database name.", Messages.Last)
         Assert.IsFalse(Listed().Exists(Function(r) r.StartsWith("a")))
     End Sub

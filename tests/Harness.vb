@@ -21,7 +21,7 @@ Public Class Harness
     Public Sub StartServer()
         Root = If(Environment.GetEnvironmentVariable("ARTSHOW_ROOT"), Path.GetFullPath(Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..")))
         Port = If(Environment.GetEnvironmentVariable("ARTSHOW_SQL_PORT"), "1433")
-        DataSource = "localhost" & If(Port = "1433", "", "," & Port)
+        DataSource = System.Net.Dns.GetHostName() & If(Port = "1433", "", "," & Port)
         Dim dataDir As String = Path.Combine(Path.GetTempPath(), "artshow-data-" & Process.GetCurrentProcess().Id)
         Directory.CreateDirectory(dataDir)
         PrinterDir = Path.Combine(Path.GetTempPath(), "artshow-printer-" & Process.GetCurrentProcess().Id)
