@@ -7,7 +7,6 @@ Imports System.Windows.Forms
 
 Namespace [Shared]
     Public Enum PaperOrientation
-        DefaultPaperOrientation
         Portrait
         Landscape
     End Enum
