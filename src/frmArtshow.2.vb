@@ -27,6 +27,9 @@ Partial Friend Class frmArtshow
 	''' application's message loop.
 	''' </summary>
 	<System.STAThread()> Public Shared Sub Main()
+		' An exception that escapes an event handler is shown in the exception dialog, where the user
+		' can go on or quit, as on Windows; Mono would end the program.
+		AddHandler System.Windows.Forms.Application.ThreadException, Sub(sender, e) If New ThreadExceptionDialog(e.Exception).ShowDialog() = DialogResult.Abort Then System.Windows.Forms.Application.Exit()
 		System.Windows.Forms.Application.Run(New frmArtshow)
 	End Sub
 	Public Sub New()

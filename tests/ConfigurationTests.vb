@@ -117,16 +117,6 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 3: a value that is not a number is refused and nothing is saved
-    <Test>
-    Public Sub UpdateWithAFeeThatIsNotANumberSavesNothing()
-        ShowConfiguration()
-        Form.tCconname.Text = "Worldcon"
-        Form.tCpanelfee.Text = "ten"
-        Assert.Catch(Sub() CallHandler("bCupdate_Click"))
-        Assert.AreEqual("Art Show", Scalar("SELECT conname FROM dbo.artshow_config"))
-    End Sub
-
     ' Job 4
     <Test>
     Public Sub LockNeedsMatchingPasswordsAndUnlockTheSamePassword()

@@ -2,10 +2,29 @@
 Public Class StartTests
     Inherits ProgramTest
 
+    Private Shared ReadOnly threadExceptionField As Reflection.FieldInfo = GetType(Application).GetField("ThreadException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+    Private threadExceptionHandlers As Object
+
     Public Overrides Sub StartProgram()
         Messages.Clear()
         responders.Clear()
         Db = Harness.CreateDatabase()
+        threadExceptionHandlers = threadExceptionField.GetValue(Nothing)
+    End Sub
+
+    ' Main's handler for exceptions stays with the run it started, so other tests collect theirs.
+    <TearDown>
+    Public Sub RemoveMainsHandlers()
+        threadExceptionField.SetValue(Nothing, threadExceptionHandlers)
+    End Sub
+
+    ''' <summary>A click on a control as the message loop hands it on, through NativeWindow's window procedure.</summary>
+    Private Shared Sub ClickThroughMessageLoop(ByVal c As Control)
+        Dim wndProc As Reflection.MethodInfo = GetType(NativeWindow).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim msg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim at As New IntPtr((c.Height \ 2) << 16 Or (c.Width \ 2))
+        wndProc.Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msg, &H201), New IntPtr(1), at})
+        wndProc.Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msg, &H202), IntPtr.Zero, at})
     End Sub
 
     <Test>
@@ -60,5 +79,38 @@ Public Class StartTests
         Pump()
         Assert.IsEmpty(Messages)
         Assert.IsTrue(Form.IsDisposed)
+    End Sub
+
+    ' An exception that escapes a handler (Update with a fee that is not a number) is shown in the
+    ' exception dialog, nothing is saved, and the program goes on.
+    <Test>
+    Public Sub AnErrorInAHandlerIsShownAndTheProgramGoesOn()
+        Harness.SaveLocation(Db)
+        Dim shown As Form = Nothing
+        Dim afterError As Object = Nothing
+        Answer(Function(f)
+                   shown = f
+                   Return Reply(f, DialogResult.Ignore)
+               End Function)
+        Dim steps As New Timer With {.Interval = 200}
+        AddHandler steps.Tick, Sub()
+                                   If Form Is Nothing Then Form = CType(Application.OpenForms("frmArtshow"), frmArtshow)
+                                   If Form Is Nothing OrElse Not Form.Visible Then Return
+                                   steps.Stop()
+                                   Form.tabArtshow.SelectedTab = Form.tabArtshow_Configuration
+                                   Form.tCconname.Text = "ShouldNotSave"
+                                   Form.tCtablefee.Text = "abc"
+                                   ClickThroughMessageLoop(Form.bCupdate)
+                                   afterError = Scalar("SELECT conname FROM dbo.artshow_config")
+                                   Form.tCtablefee.Text = "20"
+                                   ClickThroughMessageLoop(Form.bCupdate)
+                                   Form.Close()
+                               End Sub
+        steps.Start()
+        frmArtshow.Main()
+        Assert.IsInstanceOf(Of ThreadExceptionDialog)(shown)
+        Assert.AreEqual("Art Show", afterError)
+        Assert.AreEqual("ShouldNotSave", Scalar("SELECT conname FROM dbo.artshow_config"))
+        Assert.AreEqual(20D, Scalar("SELECT tablefee FROM dbo.artshow_config"))
     End Sub
 End Class
