@@ -107,6 +107,20 @@ Partial Friend Class frmArtshow
             MyBase.WndProc(m)
         End If
     End Sub
+    ' Mono's DataGrid removes its selected rows on Delete even where its view does not allow
+    ' deleting (Windows' DataGrid refuses the key then), so such a grid's rows are unselected first.
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        Dim c As Control = Control.FromHandle(msg.HWnd)
+        If keyData = Keys.Delete AndAlso c IsNot Nothing Then
+            Dim g As DataGrid = TryCast(If(TypeOf c Is DataGrid, c, c.Parent), DataGrid)
+            If g IsNot Nothing AndAlso Not CType(g.DataSource, DataView).AllowDelete Then
+                For i As Integer = 0 To CType(g.DataSource, DataView).Count - 1
+                    g.UnSelect(i)
+                Next
+            End If
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
     Private Sub cnArtshow_StateChange(ByVal sender As System.Object, ByVal e As System.Data.StateChangeEventArgs) Handles cnArtshow.StateChange
         ' While the flag is True, every change to Closed reopens the connection, including a
         ' deliberate Close.

@@ -101,10 +101,11 @@ Public Class PiecesTests
         Return Array.FindAll(Harness.Printed(), Function(f) Array.IndexOf(before, f) < 0)
     End Function
 
-    ''' <summary>Selects a piece row and presses Delete in the grid.</summary>
+    ''' <summary>Clicks a piece row's header and presses Delete, as the message loop hands the key to the grid.</summary>
     Private Sub DeleteRow(ByVal row As Integer)
-        Form.gPpieces.Select(row)
-        GetType(DataGrid).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.gPpieces, New Object() {Keys.Delete})
+        Dim r As Drawing.Rectangle = Form.gPpieces.GetCellBounds(row, 0)
+        GetType(DataGrid).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.gPpieces, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X - 5, r.Y + 2, 0)})
+        Form.gPpieces.PreProcessControlMessage(Message.Create(Form.gPpieces.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero))
         Pump()
     End Sub
 
@@ -279,11 +280,11 @@ Public Class PiecesTests
         Dim aid As String = NewArtist("Smith", "Sam")
         NewPiece(aid, 1, "Moon", 20)
         OpenPieces()
-        ' Mono's DataGrid does not ask the view before deleting; the view refuses with this error.
-        Dim ex As Exception = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() DeleteRow(0))
-        StringAssert.Contains("AllowDelete is false", ex.InnerException.Message)
+        DeleteRow(0)
+        Assert.AreEqual("1:Moon", Titles())
         CallHandler("bPupdate_Click")
         Assert.AreEqual(1, Scalar("SELECT COUNT(*) FROM dbo.pieces"))
+        Assert.IsEmpty(Errors)
     End Sub
 
     <Test>
