@@ -187,6 +187,9 @@ Partial Friend Class frmArtshow
         ' Load data into statistics page
 
 LoadStatsTryAgain:
+        ' Mono's DataGrid breaks on a Fill into its list; both grids are bound again after the Fill.
+        gSdisplayedartists.DataSource = Nothing
+        gSuncollectedbuyers.DataSource = Nothing
         ' Up to five attempts. A SqlException with Class below 20 shows a message and stops at
         ' once. Class 20 or higher goes on to the next attempt. Exceptions other than SqlException
         ' are not caught here.
@@ -213,6 +216,8 @@ LoadStatsTryAgain:
                 End If
             End Try
         Next
+        gSdisplayedartists.DataSource = dvDisplayedArtists
+        gSuncollectedbuyers.DataSource = dvUncollectedBuyers
 
         ' Puts back the selection saved by UpdateStatistics. This is skipped while the form is
         ' still initializing, when nothing has been saved yet.

@@ -106,6 +106,25 @@ Public Class StatisticsTests
     End Sub
 
     <Test>
+    Public Sub TabClickWithAnArtistSelectedFindsItAndGridsShowTheirRows()
+        SeedShow()
+        Form.Dispose()
+        Form = New frmArtshow
+        Form.Show()
+        Pump()
+        CallHandler("Timer1_Tick")
+        Form.tAIsearch.Text = "Smith"
+        Pump()
+        Dim r As Drawing.Rectangle = Form.tabArtshow.GetTabRect(Form.tabArtshow.TabPages.IndexOf(Form.tabArtshow_Statistics))
+        GetType(TabControl).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.tabArtshow, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+        Pump()
+        Assert.AreSame(Form.tabArtshow_Statistics, Form.tabArtshow.SelectedTab)
+        Assert.AreEqual(1, Form.gSdisplayedartists.CurrentRowIndex)
+        Assert.AreEqual({2, 1}, {Form.gSdisplayedartists.VisibleRowCount, Form.gSuncollectedbuyers.VisibleRowCount})
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
     Public Sub ReportsPrintAndControlClickPreviews()
         SeedShow()
         OpenStatistics()
