@@ -109,14 +109,19 @@ Partial Friend Class frmArtshow
     End Sub
     ' Mono's DataGrid removes its selected rows on Delete even where its view does not allow
     ' deleting (Windows' DataGrid refuses the key then), so such a grid's rows are unselected first.
+    ' Where it removes its current last row, its current row stays past the end and breaks the
+    ' grid, so it is bound again once the key is handled.
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim c As Control = Control.FromHandle(msg.HWnd)
-        If keyData = Keys.Delete AndAlso c IsNot Nothing Then
-            Dim g As DataGrid = TryCast(If(TypeOf c Is DataGrid, c, c.Parent), DataGrid)
-            If g IsNot Nothing AndAlso Not CType(g.DataSource, DataView).AllowDelete Then
-                For i As Integer = 0 To CType(g.DataSource, DataView).Count - 1
+        Dim g As DataGrid = If(c Is Nothing, Nothing, TryCast(If(TypeOf c Is DataGrid, c, c.Parent), DataGrid))
+        If keyData = Keys.Delete AndAlso g IsNot Nothing Then
+            Dim dv As DataView = CType(g.DataSource, DataView)
+            If Not dv.AllowDelete Then
+                For i As Integer = 0 To dv.Count - 1
                     g.UnSelect(i)
                 Next
+            Else
+                BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = dv))
             End If
         End If
         Return MyBase.ProcessCmdKey(msg, keyData)

@@ -103,10 +103,15 @@ Public Class PiecesTests
 
     ''' <summary>Clicks a piece row's header and presses Delete, as the message loop hands the key to the grid.</summary>
     Private Sub DeleteRow(ByVal row As Integer)
-        Dim r As Drawing.Rectangle = Form.gPpieces.GetCellBounds(row, 0)
-        GetType(DataGrid).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.gPpieces, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X - 5, r.Y + 2, 0)})
+        ClickPieces(row, -5)
         Form.gPpieces.PreProcessControlMessage(Message.Create(Form.gPpieces.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero))
         Pump()
+    End Sub
+
+    ''' <summary>Clicks the pieces grid at x pixels right of the row's first cell (its header where negative).</summary>
+    Private Sub ClickPieces(ByVal row As Integer, ByVal x As Integer)
+        Dim r As Drawing.Rectangle = Form.gPpieces.GetCellBounds(row, 0)
+        GetType(DataGrid).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.gPpieces, New Object() {New MouseEventArgs(MouseButtons.Left, 1, r.X + x, r.Y + 2, 0)})
     End Sub
 
     <Test>
@@ -264,10 +269,11 @@ Public Class PiecesTests
         NewPiece(aid, 1, "Moon", 20)
         NewPiece(aid, 2, "Sunrise", 50)
         OpenPieces()
-        DeleteRow(0)
+        DeleteRow(1)
+        ClickPieces(0, 5)
         CallHandler("bPupdate_Click")
         Assert.AreEqual(1, Scalar("SELECT COUNT(*) FROM dbo.pieces"))
-        Assert.AreEqual("Sunrise", Piece(2, "description"))
+        Assert.AreEqual("Moon", Piece(1, "description"))
         Assert.IsEmpty(Errors)
     End Sub
 
