@@ -115,13 +115,14 @@ Partial Friend Class frmArtshow
         Dim c As Control = Control.FromHandle(msg.HWnd)
         Dim g As DataGrid = If(c Is Nothing, Nothing, TryCast(If(TypeOf c Is DataGrid, c, c.Parent), DataGrid))
         If keyData = Keys.Delete AndAlso g IsNot Nothing Then
-            Dim dv As DataView = CType(g.DataSource, DataView)
+            Dim src As Object = g.DataSource
+            Dim dv As DataView = CType(CType(g.BindingContext(src, g.DataMember), CurrencyManager).List, DataView)
             If Not dv.AllowDelete Then
                 For i As Integer = 0 To dv.Count - 1
                     g.UnSelect(i)
                 Next
             Else
-                BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = dv))
+                BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = src))
             End If
         End If
         Return MyBase.ProcessCmdKey(msg, keyData)
