@@ -443,7 +443,8 @@ Partial Friend Class frmArtshow
         textcolumn.HeaderText = "Buyer"
         textcolumn.Width = 50
         textcolumn.NullText = ""
-        AddHandler textcolumn.TextBox.Validating, AddressOf tcPbuyer_Validating
+        RemoveHandler dsArtshow.ArtistPieces.ColumnChanging, AddressOf tcPbuyer_ColumnChanging
+        AddHandler dsArtshow.ArtistPieces.ColumnChanging, AddressOf tcPbuyer_ColumnChanging
         txttablestyle.GridColumnStyles.Add(textcolumn)
 
         'Create a dataColumnstyle object named Sold.

@@ -244,14 +244,14 @@ Partial Friend Class frmArtshow
 		End If
 	End Sub
 	
-	Private Sub tcPbuyer_Validating(ByVal eventSender As Object, ByVal eventArgs As CancelEventArgs)
+	' Mono's DataGrid writes the text of its edit box into the row after the box's Validating (or,
+	' with Up/Down, without it), so the buyer is checked as the value reaches the row.
+	Private Sub tcPbuyer_ColumnChanging(ByVal eventSender As Object, ByVal eventArgs As DataColumnChangeEventArgs)
 		Dim aid, s As String
 		Dim d As dsArtshow.BidderNamesRow
 
-		Dim tb As DataGridTextBox = eventSender
-
-		s = tb.Text
-		eventArgs.Cancel = False
+		If eventArgs.Column.ColumnName <> "buyerid" Then Exit Sub
+		s = eventArgs.ProposedValue.ToString()
 		If Len(s) = 0 Then Exit Sub
 		' Bidder IDs are padded to five characters by inserting zeros after the first character,
 		' e.g. "A7" becomes "A0007" and "A123" becomes "A0123". This happens before upper-casing
@@ -271,16 +271,15 @@ Partial Friend Class frmArtshow
 		d = Me.dsArtshow.BidderNames.FindBybidderid(s)
 		If d Is Nothing Then
 			tPmessage.Text = "Bidder " + s + " not found."
-			' Cancelling keeps the cell in edit mode until a known bidder or an empty value is
-			' entered.
-			eventArgs.Cancel = True
+			' The row keeps the buyer it had.
+			eventArgs.ProposedValue = p("buyerid")
 		Else
 			If d.IsfirstnameNull Then
 				tPmessage.Text = s + ": " + d.lastname
 			Else
 				tPmessage.Text = s + ": " + d.firstname + " " + d.lastname
 			End If
-			p.buyerid = s
+			eventArgs.ProposedValue = s
 			' Assigning a buyer moves a piece from state "D" to "S". Sold defaults to the minimum
 			' bid only when no price was entered.
 			If p.state = "D" Then p.state = "S"
