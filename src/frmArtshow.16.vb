@@ -371,6 +371,7 @@ Partial Friend Class frmArtshow
 
     Private Sub UpdateArtistInfo()
         Dim cm As CurrencyManager
+        Dim cmd As SqlCommand
         Dim iRows As Integer
         Dim iRetry As Integer
         Dim fMatch As Boolean
@@ -396,9 +397,10 @@ Partial Friend Class frmArtshow
                     iRows = iRows + daArtistShowInfo.Update(Me.dsArtshow.ArtistShowInfo)
                     iRows = iRows + daArtistPayments.Update(Me.dsArtshow.ArtistPayments)
                     ' The names list is refilled so that a new or renamed artist is present for
-                    ' the match below. Mono's DataGrid breaks on a Fill into its empty list, so
+                    ' the match below. Mono's DataGrid breaks on a Fill into its empty list, and
+                    ' a new artist's row moves its current row while the Fill's reader is open, so
                     ' then it is bound again after the Fill.
-                    fEmpty = (Me.dsArtshow.ArtistNames.Count = 0)
+                    fEmpty = (Me.dsArtshow.ArtistNames.Count = 0) Or bAIAddingArtist
                     If fEmpty Then gAIanames.DataSource = Nothing
                     If fAInameFilter Then
                         daArtistNamesInShow.Fill(Me.dsArtshow.ArtistNames)
@@ -406,6 +408,14 @@ Partial Friend Class frmArtshow
                         daArtistNames.Fill(Me.dsArtshow.ArtistNames)
                     End If
                     If fEmpty Then gAIanames.DataSource = dvArtistNames
+                    ' A list of the show lacks a new artist, so then its database id is read by name.
+                    If bAIAddingArtist And fAInameFilter Then
+                        cmd = cnArtshow.CreateCommand()
+                        cmd.CommandText = "SELECT MAX(ainfoid) FROM dbo.artinfo WHERE lastname = @lastname AND firstname = @firstname"
+                        cmd.Parameters.AddWithValue("@lastname", Me.dsArtshow.ArtistInfo(0).lastname)
+                        cmd.Parameters.AddWithValue("@firstname", Me.dsArtshow.ArtistInfo(0).firstname)
+                        UpdateAIFields(cmd.ExecuteScalar())
+                    End If
                     Exit For
                 Catch sqlerror As SqlException
                     If sqlerror.Class < 20 Then
@@ -524,6 +534,13 @@ Partial Friend Class frmArtshow
                 Me.dsArtshow.ArtistShowNames.Clear()
                 daArtistShowNames.Fill(Me.dsArtshow.ArtistShowNames)
                 gPsnames.DataSource = dvArtistShowNames
+                ' A list of the show gets the added artist, and stays on the artist.
+                If fAInameFilter Then
+                    gAIanames.DataSource = Nothing
+                    daArtistNamesInShow.Fill(Me.dsArtshow.ArtistNames)
+                    gAIanames.DataSource = dvArtistNames
+                    FindInfoArtist(tAIlastname.Text, tAIfirstname.Text)
+                End If
                 Exit For
             Catch sqlerror As SqlException
                 If sqlerror.Class < 20 Then

@@ -131,6 +131,39 @@ Public Class ArtistTests
     End Sub
 
     <Test>
+    Public Sub NewArtistSortingFirstGoesIntoTheShowWithItsDatabaseId()
+        Dim zephyr As Integer = NewArtist("Zephyr", "Anna")
+        ReloadInfo()
+        Form.bAIaddnew.PerformClick()
+        TypeInto(Form.tAIlastname, "Brook")
+        TypeInto(Form.tAIfirstname, "Carl")
+        Form.bAIaddshow.PerformClick()
+        Pump()
+        Assert.AreEqual(zephyr + 1, Scalar("SELECT ainfoid FROM dbo.artists WHERE artistid = 'A001'"))
+        Assert.AreEqual("Brook", Scalar("SELECT lastname FROM dbo.artinfo WHERE ainfoid = " & (zephyr + 1)))
+        Assert.AreEqual("A001", Form.tAIartistid.Text)
+        Assert.AreEqual("Brook", Form.gAIanames(Form.gAIanames.CurrentRowIndex, 2))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub NewArtistGoesIntoTheShowFromTheListOfTheShow()
+        NewArtist("Zephyr", "Anna", True)
+        ReloadInfo()
+        Form.bAInameFilter.PerformClick()
+        Form.bAIaddnew.PerformClick()
+        TypeInto(Form.tAIlastname, "Brook")
+        TypeInto(Form.tAIfirstname, "Carl")
+        Form.bAIaddshow.PerformClick()
+        Pump()
+        Assert.AreEqual("A002", Scalar("SELECT a.artistid FROM dbo.artists a JOIN dbo.artinfo i ON i.ainfoid = a.ainfoid WHERE i.lastname = 'Brook'"))
+        Assert.AreEqual("Brook,Zephyr", Names())
+        Assert.AreEqual("Brook", Form.gAIanames(Form.gAIanames.CurrentRowIndex, 2))
+        Assert.AreEqual("A002", Form.tAIartistid.Text)
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
     Public Sub UpdateSavesAddressAndShowFields()
         NewArtist("Baker", "Ann", True)
         ReloadInfo()
