@@ -580,7 +580,10 @@ Partial Friend Class frmArtshow
     Private Sub bAIaddpayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAIaddpayment.Click
         ' The new payment starts at zero with an empty type and the current time. It reaches the
         ' database on the next UpdateArtistInfo.
+        ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+        gAIpayments.DataSource = Nothing
         Me.dsArtshow.ArtistPayments.AddArtistPaymentsRow(Me.dsArtshow.ArtistShowInfo(0).artistid, Decimal.Zero, "", Now)
+        gAIpayments.DataSource = dvArtistPayments
     End Sub
 
     Private Sub tAIpanels_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIpanels.Validating

@@ -165,6 +165,8 @@ Partial Friend Class frmArtshow
 			' Errors of severity 20 or higher usually mean the connection broke, so they are
 			' retried silently up to five times. Lower severities are shown once and end the loop.
 			' If all five tries fail, nothing is reported and the payments grid stays empty.
+			' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+			gAIpayments.DataSource = Nothing
 			For retry As Integer = 1 To 5
 				Try
 					dsArtshow.ArtistPayments.Clear()
@@ -176,6 +178,7 @@ Partial Friend Class frmArtshow
 				End Try
 				Exit For
 			Next 
+			gAIpayments.DataSource = dvArtistPayments
 			ComputeTotalPayments()
 		Else
 			bAIaddshow.Text = "Add Artist to Show"

@@ -1,0 +1,92 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+''' <summary>Grids worked by clicks and keys that reach the DataGrid as window messages.</summary>
+Public Class GridTests
+    Inherits ProgramTest
+
+    ''' <summary>Sends a window message to a control as X11 delivers it (exceptions go to ThreadException).</summary>
+    Private Shared Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal w As Integer, ByVal l As Integer)
+        Dim swf As Assembly = GetType(Control).Assembly
+        Dim m As Type = swf.GetType("System.Windows.Forms.Msg")
+        swf.GetType("System.Windows.Forms.XplatUI").GetMethod("SendMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, New Type() {GetType(IntPtr), m, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(m, msg), New IntPtr(w), New IntPtr(l)})
+        Pump()
+    End Sub
+
+    ''' <summary>Clicks a cell of a grid with the left button.</summary>
+    Private Shared Sub ClickCell(ByVal g As DataGrid, ByVal row As Integer, ByVal col As Integer)
+        Dim area As Drawing.Rectangle = CType(GetType(DataGrid).GetField("cells_area", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g), Drawing.Rectangle)
+        Dim x As Integer = area.X + 4
+        For i As Integer = 0 To col - 1
+            x += g.TableStyles(0).GridColumnStyles(i).Width
+        Next
+        Dim y As Integer = area.Y + (row * 2 + 1) * CInt(GetType(DataGrid).GetProperty("RowHeight", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)) \ 2
+        Send(g, &H201, 1, (y << 16) Or x)
+        Send(g, &H202, 0, (y << 16) Or x)
+    End Sub
+
+    Private Shared Sub Click(ByVal c As Control)
+        Send(c, &H201, 1, &H50005)
+        Send(c, &H202, 0, &H50005)
+    End Sub
+
+    ''' <summary>Presses a key, then types text, in the grid's control that has the focus.</summary>
+    Private Shared Sub Keys(ByVal g As DataGrid, ByVal key As Keys, Optional ByVal text As String = "")
+        If key <> Windows.Forms.Keys.None Then Send(Focused(g), &H100, key, 0)
+        For Each ch As Char In text
+            Send(Focused(g), &H102, AscW(ch), 0)
+        Next
+    End Sub
+
+    Private Shared Function Focused(ByVal g As DataGrid) As Control
+        For Each c As Control In g.Controls
+            If c.Focused Then Return c
+        Next
+        Return g
+    End Function
+
+    ''' <summary>Runs SQL on the test's database, then opens a tab.</summary>
+    Private Sub Given(ByVal sql As String, ByVal tab As TabPage)
+        Using cn As SqlConnection = Harness.Connect(Db)
+            Dim cmd As New SqlCommand(sql, cn)
+            cmd.ExecuteNonQuery()
+        End Using
+        Form.tabArtshow.SelectedTab = Form.tabArtshow_Statistics
+        Pump()
+        Form.tabArtshow.SelectedTab = tab
+        Pump()
+    End Sub
+
+    Private Const Baker As String = "INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Baker', 'Ann', 'F', 0, 0); EXEC sp_add_artist 1; "
+
+    <Test>
+    Public Sub FirstPaymentRowIsTypedIntoAtOnce()
+        Given(Baker, Form.tabArtshow_ArtistInfo)
+        CallHandler("bAIaddpayment_Click")
+        ClickCell(Form.gAIpayments, 0, 0)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "25")
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Tab, "Cash")
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Tab)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Tab)
+        Assert.AreEqual((25D).ToString("c"), Form.tAIpaid.Text)
+        CallHandler("bAIaddpayment_Click")
+        ClickCell(Form.gAIpayments, 1, 0)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "5")
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Tab, "Check")
+        Click(Form.bAIupdate)
+        Assert.AreEqual((30D).ToString("c"), Form.tAIpaid.Text)
+        Assert.AreEqual(5D, Scalar("SELECT amount FROM dbo.payments WHERE type = 'Check'"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub LoadedPaymentsAreEditedInTheRowClicked()
+        Given(Baker & "INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 25, 'Cash', '2026-01-01 00:00:00.000'), ('A001', 5, 'Check', '2026-01-02 00:00:00.000')", Form.tabArtshow_ArtistInfo)
+        ClickCell(Form.gAIpayments, 1, 0)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "9")
+        Click(Form.bAIupdate)
+        Assert.AreEqual(9D, Scalar("SELECT amount FROM dbo.payments WHERE type = 'Check'"))
+        Assert.AreEqual((34D).ToString("c"), Form.tAIpaid.Text)
+        Assert.IsEmpty(Errors)
+    End Sub
+End Class
