@@ -51,7 +51,10 @@ Partial Friend Class frmArtshow
 			nr.state = drMaxi.state
 		End If
 
+		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+		gPpieces.DataSource = Nothing
 		Me.dsArtshow.ArtistPieces.AddArtistPiecesRow(nr)
+		gPpieces.DataSource = dvArtistPieces
 
 		' make row current, rows may be resorted in grid
 		For r = 0 To dvArtistPieces.Count - 1

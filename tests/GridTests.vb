@@ -21,8 +21,11 @@ Public Class GridTests
             x += g.TableStyles(0).GridColumnStyles(i).Width
         Next
         Dim y As Integer = area.Y + (row * 2 + 1) * CInt(GetType(DataGrid).GetProperty("RowHeight", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)) \ 2
-        Send(g, &H201, 1, (y << 16) Or x)
-        Send(g, &H202, 0, (y << 16) Or x)
+        ' A shown cell editor gets the click, as X11 gives it to the topmost window.
+        Dim c As Control = If(g.GetChildAtPoint(New Drawing.Point(x, y)), g)
+        If c IsNot g Then x -= c.Left : y -= c.Top
+        Send(c, &H201, 1, (y << 16) Or x)
+        Send(c, &H202, 0, (y << 16) Or x)
     End Sub
 
     Private Shared Sub Click(ByVal c As Control)
@@ -87,6 +90,18 @@ Public Class GridTests
         Click(Form.bAIupdate)
         Assert.AreEqual(9D, Scalar("SELECT amount FROM dbo.payments WHERE type = 'Check'"))
         Assert.AreEqual((34D).ToString("c"), Form.tAIpaid.Text)
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub FirstPieceRowIsTypedIntoAtOnce()
+        Given(Baker, Form.tabArtshow_Pieces)
+        Click(Form.bPaddpiece)
+        ClickCell(Form.gPpieces, 0, 1)
+        Keys(Form.gPpieces, Windows.Forms.Keys.None, "Sunrise")
+        Keys(Form.gPpieces, Windows.Forms.Keys.Tab, "Oil")
+        Click(Form.bPupdate)
+        Assert.AreEqual("Oil", Scalar("SELECT medium FROM dbo.pieces WHERE pieceno = 1 AND description = 'Sunrise'"))
         Assert.IsEmpty(Errors)
     End Sub
 End Class
