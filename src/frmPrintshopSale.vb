@@ -476,7 +476,11 @@ Public Class frmPrintshopSale
                 ' remove from total, by price.
                 nTotalSale = nTotalSale - Convert.ToDouble(Row.price)
 
+                ' Mono's DataGrid keeps a current row past the end when its last row is removed while
+                ' bound; it is bound again after.
+                gPrintshopItems.DataSource = Nothing
                 Me.dsPrintshop.PrintsSold.RemovePrintsSoldRow(Row)
+                gPrintshopItems.DataSource = dvPrintsSold
                 Exit For
             End If
         Next
