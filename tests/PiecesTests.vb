@@ -90,13 +90,6 @@ Public Class PiecesTests
         Return tb
     End Function
 
-    ''' <summary>Raises Validating on a control, as focus leaving it does; returns whether it was cancelled.</summary>
-    Private Function Validate(ByVal c As Control) As Boolean
-        Dim e As New System.ComponentModel.CancelEventArgs
-        GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
-        Return e.Cancel
-    End Function
-
     Private Function NewPrints(ByVal before As String()) As String()
         Return Array.FindAll(Harness.Printed(), Function(f) Array.IndexOf(before, f) < 0)
     End Function
