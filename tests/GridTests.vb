@@ -5,14 +5,6 @@ Imports System.Reflection
 Public Class GridTests
     Inherits ProgramTest
 
-    ''' <summary>Sends a window message to a control as X11 delivers it (exceptions go to ThreadException).</summary>
-    Private Shared Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal w As Integer, ByVal l As Integer)
-        Dim swf As Assembly = GetType(Control).Assembly
-        Dim m As Type = swf.GetType("System.Windows.Forms.Msg")
-        swf.GetType("System.Windows.Forms.XplatUI").GetMethod("SendMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, New Type() {GetType(IntPtr), m, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(m, msg), New IntPtr(w), New IntPtr(l)})
-        Pump()
-    End Sub
-
     ''' <summary>Clicks a cell of a grid with the left button.</summary>
     Private Shared Sub ClickCell(ByVal g As DataGrid, ByVal row As Integer, ByVal col As Integer)
         Dim area As Drawing.Rectangle = CType(GetType(DataGrid).GetField("cells_area", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g), Drawing.Rectangle)
@@ -28,17 +20,10 @@ Public Class GridTests
         Send(c, &H202, 0, (y << 16) Or x)
     End Sub
 
-    Private Shared Sub Click(ByVal c As Control)
-        Send(c, &H201, 1, &H50005)
-        Send(c, &H202, 0, &H50005)
-    End Sub
-
     ''' <summary>Presses a key, then types text, in the grid's control that has the focus.</summary>
     Private Shared Sub Keys(ByVal g As DataGrid, ByVal key As Keys, Optional ByVal text As String = "")
-        If key <> Windows.Forms.Keys.None Then Send(Focused(g), &H100, key, 0)
-        For Each ch As Char In text
-            Send(Focused(g), &H102, AscW(ch), 0)
-        Next
+        If key <> Windows.Forms.Keys.None Then PressKey(Focused(g), key)
+        TypeKeys(Focused(g), text)
     End Sub
 
     Private Shared Function Focused(ByVal g As DataGrid) As Control

@@ -171,6 +171,30 @@ Public MustInherit Class ProgramTest
         table(&H12) = If((keys And Windows.Forms.Keys.Alt) <> 0, CByte(&H80), CByte(0))
     End Sub
 
+    ''' <summary>Sends a window message to a control as X11 delivers it (exceptions go to ThreadException).</summary>
+    Protected Shared Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal w As Integer, ByVal l As Integer)
+        Dim swf As Assembly = GetType(Control).Assembly
+        Dim m As Type = swf.GetType("System.Windows.Forms.Msg")
+        swf.GetType("System.Windows.Forms.XplatUI").GetMethod("SendMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, New Type() {GetType(IntPtr), m, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(m, msg), New IntPtr(w), New IntPtr(l)})
+        Pump()
+    End Sub
+
+    Protected Shared Sub Click(ByVal c As Control)
+        Send(c, &H201, 1, &H50005)
+        Send(c, &H202, 0, &H50005)
+    End Sub
+
+    ''' <summary>Types text into a control, as WM_CHAR messages.</summary>
+    Protected Shared Sub TypeKeys(ByVal c As Control, ByVal text As String)
+        For Each ch As Char In text
+            Send(c, &H102, AscW(ch), 0)
+        Next
+    End Sub
+
+    Protected Shared Sub PressKey(ByVal c As Control, ByVal key As Keys)
+        Send(c, &H100, key, 0)
+    End Sub
+
     Protected Shared Sub Pump(Optional ByVal ms As Integer = 100)
         Dim until As Date = Now.AddMilliseconds(ms)
         Do

@@ -18,15 +18,6 @@ Public Class StartTests
         threadExceptionField.SetValue(Nothing, threadExceptionHandlers)
     End Sub
 
-    ''' <summary>A click on a control as the message loop hands it on, through NativeWindow's window procedure.</summary>
-    Private Shared Sub ClickThroughMessageLoop(ByVal c As Control)
-        Dim wndProc As Reflection.MethodInfo = GetType(NativeWindow).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-        Dim msg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
-        Dim at As New IntPtr((c.Height \ 2) << 16 Or (c.Width \ 2))
-        wndProc.Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msg, &H201), New IntPtr(1), at})
-        wndProc.Invoke(Nothing, New Object() {c.Handle, [Enum].ToObject(msg, &H202), IntPtr.Zero, at})
-    End Sub
-
     <Test>
     Public Sub WithoutDataLocationTheDialogComesUpAndCancelEnds()
         Try
@@ -100,10 +91,10 @@ Public Class StartTests
                                    Form.tabArtshow.SelectedTab = Form.tabArtshow_Configuration
                                    Form.tCconname.Text = "ShouldNotSave"
                                    Form.tCtablefee.Text = "abc"
-                                   ClickThroughMessageLoop(Form.bCupdate)
+                                   Click(Form.bCupdate)
                                    afterError = Scalar("SELECT conname FROM dbo.artshow_config")
                                    Form.tCtablefee.Text = "20"
-                                   ClickThroughMessageLoop(Form.bCupdate)
+                                   Click(Form.bCupdate)
                                    Form.Close()
                                End Sub
         steps.Start()
