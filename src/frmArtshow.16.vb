@@ -110,7 +110,8 @@ Partial Friend Class frmArtshow
     ' Mono's DataGrid removes its selected rows on Delete even where its view does not allow
     ' deleting (Windows' DataGrid refuses the key then), so such a grid's rows are unselected first.
     ' Where it removes its current last row, its current row stays past the end and breaks the
-    ' grid, so it is bound again once the key is handled.
+    ' grid, so it is bound again once the key is handled; its current row is then set past the end,
+    ' which Mono's grid takes back to the new last row, raising CurrentCellChanged as Windows does.
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim c As Control = Control.FromHandle(msg.HWnd)
         Dim g As DataGrid = If(c Is Nothing, Nothing, TryCast(If(TypeOf c Is DataGrid, c, c.Parent), DataGrid))
@@ -122,7 +123,7 @@ Partial Friend Class frmArtshow
                     g.UnSelect(i)
                 Next
             Else
-                BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = src))
+                BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = src : g.CurrentRowIndex = dv.Count))
             End If
         End If
         Return MyBase.ProcessCmdKey(msg, keyData)

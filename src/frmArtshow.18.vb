@@ -480,6 +480,8 @@ Partial Friend Class frmArtshow
 
         ' Load the data for the first time
         Dim iCount As Integer
+        ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+        gPsnames.DataSource = Nothing
 
         For iCount = 1 To 5
 
@@ -504,6 +506,7 @@ Partial Friend Class frmArtshow
 
             End Try
         Next
+        gPsnames.DataSource = dvArtistShowNames
 
     End Sub
     Private Sub LoadArtistPieces()

@@ -280,6 +280,23 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
+    ' Job 7: the Delete key on the last row leaves the new last row current, with its buttons
+    <Test>
+    Public Sub DeleteKeyOnTheLastDatabaseRowMakesTheRowAboveCurrent()
+        Harness.RunTool("createdb", "zy" & Db)
+        Harness.RunTool("createdb", "zz" & Db)
+        Exec("zy" & Db, "UPDATE dbo.artshow_config SET lock_key = @p0", "k")
+        ShowConfiguration()
+        SelectDatabase("zz" & Db)
+        Dim g As DataGrid = Form.gCMDatabases, r As Drawing.Rectangle = g.GetCellBounds(g.CurrentRowIndex, 0)
+        Click(g, ((r.Y + 2) << 16) Or (r.X - 5))
+        g.PreProcessControlMessage(Message.Create(g.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero))
+        Pump()
+        Assert.AreEqual("zy" & Db, g(g.CurrentRowIndex, 0))
+        Assert.IsFalse(Form.bCMDeleteDB.Enabled Or Form.bCMImportDB.Enabled)
+        Assert.IsEmpty(Errors)
+    End Sub
+
     ' Job 7: a name the command interpreter would read is refused
     <Test>
     Public Sub CreateRefusesANameWithShellCharacters()

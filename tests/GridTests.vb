@@ -91,6 +91,21 @@ Public Class GridTests
     End Sub
 
     <Test>
+    Public Sub PiecesArtistListTakesAClickAfterConfigurationUpdate()
+        Given(Baker & "INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Carter', 'Cal', 'F', 0, 0); EXEC sp_add_artist 2", Form.tabArtshow_Configuration)
+        Click(Form.bCupdate)
+        Form.tabArtshow.SelectedTab = Form.tabArtshow_Pieces
+        Pump()
+        ClickCell(Form.gPsnames, 1, 1)
+        Click(Form.bPaddpiece)
+        ClickCell(Form.gPpieces, 0, 1)
+        Keys(Form.gPpieces, Windows.Forms.Keys.None, "Where Am I")
+        Click(Form.bPupdate)
+        Assert.AreEqual("A002", Scalar("SELECT artistid FROM dbo.pieces WHERE description = 'Where Am I'"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
     Public Sub SaleItemsGridTakesAClickAfterItsLastRowIsDeleted()
         Given(Baker & "UPDATE dbo.artists SET printshop = 1; INSERT INTO dbo.prints (artistid, printno, description, medium, numberofcopies, numbersold, price) VALUES ('A001', 1, 'Ship', 'Ink', 5, 0, 15), ('A001', 2, 'Sea', 'Ink', 5, 0, 15)", Form.tabArtshow_PrintShop)
         Answer(Function(f)

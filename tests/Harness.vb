@@ -179,9 +179,9 @@ Public MustInherit Class ProgramTest
         Pump()
     End Sub
 
-    Protected Shared Sub Click(ByVal c As Control)
-        Send(c, &H201, 1, &H50005)
-        Send(c, &H202, 0, &H50005)
+    Protected Shared Sub Click(ByVal c As Control, Optional ByVal at As Integer = &H50005)
+        Send(c, &H201, 1, at)
+        Send(c, &H202, 0, at)
     End Sub
 
     ''' <summary>Types text into a control, as WM_CHAR messages.</summary>
