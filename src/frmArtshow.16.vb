@@ -623,6 +623,15 @@ Partial Friend Class frmArtshow
         gAIpayments.DataSource = dvArtistPayments
     End Sub
 
+    ' The given INSERT does not read back the new payment's id, so the row kept its temporary id and
+    ' a later UPDATE or DELETE of it matched no row; the row takes the id from @@IDENTITY.
+    Private Sub daArtistPayments_RowUpdated(ByVal sender As Object, ByVal e As SqlRowUpdatedEventArgs) Handles daArtistPayments.RowUpdated
+        If e.StatementType <> StatementType.Insert Or e.Status <> UpdateStatus.Continue Then Exit Sub
+        Me.dsArtshow.ArtistPayments.paymentidColumn.ReadOnly = False
+        e.Row("paymentid") = New SqlCommand("SELECT @@IDENTITY", cnArtshow).ExecuteScalar()
+        Me.dsArtshow.ArtistPayments.paymentidColumn.ReadOnly = True
+    End Sub
+
     Private Sub tAIpanels_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIpanels.Validating
         ' Cancelling keeps focus in the box with its text selected, and fees are recalculated only
         ' for numeric input.

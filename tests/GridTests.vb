@@ -68,6 +68,20 @@ Public Class GridTests
     End Sub
 
     <Test>
+    Public Sub PaymentSavedInTheSessionIsChangedOnUpdate()
+        Given(Baker, Form.tabArtshow_ArtistInfo)
+        CallHandler("bAIaddpayment_Click")
+        ClickCell(Form.gAIpayments, 0, 0)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "25")
+        Click(Form.bAIupdate)
+        ClickCell(Form.gAIpayments, 0, 0)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "30")
+        Click(Form.bAIupdate)
+        Assert.AreEqual(30D, Scalar("SELECT amount FROM dbo.payments"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
     Public Sub LoadedPaymentsAreEditedInTheRowClicked()
         Given(Baker & "INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 25, 'Cash', '2026-01-01 00:00:00.000'), ('A001', 5, 'Check', '2026-01-02 00:00:00.000')", Form.tabArtshow_ArtistInfo)
         ClickCell(Form.gAIpayments, 1, 0)

@@ -193,6 +193,9 @@ Module Tsql
                 If fn <> "" Then a.RemoveAt(a.Count - 1)
                 a.Add(g)
                 i = e + 1
+            ElseIf Kw(x, "@@IDENTITY") Then ' the last identity value inserted, as SQLite's rowid
+                a.Add(New List(Of String) From {"last_insert_rowid", "(", ")"})
+                i += 1
             ElseIf x = "." AndAlso a.Count > 0 AndAlso i + 1 < t.Count Then
                 a.Last.AddRange({".", t(i + 1)})
                 i += 2
