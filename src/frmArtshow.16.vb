@@ -125,6 +125,8 @@ Partial Friend Class frmArtshow
                 BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = src))
             End If
         End If
+        ' Mono's DataGrid moves its current cell on Tab in a grid with no rows, and breaks there.
+        If keyData = Keys.Tab AndAlso g IsNot Nothing AndAlso g.BindingContext(g.DataSource, g.DataMember).Count = 0 Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub cnArtshow_StateChange(ByVal sender As System.Object, ByVal e As System.Data.StateChangeEventArgs) Handles cnArtshow.StateChange
@@ -549,9 +551,11 @@ Partial Friend Class frmArtshow
             Try
                 iResult = cmd.ExecuteNonQuery()
                 UpdateAIFields(ainfoid)
+                ' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter
+                ' list; the list is cleared while bound, which unselects them.
+                Me.dsArtshow.ArtistShowNames.Clear()
                 ' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
                 gPsnames.DataSource = Nothing
-                Me.dsArtshow.ArtistShowNames.Clear()
                 daArtistShowNames.Fill(Me.dsArtshow.ArtistShowNames)
                 gPsnames.DataSource = dvArtistShowNames
                 ' A list of the show gets the added artist, and stays on the artist.

@@ -236,6 +236,9 @@ Partial Friend Class frmArtshow
 	End Sub
 	
 	Private Sub UpdateArtistNames()
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them.
+		dsArtshow.ArtistNames.Clear()
 		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
 		gAIanames.DataSource = Nothing
 		For retry As Integer = 1 To 5
@@ -480,6 +483,9 @@ Partial Friend Class frmArtshow
 		' another.
 		gAartists.TableStyles.Clear()
 		gAartists.TableStyles.Add(aTableStyle)
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them.
+		dsArtshow.ArtistGrid.Clear()
 		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
 		gAartists.DataSource = Nothing
 		For retry As Integer = 1 To 5

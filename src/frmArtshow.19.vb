@@ -498,6 +498,9 @@ Partial Friend Class frmArtshow
 		' Print deletion follows the same setting as piece deletion.
 		dvArtistPrints.AllowDelete = pAllowDeletePiece
 
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them.
+		Me.dsArtshow.PrintshopArtists.Clear()
 		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
 		gPSpsnames.DataSource = Nothing
 

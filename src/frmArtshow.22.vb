@@ -187,6 +187,10 @@ Partial Friend Class frmArtshow
         ' Load data into statistics page
 
 LoadStatsTryAgain:
+        ' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+        ' the lists are cleared while bound, which unselects them.
+        dsArtshow.DisplayedArtists.Clear()
+        dsArtshow.UncollectedBuyers.Clear()
         ' Mono's DataGrid breaks on a Fill into its list; both grids are bound again after the Fill.
         gSdisplayedartists.DataSource = Nothing
         gSuncollectedbuyers.DataSource = Nothing

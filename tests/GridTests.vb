@@ -20,9 +20,9 @@ Public Class GridTests
         Send(c, &H202, 0, (y << 16) Or x)
     End Sub
 
-    ''' <summary>Presses a key, then types text, in the grid's control that has the focus.</summary>
+    ''' <summary>Presses a key, as the message loop hands it first to the form's and the grid's key handling, then types text, in the grid's control that has the focus.</summary>
     Private Shared Sub Keys(ByVal g As DataGrid, ByVal key As Keys, Optional ByVal text As String = "")
-        If key <> Windows.Forms.Keys.None Then PressKey(Focused(g), key)
+        If key <> Windows.Forms.Keys.None AndAlso Focused(g).PreProcessControlMessage(Message.Create(Focused(g).Handle, &H100, New IntPtr(key), IntPtr.Zero)) <> PreProcessControlState.MessageProcessed Then PressKey(Focused(g), key)
         TypeKeys(Focused(g), text)
     End Sub
 
@@ -108,6 +108,26 @@ Public Class GridTests
                    Return True
                End Function)
         CallHandler("bPSsellprints_Click")
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub NamesGridClickAfterAShorterListChoosesTheArtist()
+        Given("INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Baker', 'Ann', 'F', 0, 0), ('Cole', 'Bo', 'F', 0, 0), ('Dunn', 'Cy', 'F', 0, 0); EXEC sp_add_artist 1; EXEC sp_add_artist 2", Form.tabArtshow_ArtistInfo)
+        ClickCell(Form.gAIanames, 2, 0)
+        Assert.AreEqual("Dunn", Form.tAIlastname.Text)
+        Click(Form.bAInameFilter)
+        ClickCell(Form.gAIanames, 1, 0)
+        Assert.IsEmpty(Errors)
+        Assert.AreEqual("Cole", Form.tAIlastname.Text)
+    End Sub
+
+    <Test>
+    Public Sub TabInAnEmptyGridDoesNothing()
+        Given("DELETE FROM dbo.buyer_payments", Form.tabArtshow_Payments)
+        ClickCell(Form.gBPpayments, 0, 0)
+        Keys(Form.gBPpayments, Windows.Forms.Keys.Tab)
+        Assert.AreEqual(0, Form.gBPpayments.CurrentCell.ColumnNumber)
         Assert.IsEmpty(Errors)
     End Sub
 End Class
