@@ -126,8 +126,10 @@ Partial Friend Class frmArtshow
                 BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = src : g.CurrentRowIndex = dv.Count))
             End If
         End If
-        ' Mono's DataGrid moves its current cell on Tab in a grid with no rows, and breaks there.
-        If keyData = Keys.Tab AndAlso g IsNot Nothing AndAlso g.BindingContext(g.DataSource, g.DataMember).Count = 0 Then Return True
+        ' Mono's DataGrid moves its current cell on Tab and the arrow and paging keys in a grid with
+        ' no rows, and breaks there.
+        Dim k As Keys = keyData And Keys.KeyCode
+        If (k = Keys.Tab Or (k >= Keys.PageUp And k <= Keys.Down)) AndAlso g IsNot Nothing AndAlso g.BindingContext(g.DataSource, g.DataMember).Count = 0 Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
     Private Sub cnArtshow_StateChange(ByVal sender As System.Object, ByVal e As System.Data.StateChangeEventArgs) Handles cnArtshow.StateChange

@@ -480,8 +480,6 @@ Partial Friend Class frmArtshow
 
         ' Load the data for the first time
         Dim iCount As Integer
-        ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
-        gPsnames.DataSource = Nothing
 
         For iCount = 1 To 5
 
@@ -493,6 +491,8 @@ Partial Friend Class frmArtshow
                 daPieceStates.Fill(dsArtshow.PieceStates)
 
                 dsArtshow.ArtistShowNames.Clear()
+                ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+                gPsnames.DataSource = Nothing
                 daArtistShowNames.Fill(dsArtshow.ArtistShowNames)
 
                 Exit For

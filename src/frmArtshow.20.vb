@@ -425,6 +425,8 @@ Partial Friend Class frmArtshow
 		For iTry = 1 To 5
 			Try
 				dsArtshow.BidderNames.Clear()
+				' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+				gBbnames.DataSource = Nothing
 				daBidderNames.Fill(dsArtshow.BidderNames)
 				Exit For
 			Catch eX As SqlException
@@ -434,6 +436,7 @@ Partial Friend Class frmArtshow
 				End If
 			End Try
 		Next
+		gBbnames.DataSource = dvBidderNames
 
 	End Sub
 

@@ -414,9 +414,11 @@ Partial Friend Class frmArtshow
         Dim curDB As String
         Dim rdrT As SqlDataReader
         Dim DBList As New ArrayList
+        ' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+        ' the list is cleared while bound, which unselects them.
+        dsArtshow.DatabaseList.Clear()
         ' Mono's DataGrid breaks on rows added one by one to its list; it is bound again after.
         gCMDatabases.DataSource = Nothing
-        dsArtshow.DatabaseList.Clear()
         Dim DBListRow As dsArtshow.DatabaseListRow
 
         ' Retry the database query 5 times if it fails due to deadlock

@@ -215,20 +215,22 @@ Public Class ConfigurationTests
     Public Sub CreateAndDeleteADatabase()
         ShowConfiguration()
         Answer(Function(f)
-                   CType(f, frmCreateDB).tDBName.Text = "NewShow"
+                   CType(f, frmCreateDB).tDBName.Text = "zzzNewShow"
                    Return Reply(f, DialogResult.OK)
                End Function)
         Answer(Function(f) Reply(f, DialogResult.OK))
         Form.bCMCreateDB.PerformClick()
-        Assert.AreEqual("Creation of NewShow completed.", Messages.Last)
-        CollectionAssert.Contains(Listed(), "NewShow|Art Show|False")
-        Assert.AreEqual("Art Show", Harness.Scalar("NewShow", "SELECT conname FROM dbo.artshow_config"))
+        Assert.AreEqual("Creation of zzzNewShow completed.", Messages.Last)
+        CollectionAssert.Contains(Listed(), "zzzNewShow|Art Show|False")
+        Assert.AreEqual("Art Show", Harness.Scalar("zzzNewShow", "SELECT conname FROM dbo.artshow_config"))
 
-        SelectDatabase("NewShow")
+        SelectDatabase("zzzNewShow")
         Answer(Function(f) Reply(f, DialogResult.OK))
         Form.bCMDeleteDB.PerformClick()
-        Assert.AreEqual("Deletion of NewShow completed.", Messages.Last)
-        Assert.IsFalse(Listed().Exists(Function(r) r.StartsWith("NewShow|")))
+        Assert.AreEqual("Deletion of zzzNewShow completed.", Messages.Last)
+        Assert.IsFalse(Listed().Exists(Function(r) r.StartsWith("zzzNewShow|")))
+        Dim cell As Drawing.Rectangle = Form.gCMDatabases.GetCellBounds(0, 0)
+        Click(Form.gCMDatabases, ((cell.Y + 2) << 16) Or (cell.X + 5))
         Assert.IsEmpty(Errors)
     End Sub
 

@@ -105,8 +105,8 @@ Public Class GridTests
     End Sub
 
     <Test>
-    Public Sub PiecesArtistListTakesAClickAfterConfigurationUpdate()
-        Given(Baker & "INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Carter', 'Cal', 'F', 0, 0); EXEC sp_add_artist 2", Form.tabArtshow_Configuration)
+    Public Sub NamesListsTakeAClickAfterConfigurationUpdate()
+        Given(Baker & "INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Carter', 'Cal', 'F', 0, 0); EXEC sp_add_artist 2; INSERT INTO dbo.bidders (bidderid, lastname) VALUES ('B0001', 'Jones'), ('B0002', 'Kent')", Form.tabArtshow_Configuration)
         Click(Form.bCupdate)
         Form.tabArtshow.SelectedTab = Form.tabArtshow_Pieces
         Pump()
@@ -116,6 +116,10 @@ Public Class GridTests
         Keys(Form.gPpieces, Windows.Forms.Keys.None, "Where Am I")
         Click(Form.bPupdate)
         Assert.AreEqual("A002", Scalar("SELECT artistid FROM dbo.pieces WHERE description = 'Where Am I'"))
+        Form.tabArtshow.SelectedTab = Form.tabArtshow_Bidders
+        Pump()
+        ClickCell(Form.gBbnames, 1, 1)
+        Assert.AreEqual("Kent", Form.tBlastname.Text)
         Assert.IsEmpty(Errors)
     End Sub
 
@@ -152,10 +156,11 @@ Public Class GridTests
     End Sub
 
     <Test>
-    Public Sub TabInAnEmptyGridDoesNothing()
+    Public Sub MovingKeysInAnEmptyGridDoNothing()
         Given("DELETE FROM dbo.buyer_payments", Form.tabArtshow_Payments)
         ClickCell(Form.gBPpayments, 0, 0)
         Keys(Form.gBPpayments, Windows.Forms.Keys.Tab)
+        Keys(Form.gBPpayments, Windows.Forms.Keys.End)
         Assert.AreEqual(0, Form.gBPpayments.CurrentCell.ColumnNumber)
         Assert.IsEmpty(Errors)
     End Sub
