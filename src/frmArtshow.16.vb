@@ -109,9 +109,11 @@ Partial Friend Class frmArtshow
     End Sub
     ' Mono's DataGrid removes its selected rows on Delete even where its view does not allow
     ' deleting (Windows' DataGrid refuses the key then), so such a grid's rows are unselected first.
-    ' Where it removes its current last row, its current row stays past the end and breaks the
-    ' grid, so it is bound again once the key is handled; its current row is then set past the end,
-    ' which Mono's grid takes back to the new last row, raising CurrentCellChanged as Windows does.
+    ' Where it removes rows, the key also reaches the hidden cell editor that keeps the focus, and an
+    ' editor left in edit mode writes its text into the row made current next, so every editor is
+    ' put back in navigate mode. Where it removes its current last row, its current row stays past
+    ' the end and breaks the grid, so it is bound again. The row now at the current place (the new
+    ' last row, if any) is then made current, raising CurrentCellChanged as Windows does.
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim c As Control = Control.FromHandle(msg.HWnd)
         Dim g As DataGrid = If(c Is Nothing, Nothing, TryCast(If(TypeOf c Is DataGrid, c, c.Parent), DataGrid))
@@ -123,7 +125,17 @@ Partial Friend Class frmArtshow
                     g.UnSelect(i)
                 Next
             Else
-                BeginInvoke(New MethodInvoker(Sub() If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = src : g.CurrentRowIndex = dv.Count))
+                Dim n As Integer = dv.Count
+                BeginInvoke(New MethodInvoker(
+                    Sub()
+                        If dv.Count = n Then Exit Sub
+                        Dim i As Integer = Math.Min(g.CurrentRowIndex, dv.Count - 1)
+                        For Each cs As DataGridColumnStyle In g.TableStyles(0).GridColumnStyles
+                            If TypeOf cs Is DataGridTextBoxColumn Then CType(CType(cs, DataGridTextBoxColumn).TextBox, DataGridTextBox).IsInEditOrNavigateMode = True
+                        Next
+                        If g.CurrentRowIndex >= dv.Count Then g.DataSource = Nothing : g.DataSource = src
+                        If i >= 0 Then g.CurrentRowIndex = i
+                    End Sub))
             End If
         End If
         ' Mono's DataGrid moves its current cell on Tab and the arrow and paging keys in a grid with

@@ -5,10 +5,10 @@ Imports System.Reflection
 Public Class GridTests
     Inherits ProgramTest
 
-    ''' <summary>Clicks a cell of a grid with the left button.</summary>
+    ''' <summary>Clicks a cell of a grid with the left button (the row's header where col is -1).</summary>
     Private Shared Sub ClickCell(ByVal g As DataGrid, ByVal row As Integer, ByVal col As Integer)
         Dim area As Drawing.Rectangle = CType(GetType(DataGrid).GetField("cells_area", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g), Drawing.Rectangle)
-        Dim x As Integer = area.X + 4
+        Dim x As Integer = area.X + If(col < 0, -5, 4)
         For i As Integer = 0 To col - 1
             x += g.TableStyles(0).GridColumnStyles(i).Width
         Next
@@ -162,6 +162,57 @@ Public Class GridTests
         Keys(Form.gBPpayments, Windows.Forms.Keys.Tab)
         Keys(Form.gBPpayments, Windows.Forms.Keys.End)
         Assert.AreEqual(0, Form.gBPpayments.CurrentCell.ColumnNumber)
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub AddPieceAfterTheOnlyPieceIsDeletedTakesTyping()
+        Given(Baker & "INSERT INTO dbo.pieces (artistid, pieceno, description, minafterauction, state) VALUES ('A001', 1, 'Solo', 'N', 'D')", Form.tabArtshow_Pieces)
+        ClickCell(Form.gPpieces, 0, -1)
+        Keys(Form.gPpieces, Windows.Forms.Keys.Delete)
+        Click(Form.bPupdate)
+        Click(Form.bPaddpiece)
+        Keys(Form.gPpieces, Windows.Forms.Keys.None, "Solo Again")
+        Click(Form.bPupdate)
+        Assert.AreEqual("Solo Again", Scalar("SELECT description FROM dbo.pieces"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub DeletingTheLastPaymentKeepsTheOneAbove()
+        Given(Baker & "INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 30, 'Check', '2026-01-01 00:00:00.000'), ('A001', 15, 'Cash', '2026-01-02 00:00:00.000')", Form.tabArtshow_ArtistInfo)
+        ClickCell(Form.gAIpayments, 1, 0)
+        Dim amount As Control = Focused(Form.gAIpayments)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "16")
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Tab)
+        ' X11 hands the Tab's character to the editor that had the focus when the key went down.
+        TypeKeys(amount, vbTab)
+        Click(Form.bAIupdate)
+        ClickCell(Form.gAIpayments, 1, -1)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Delete)
+        Click(Form.bAIupdate)
+        Assert.AreEqual(30D, Scalar("SELECT amount FROM dbo.payments"))
+        Assert.AreEqual(1, Scalar("SELECT COUNT(*) FROM dbo.payments"))
+        Assert.AreEqual((30D).ToString("c"), Form.tAIpaid.Text)
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub DeleteKeyOnADatabaseRowAboveTheOneInUseDisablesItsButtons()
+        Harness.RunTool("createdb", "dka" & Db)
+        Harness.RunTool("createdb", "dkb" & Db)
+        Harness.SaveLocation("dkb" & Db)
+        Restart()
+        Form.tabArtshow.SelectedTab = Form.tabArtshow_Configuration
+        Pump()
+        Dim g As DataGrid = Form.gCMDatabases
+        Dim r As Integer = g.CurrentRowIndex
+        ClickCell(g, r - 1, -1)
+        Assert.IsTrue(Form.bCMDeleteDB.Enabled)
+        Keys(g, Windows.Forms.Keys.Delete)
+        Pump()
+        Assert.AreEqual("dkb" & Db, g(g.CurrentRowIndex, 0))
+        Assert.IsFalse(Form.bCMDeleteDB.Enabled Or Form.bCMImportDB.Enabled)
         Assert.IsEmpty(Errors)
     End Sub
 End Class

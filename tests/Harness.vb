@@ -132,6 +132,15 @@ Public MustInherit Class ProgramTest
         Pump()
     End Sub
 
+    ''' <summary>Starts the program again, on the data location saved last.</summary>
+    Protected Sub Restart()
+        Form.Dispose()
+        Form = New frmArtshow
+        Form.Show()
+        Pump()
+        CallHandler("Timer1_Tick")
+    End Sub
+
     ''' <summary>Queues an answer for the next modal box; it returns True when it handled it.</summary>
     Protected Shared Sub Answer(ByVal responder As Func(Of Form, Boolean))
         If answerTimer Is Nothing Then

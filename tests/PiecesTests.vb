@@ -49,15 +49,6 @@ Public Class PiecesTests
         Pump()
     End Sub
 
-    ''' <summary>Starts the program again, on the same database.</summary>
-    Private Sub Restart()
-        Form.Dispose()
-        Form = New frmArtshow
-        Form.Show()
-        Pump()
-        CallHandler("Timer1_Tick")
-    End Sub
-
     Private Function Titles() As String
         Dim s As New List(Of String)
         For Each r As DataRowView In Form.dvArtistPieces
