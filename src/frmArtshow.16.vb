@@ -144,6 +144,14 @@ Partial Friend Class frmArtshow
         If (k = Keys.Tab Or (k >= Keys.PageUp And k <= Keys.Down)) AndAlso g IsNot Nothing AndAlso g.BindingContext(g.DataSource, g.DataMember).Count = 0 Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
+    ' Mono's DataGrid drops the edit of a cell when a row header is clicked, and its editor's text can
+    ' then reach another row, so the edit is ended first, as Tab ends it.
+    Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles gAIpayments.MouseDown, gAartists.MouseDown, gPpieces.MouseDown, gPSprints.MouseDown, gBPpayments.MouseDown
+        Dim g As DataGrid = CType(sender, DataGrid)
+        If g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.RowHeader AndAlso g.BindingContext(g.DataSource, g.DataMember).Count > 0 Then
+            g.EndEdit(g.TableStyles(0).GridColumnStyles(g.CurrentCell.ColumnNumber), g.CurrentRowIndex, False)
+        End If
+    End Sub
     Private Sub cnArtshow_StateChange(ByVal sender As System.Object, ByVal e As System.Data.StateChangeEventArgs) Handles cnArtshow.StateChange
         ' While the flag is True, every change to Closed reopens the connection, including a
         ' deliberate Close.
@@ -335,6 +343,8 @@ Partial Friend Class frmArtshow
             AddHandler bnd.Parse, AddressOf CurrencyStringToDecimal
 
             AddHandler Me.dsArtshow.ArtistPayments.RowChanged, AddressOf UpdateTotalPayments
+            ' A payment removed before it was saved raises no RowChanged.
+            AddHandler Me.dsArtshow.ArtistPayments.RowDeleted, AddressOf UpdateTotalPayments
             AddHandler tAIsearch.TextChanged, AddressOf tAIsearch_TextChanged
         End If
 

@@ -281,6 +281,9 @@ Public Class frmPrintshopSale
 
     Private Sub UpdatePSGrid(ByRef artistid As String)
         Dim i As Integer
+        ' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+        ' the list is cleared while bound, which unselects them.
+        Me.dsPrintshop.ArtistPrints.Clear()
         gPrints.DataSource = Nothing
         For i = 1 To 5
             Try
@@ -522,6 +525,23 @@ Public Class frmPrintshopSale
             rptPrintReceipt.PrintToPrinter(pArtshow.pNumPrintReceipts, False, 0, 0)
         End If
     End Sub
+
+    ' Mono's DataGrid removes its selected rows on Delete even where its view does not allow
+    ' deleting (Windows' DataGrid refuses the key then), so the grid's rows are unselected first.
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        Dim c As Control = Control.FromHandle(msg.HWnd)
+        Dim g As DataGrid = If(c Is Nothing, Nothing, TryCast(If(TypeOf c Is DataGrid, c, c.Parent), DataGrid))
+        If keyData = Keys.Delete AndAlso g IsNot Nothing Then
+            For i As Integer = 0 To g.BindingContext(g.DataSource, g.DataMember).Count - 1
+                g.UnSelect(i)
+            Next
+        End If
+        ' It also moves its current cell on Tab and the arrow and paging keys in a grid with no rows,
+        ' and breaks there.
+        Dim k As Keys = keyData And Keys.KeyCode
+        If (k = Keys.Tab Or (k >= Keys.PageUp And k <= Keys.Down)) AndAlso g IsNot Nothing AndAlso g.BindingContext(g.DataSource, g.DataMember).Count = 0 Then Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
 
     ''' <summary>
     ''' While fDBConnectionOpen is True, any close of cnArtshow is treated as a lost link and the

@@ -144,6 +144,86 @@ Public Class GridTests
         Assert.IsEmpty(Errors)
     End Sub
 
+    Private Const TwoPrintArtists As String = "INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Carter', 'Cal', 'F', 0, 0); EXEC sp_add_artist 2; UPDATE dbo.artists SET printshop = 1; INSERT INTO dbo.prints (artistid, printno, description, medium, numberofcopies, numbersold, price) VALUES ('A001', 1, 'Harbor', 'Ink', 5, 0, 10), ('A001', 2, 'Gull', 'Ink', 5, 0, 20), ('A002', 1, 'Lone', 'Ink', 5, 0, 40)"
+
+    ''' <summary>Opens Sell Prints, works the dialog, and cancels the sale.</summary>
+    Private Sub InSaleDialog(ByVal work As Action(Of frmPrintshopSale))
+        Answer(Function(f)
+                   Dim s As frmPrintshopSale = CType(f, frmPrintshopSale)
+                   s.BeginInvoke(New MethodInvoker(Sub()
+                                                       Try
+                                                           work(s)
+                                                       Finally
+                                                           CallHandler("bCancel_Click", s)
+                                                       End Try
+                                                   End Sub))
+                   Return True
+               End Function)
+        CallHandler("bPSsellprints_Click")
+    End Sub
+
+    <Test>
+    Public Sub SalePrintsListTakesAClickAfterAnArtistWithFewerPrints()
+        Given(Baker & TwoPrintArtists, Form.tabArtshow_PrintShop)
+        Dim total As String = Nothing
+        InSaleDialog(Sub(s)
+                         ClickCell(s.gPrints, 1, 0)
+                         Click(s.bAddPrint)
+                         ClickCell(s.gPSnames, 1, 0)
+                         ClickCell(s.gPrints, 0, 1)
+                         Click(s.bAddPrint)
+                         total = s.tArtTotal.Text
+                     End Sub)
+        Assert.IsEmpty(Errors)
+        Assert.AreEqual((60D).ToString("c"), total)
+    End Sub
+
+    <Test>
+    Public Sub SaleItemsGridTakesNoMovingOrDeleteKey()
+        Given(Baker & TwoPrintArtists, Form.tabArtshow_PrintShop)
+        Dim items As Integer
+        InSaleDialog(Sub(s)
+                         ClickCell(s.gPrintshopItems, 0, 0)
+                         Keys(s.gPrintshopItems, Windows.Forms.Keys.Tab)
+                         Click(s.bAddPrint)
+                         ClickCell(s.gPrints, 1, 0)
+                         Click(s.bAddPrint)
+                         ClickCell(s.gPrintshopItems, 0, -1)
+                         Keys(s.gPrintshopItems, Windows.Forms.Keys.Delete)
+                         items = s.dsPrintshop.PrintsSold.Count
+                     End Sub)
+        Assert.IsEmpty(Errors)
+        Assert.AreEqual(2, items)
+    End Sub
+
+    <Test>
+    Public Sub RowHeaderClickEndsTheEditInItsOwnRow()
+        Given(Baker & "INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 8, 'Check', '2026-01-01 00:00:00.000'), ('A001', 4, 'Cash', '2026-01-02 00:00:00.000'), ('A001', 2, 'Card', '2026-01-03 00:00:00.000')", Form.tabArtshow_ArtistInfo)
+        ClickCell(Form.gAIpayments, 0, 0)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "9")
+        ClickCell(Form.gAIpayments, 0, -1)
+        Click(Form.bAIupdate)
+        Assert.AreEqual(9D, Scalar("SELECT amount FROM dbo.payments WHERE type = 'Check'"))
+        Assert.AreEqual(15D, Scalar("SELECT SUM(amount) FROM dbo.payments"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub DeletedUnsavedPaymentLeavesPaid()
+        Given(Baker & "INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 30, 'Check', '2026-01-01 00:00:00.000')", Form.tabArtshow_ArtistInfo)
+        Click(Form.bAIaddpayment)
+        ClickCell(Form.gAIpayments, 1, 0)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.None, "15")
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Tab, "Cash")
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Tab)
+        ClickCell(Form.gAIpayments, 1, -1)
+        Keys(Form.gAIpayments, Windows.Forms.Keys.Delete)
+        Click(Form.bAIupdate)
+        Assert.AreEqual((30D).ToString("c"), Form.tAIpaid.Text)
+        Assert.AreEqual(1, Scalar("SELECT COUNT(*) FROM dbo.payments"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
     <Test>
     Public Sub NamesGridClickAfterAShorterListChoosesTheArtist()
         Given("INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Baker', 'Ann', 'F', 0, 0), ('Cole', 'Bo', 'F', 0, 0), ('Dunn', 'Cy', 'F', 0, 0); EXEC sp_add_artist 1; EXEC sp_add_artist 2", Form.tabArtshow_ArtistInfo)
