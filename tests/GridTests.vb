@@ -126,21 +126,14 @@ Public Class GridTests
     <Test>
     Public Sub SaleItemsGridTakesAClickAfterItsLastRowIsDeleted()
         Given(Baker & "UPDATE dbo.artists SET printshop = 1; INSERT INTO dbo.prints (artistid, printno, description, medium, numberofcopies, numbersold, price) VALUES ('A001', 1, 'Ship', 'Ink', 5, 0, 15), ('A001', 2, 'Sea', 'Ink', 5, 0, 15)", Form.tabArtshow_PrintShop)
-        Answer(Function(f)
-                   Dim s As frmPrintshopSale = CType(f, frmPrintshopSale)
-                   s.BeginInvoke(New MethodInvoker(
-                       Sub()
-                           Click(s.bAddPrint)
-                           ClickCell(s.gPrints, 1, 0)
-                           Click(s.bAddPrint)
-                           ClickCell(s.gPrintshopItems, 1, 0)
-                           Click(s.bDelPrint)
-                           ClickCell(s.gPrintshopItems, 0, 0)
-                           CallHandler("bCancel_Click", s)
-                       End Sub))
-                   Return True
-               End Function)
-        CallHandler("bPSsellprints_Click")
+        InSaleDialog(Sub(s)
+                         Click(s.bAddPrint)
+                         ClickCell(s.gPrints, 1, 0)
+                         Click(s.bAddPrint)
+                         ClickCell(s.gPrintshopItems, 1, 0)
+                         Click(s.bDelPrint)
+                         ClickCell(s.gPrintshopItems, 0, 0)
+                     End Sub)
         Assert.IsEmpty(Errors)
     End Sub
 
