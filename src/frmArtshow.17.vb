@@ -165,6 +165,9 @@ Partial Friend Class frmArtshow
 			' Errors of severity 20 or higher usually mean the connection broke, so they are
 			' retried silently up to five times. Lower severities are shown once and end the loop.
 			' If all five tries fail, nothing is reported and the payments grid stays empty.
+			' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter
+			' list; the list is cleared while bound, which unselects them.
+			dsArtshow.ArtistPayments.Clear()
 			' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
 			gAIpayments.DataSource = Nothing
 			For retry As Integer = 1 To 5

@@ -36,6 +36,13 @@ Partial Friend Class frmArtshow
             End Try
         Next
         If fEmpty Then gAartists.DataSource = dvArtistGrid
+        ' Mono's DataGridBoolColumn draws row 0 from its own edit state until the column is first
+        ' edited; an edit of row 0 ended by abort makes it draw the row's value.
+        If gAartists.BindingContext(gAartists.DataSource, gAartists.DataMember).Count > 0 Then
+            For Each cs As DataGridColumnStyle In gAartists.TableStyles(0).GridColumnStyles
+                If TypeOf cs Is DataGridBoolColumn Then gAartists.EndEdit(cs, 0, True)
+            Next
+        End If
 
         ' Runs even when the fill failed, and reselects against whatever rows the table still
         ' holds.

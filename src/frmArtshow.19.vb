@@ -356,6 +356,9 @@ Partial Friend Class frmArtshow
 	End Function
 	
 	Private Sub UpdatePGrid(ByRef artistid As String)
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them.
+		Me.dsArtshow.ArtistPieces.Clear()
 		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
 		gPpieces.DataSource = Nothing
 		For tryNbr As Integer = 1 To 5

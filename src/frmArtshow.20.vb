@@ -362,6 +362,9 @@ Partial Friend Class frmArtshow
 
 	Private Sub UpdatePSGrid(ByRef artistid As String)
 		Dim iTry As Integer
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them.
+		dsArtshow.ArtistPrints.Clear()
 		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
 		gPSprints.DataSource = Nothing
 		For iTry = 1 To 5

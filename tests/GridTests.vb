@@ -229,6 +229,42 @@ Public Class GridTests
     End Sub
 
     <Test>
+    Public Sub ArtistGridsTakeAClickAfterAnArtistWithFewerRows()
+        Given(Baker & TwoPrintArtists & ", ('A001', 3, 'Tern', 'Ink', 5, 0, 30); INSERT INTO dbo.pieces (artistid, pieceno, description, minafterauction, state) VALUES ('A001', 1, 'One', 'N', 'D'), ('A001', 2, 'Two', 'N', 'D'), ('A001', 3, 'Three', 'N', 'D'), ('A002', 1, 'Solo', 'N', 'D'); INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 8, 'Check', '2026-01-01 00:00:00.000'), ('A001', 4, 'Cash', '2026-01-02 00:00:00.000'), ('A001', 5, 'Cash', '2026-01-03 00:00:00.000'), ('A002', 2, 'Card', '2026-01-04 00:00:00.000')", Form.tabArtshow_Pieces)
+        For Each grids As DataGrid() In {New DataGrid() {Form.gPsnames, Form.gPpieces}, New DataGrid() {Form.gPSpsnames, Form.gPSprints}, New DataGrid() {Form.gAIanames, Form.gAIpayments}}
+            Form.tabArtshow.SelectedTab = CType(grids(0).Parent, TabPage)
+            Pump()
+            ClickCell(grids(1), 2, -1)
+            ClickCell(grids(0), 1, 0)
+            ClickCell(grids(1), 0, 1)
+            Keys(grids(1), Windows.Forms.Keys.Tab)
+        Next
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub FirstArtistsInShowRowDrawsItsTickBox()
+        Given(Baker & "INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Carter', 'Cal', 'F', 0, 0); EXEC sp_add_artist 2; UPDATE dbo.artists SET mailin = 1", Form.tabArtshow_ArtistShow)
+        Dim g As DataGrid = Form.gAartists
+        Dim col As Integer = g.TableStyles(0).GridColumnStyles.IndexOf(g.TableStyles(0).GridColumnStyles("mailin"))
+        Using b As New Drawing.Bitmap(g.Width, g.Height)
+            g.DrawToBitmap(b, New Drawing.Rectangle(0, 0, g.Width, g.Height))
+            Dim ticked As Integer = Ink(b, g.GetCellBounds(1, col))
+            Assert.Greater(ticked, 0)
+            Assert.AreEqual(ticked, Ink(b, g.GetCellBounds(0, col)))
+        End Using
+    End Sub
+
+    ''' <summary>Counts the black pixels of a cell as drawn, such as a tick's.</summary>
+    Private Shared Function Ink(ByVal b As Drawing.Bitmap, ByVal cell As Drawing.Rectangle) As Integer
+        For x As Integer = cell.Left To cell.Right - 1
+            For y As Integer = cell.Top To cell.Bottom - 1
+                If b.GetPixel(x, y).GetBrightness() < 0.1 Then Ink += 1
+            Next
+        Next
+    End Function
+
+    <Test>
     Public Sub MovingKeysInAnEmptyGridDoNothing()
         Given("DELETE FROM dbo.buyer_payments", Form.tabArtshow_Payments)
         ClickCell(Form.gBPpayments, 0, 0)
