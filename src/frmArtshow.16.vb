@@ -144,11 +144,12 @@ Partial Friend Class frmArtshow
         If (k = Keys.Tab Or (k >= Keys.PageUp And k <= Keys.Down)) AndAlso g IsNot Nothing AndAlso g.BindingContext(g.DataSource, g.DataMember).Count = 0 Then Return True
         Return MyBase.ProcessCmdKey(msg, keyData)
     End Function
-    ' Mono's DataGrid drops the edit of a cell when a row header is clicked, and its editor's text can
-    ' then reach another row, so the edit is ended first, as Tab ends it.
+    ' Mono's DataGrid drops the edit of a cell when a row header is clicked, and sorts on a column
+    ' header click with the edit still open; either way the edit can then reach another row, so the
+    ' edit is ended first, as Tab ends it.
     Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles gAIpayments.MouseDown, gAartists.MouseDown, gPpieces.MouseDown, gPSprints.MouseDown, gBPpayments.MouseDown
         Dim g As DataGrid = CType(sender, DataGrid)
-        If g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.RowHeader AndAlso g.BindingContext(g.DataSource, g.DataMember).Count > 0 Then
+        If (g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.RowHeader Or g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.ColumnHeader) AndAlso g.BindingContext(g.DataSource, g.DataMember).Count > 0 Then
             g.EndEdit(g.TableStyles(0).GridColumnStyles(g.CurrentCell.ColumnNumber), g.CurrentRowIndex, False)
         End If
     End Sub

@@ -10,10 +10,11 @@ Partial Friend Class frmArtshow
     Private Sub LoadArtistGrid()
 
         Dim iCount As Integer
-        ' Mono's DataGrid breaks on a Fill into its empty list, so then it is bound again after the Fill.
-        Dim fEmpty As Boolean = (dsArtshow.ArtistGrid.Count = 0)
-
-        If fEmpty Then gAartists.DataSource = Nothing
+        ' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+        ' the list is cleared while bound, which unselects them. It breaks on a Fill into its empty
+        ' list, so it is bound again after the Fill.
+        dsArtshow.ArtistGrid.Clear()
+        gAartists.DataSource = Nothing
         ' Up to five attempts. Only a SqlException of class 20 or higher, the SQL Server range for
         ' fatal or connection-level errors, is retried, and it is retried silently. If all five
         ' attempts fail that way, the loop ends with no message.
@@ -35,7 +36,7 @@ Partial Friend Class frmArtshow
 
             End Try
         Next
-        If fEmpty Then gAartists.DataSource = dvArtistGrid
+        gAartists.DataSource = dvArtistGrid
         ' Mono's DataGridBoolColumn draws row 0 from its own edit state until the column is first
         ' edited; an edit of row 0 ended by abort makes it draw the row's value.
         If gAartists.BindingContext(gAartists.DataSource, gAartists.DataMember).Count > 0 Then

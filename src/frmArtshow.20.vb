@@ -7,8 +7,10 @@ Partial Friend Class frmArtshow
 	' PRINT SHOP SUBS
 	Private Sub LoadArtistPrints()
 		Dim iTry As Integer
-		' Mono's DataGrid breaks on a Fill while bound (its first row comes before its row list), so
-		' the grid is bound again after the Fill.
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them. It breaks on a Fill while bound (its
+		' first row comes before its row list), so the grid is bound again after the Fill.
+		dsArtshow.PrintshopArtists.Clear()
 		gPSpsnames.DataSource = Nothing
 		For iTry = 1 To 5
 			Try

@@ -308,7 +308,10 @@ Partial Friend Class frmArtshow
 	Private Sub LoadPaymentsInfo()
 		Dim i As Integer
 		
-		' Mono's DataGrid breaks on a Fill into its empty list, so it is unbound while the list is filled.
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them. It breaks on a Fill into its empty
+		' list, so it is unbound while the list is filled.
+		Me.dsArtshow.BuyerPayments.Clear()
 		Me.gBPpayments.DataSource = Nothing
 		For i = 1 To 5
 			Try

@@ -5,16 +5,17 @@ Imports System.Reflection
 Public Class GridTests
     Inherits ProgramTest
 
-    ''' <summary>Clicks a cell of a grid with the left button (the row's header where col is -1).</summary>
+    ''' <summary>Clicks a cell of a grid with the left button (the row's header where col is -1, the column's where row is -1).</summary>
     Private Shared Sub ClickCell(ByVal g As DataGrid, ByVal row As Integer, ByVal col As Integer)
         Dim area As Drawing.Rectangle = CType(GetType(DataGrid).GetField("cells_area", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g), Drawing.Rectangle)
         Dim x As Integer = area.X + If(col < 0, -5, 4)
         For i As Integer = 0 To col - 1
             x += g.TableStyles(0).GridColumnStyles(i).Width
         Next
-        Dim y As Integer = area.Y + (row * 2 + 1) * CInt(GetType(DataGrid).GetProperty("RowHeight", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)) \ 2
+        Dim y As Integer = If(row < 0, area.Y - 5, area.Y + (row * 2 + 1) * CInt(GetType(DataGrid).GetProperty("RowHeight", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)) \ 2)
         ' A shown cell editor gets the click, as X11 gives it to the topmost window.
-        Dim c As Control = If(g.GetChildAtPoint(New Drawing.Point(x, y)), g)
+        Dim c As Control = g.GetChildAtPoint(New Drawing.Point(x, y))
+        If c Is Nothing OrElse Not c.Visible Then c = g
         If c IsNot g Then x -= c.Left : y -= c.Top
         Send(c, &H201, 1, (y << 16) Or x)
         Send(c, &H202, 0, (y << 16) Or x)
@@ -202,6 +203,19 @@ Public Class GridTests
     End Sub
 
     <Test>
+    Public Sub ColumnHeaderClickEndsTheEditInItsOwnRow()
+        Given(Baker & "INSERT INTO dbo.pieces (artistid, pieceno, description, minafterauction, state) VALUES ('A001', 1, 'Cat', 'N', 'D'), ('A001', 2, 'Bat', 'N', 'D'), ('A001', 3, 'Ant', 'N', 'D')", Form.tabArtshow_Pieces)
+        ClickCell(Form.gPpieces, 0, 1)
+        Keys(Form.gPpieces, Windows.Forms.Keys.None, "Dog")
+        ClickCell(Form.gPpieces, -1, 1)
+        ClickCell(Form.gPpieces, 1, 0)
+        Click(Form.bPupdate)
+        Assert.AreEqual("Dog", Scalar("SELECT description FROM dbo.pieces WHERE pieceno = 1"))
+        Assert.AreEqual("Ant", Scalar("SELECT description FROM dbo.pieces WHERE pieceno = 3"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
     Public Sub DeletedUnsavedPaymentLeavesPaid()
         Given(Baker & "INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 30, 'Check', '2026-01-01 00:00:00.000')", Form.tabArtshow_ArtistInfo)
         Click(Form.bAIaddpayment)
@@ -239,6 +253,24 @@ Public Class GridTests
             ClickCell(grids(1), 0, 1)
             Keys(grids(1), Windows.Forms.Keys.Tab)
         Next
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    <Test>
+    Public Sub RowsGoneFromTheDatabaseAreGoneWhenTheirTabIsEnteredAgain()
+        Given(Baker & TwoPrintArtists & "; INSERT INTO dbo.buyer_payments (teller, buyerid, amount, type) VALUES ('T1', 'B0001', 10, 'Cash'), ('T1', 'B0002', 5, 'Cash')", Form.tabArtshow_ArtistShow)
+        For Each t As TabPage In {Form.tabArtshow_PrintShop, Form.tabArtshow_Payments}
+            Form.tabArtshow.SelectedTab = t
+            Pump()
+        Next
+        Given("DELETE FROM dbo.prints WHERE artistid = 'A002'; DELETE FROM dbo.artists WHERE artistid = 'A002'; DELETE FROM dbo.buyer_payments WHERE buyerid = 'B0002'", Form.tabArtshow_ArtistShow)
+        Assert.AreEqual(1, Form.dvArtistGrid.Count)
+        Form.tabArtshow.SelectedTab = Form.tabArtshow_PrintShop
+        Pump()
+        Assert.AreEqual(1, Form.dvPrintshopArtists.Count)
+        Form.tabArtshow.SelectedTab = Form.tabArtshow_Payments
+        Pump()
+        Assert.AreEqual(1, Form.dvBuyerPayments.Count)
         Assert.IsEmpty(Errors)
     End Sub
 
