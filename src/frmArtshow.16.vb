@@ -146,11 +146,13 @@ Partial Friend Class frmArtshow
     End Function
     ' Mono's DataGrid drops the edit of a cell when a row header is clicked, and sorts on a column
     ' header click with the edit still open; either way the edit can then reach another row, so the
-    ' edit is ended first, as Tab ends it.
+    ' edit is ended first, as Tab ends it. Before a sort the row's edit is ended too, so the sort
+    ' places the row by its new values.
     Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles gAIpayments.MouseDown, gAartists.MouseDown, gPpieces.MouseDown, gPSprints.MouseDown, gBPpayments.MouseDown
         Dim g As DataGrid = CType(sender, DataGrid)
         If (g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.RowHeader Or g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.ColumnHeader) AndAlso g.BindingContext(g.DataSource, g.DataMember).Count > 0 Then
             g.EndEdit(g.TableStyles(0).GridColumnStyles(g.CurrentCell.ColumnNumber), g.CurrentRowIndex, False)
+            If g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.ColumnHeader Then g.BindingContext(g.DataSource, g.DataMember).EndCurrentEdit()
         End If
     End Sub
     Private Sub cnArtshow_StateChange(ByVal sender As System.Object, ByVal e As System.Data.StateChangeEventArgs) Handles cnArtshow.StateChange
