@@ -150,9 +150,10 @@ Partial Friend Class frmArtshow
     ' places the row by its new values.
     Private Sub Grid_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles gAIpayments.MouseDown, gAartists.MouseDown, gPpieces.MouseDown, gPSprints.MouseDown, gBPpayments.MouseDown
         Dim g As DataGrid = CType(sender, DataGrid)
-        If (g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.RowHeader Or g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.ColumnHeader) AndAlso g.BindingContext(g.DataSource, g.DataMember).Count > 0 Then
+        Dim hit As DataGrid.HitTestType = g.HitTest(e.X, e.Y).Type
+        If (hit = DataGrid.HitTestType.RowHeader Or hit = DataGrid.HitTestType.ColumnHeader) AndAlso g.BindingContext(g.DataSource, g.DataMember).Count > 0 Then
             g.EndEdit(g.TableStyles(0).GridColumnStyles(g.CurrentCell.ColumnNumber), g.CurrentRowIndex, False)
-            If g.HitTest(e.X, e.Y).Type = DataGrid.HitTestType.ColumnHeader Then g.BindingContext(g.DataSource, g.DataMember).EndCurrentEdit()
+            If hit = DataGrid.HitTestType.ColumnHeader Then g.BindingContext(g.DataSource, g.DataMember).EndCurrentEdit()
         End If
     End Sub
     Private Sub cnArtshow_StateChange(ByVal sender As System.Object, ByVal e As System.Data.StateChangeEventArgs) Handles cnArtshow.StateChange
