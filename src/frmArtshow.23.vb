@@ -215,6 +215,27 @@ Partial Friend Class frmArtshow
                 ";persist security info=True;workstation id=ws1.example;packet size=4096"
             cnArtshow.Open()
             fDBConnectionOpen = True
+            ' The detail lists of the database before are dropped: the pages refill them only from
+            ' a names list with rows, so nothing of that database is shown or saved into this one.
+            Me.dsArtshow.ArtistInfo.Clear()
+            Me.dsArtshow.ArtistShowInfo.Clear()
+            Me.dsArtshow.ArtistPayments.Clear()
+            Me.dsArtshow.ArtistPieces.Clear()
+            Me.dsArtshow.ArtistPrints.Clear()
+            Me.dsArtshow.BidderInfo.Clear()
+            Me.dsArtshow.BidderPieceCnt.Clear()
+            ' Under Mono, InitPrintShopPage's new tabs load each page, Bidders before its names list
+            ' is refilled, which would fill the bidder's fields from the list before.
+            Me.dsArtshow.BidderNames.Clear()
+            ' Mono's bindings draw nothing for an emptied list, so the bound fields and the sums
+            ' are set empty here, and the show button reads as on a start with no artist.
+            For Each table As String In New String() {"ArtistInfo", "ArtistShowInfo", "BidderInfo", "BidderPieceCnt"}
+                For Each bnd As Binding In BindingContext(Me.dsArtshow, table).Bindings
+                    If TypeOf bnd.Control Is CheckBox Then CType(bnd.Control, CheckBox).Checked = False Else bnd.Control.Text = ""
+                Next
+            Next
+            tAIfees.Text = "" : tAImailinfee.Text = "" : tAIpaid.Text = "" : tAIbalance.Text = ""
+            bAIaddshow.Text = "Add Artist to Show"
             ' Registry settings are written only after the open and the tab reload both succeed. A
             ' SqlException from either one skips them.
             InitTabPages(False)

@@ -182,6 +182,32 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
+    ' Job 5: a database with no artists or bidders shows nothing of the one before
+    <Test>
+    Public Sub ConnectToAnEmptyDatabaseKeepsNoDetailsOfTheOneBefore()
+        AddArtist(Db, "Brown")
+        Exec(Db, "INSERT INTO dbo.payments (artistid, amount, type, received) VALUES ('A001', 7, 'Cash', GETDATE()); " & _
+             "INSERT INTO dbo.pieces (artistid, pieceno, description, minafterauction, state) VALUES ('A001', 1, 'Fox', 'N', 'D'); " & _
+             "INSERT INTO dbo.prints (artistid, printno, description, numberofcopies, numbersold) VALUES ('A001', 1, 'Gull', 5, 0); " & _
+             "INSERT INTO dbo.bidders (bidderid, lastname) VALUES ('B0001', 'Jones')")
+        For Each page As TabPage In {Form.tabArtshow_Pieces, Form.tabArtshow_PrintShop, Form.tabArtshow_Bidders, Form.tabArtshow_ArtistInfo}
+            Form.tabArtshow.SelectedTab = page
+            Pump()
+        Next
+        Dim details As DataTable() = {Form.dsArtshow.ArtistInfo, Form.dsArtshow.ArtistShowInfo, Form.dsArtshow.ArtistPayments, _
+            Form.dsArtshow.ArtistPieces, Form.dsArtshow.ArtistPrints, Form.dsArtshow.BidderInfo, Form.dsArtshow.BidderPieceCnt}
+        Assert.IsFalse(Array.Exists(details, Function(t) t.Rows.Count = 0))
+        ShowConfiguration()
+        Form.tCdatabase.Text = Harness.CreateDatabase()
+        CallHandler("bCDBupdate_Click")
+        For Each t As DataTable In details
+            Assert.AreEqual(0, t.Rows.Count, t.TableName)
+        Next
+        Assert.AreEqual("", Form.tAIlastname.Text & Form.tAIartistid.Text & Form.tAIpaid.Text & Form.tBlastname.Text)
+        Assert.IsFalse(Form.cbAIprintshop.Checked)
+        Assert.IsEmpty(Errors)
+    End Sub
+
     ' Job 5: a data location that does not open keeps the one in use
     <Test>
     Public Sub WrongDataLocationKeepsTheOneInUse()
