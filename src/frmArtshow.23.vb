@@ -234,7 +234,10 @@ Partial Friend Class frmArtshow
                     If TypeOf bnd.Control Is CheckBox Then CType(bnd.Control, CheckBox).Checked = False Else bnd.Control.Text = ""
                 Next
             Next
-            tAIfees.Text = "" : tAImailinfee.Text = "" : tAIpaid.Text = "" : tAIbalance.Text = ""
+            tAIfees.Text = ""
+            tAImailinfee.Text = ""
+            tAIpaid.Text = ""
+            tAIbalance.Text = ""
             bAIaddshow.Text = "Add Artist to Show"
             ' Registry settings are written only after the open and the tab reload both succeed. A
             ' SqlException from either one skips them.
