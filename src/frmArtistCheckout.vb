@@ -28,27 +28,31 @@ Partial Public Class frmArtistCheckout
                 ' value.
                 lCmd.Parameters.AddWithValue("@artistid", If(pArtistID, ""))
                 lReader = lCmd.ExecuteReader(CommandBehavior.SingleRow)
-                lReader.Read()
+                ' An ID with no row in the view (no artist chosen) leaves the fields empty.
+                If lReader.Read() Then
+                    tArtistID.Text = pArtistID
+                    tArtistName.Text = lReader.Item("firstname") & " " & lReader.Item("lastname")
 
-                tArtistID.Text = pArtistID
-                tArtistName.Text = lReader.Item("firstname") & " " & lReader.Item("lastname")
-
-                tNumSold.Text = lReader.Item("num_sold")
-                tNumBroken.Text = lReader.Item("num_broken")
-                tNumMissing.Text = lReader.Item("num_missing")
-                tNumWithdrawn.Text = lReader.Item("num_withdrawn")
-                tNumReturned.Text = lReader.Item("num_returned")
+                    tNumSold.Text = lReader.Item("num_sold")
+                    tNumBroken.Text = lReader.Item("num_broken")
+                    tNumMissing.Text = lReader.Item("num_missing")
+                    tNumWithdrawn.Text = lReader.Item("num_withdrawn")
+                    tNumReturned.Text = lReader.Item("num_returned")
+                End If
 
                 lReader.Close()
                 Exit For
 
             Catch t As SqlClient.SqlException
                 ' Errors of severity 20 or above are retried, up to five attempts; lower
-                ' severities are reported once and end the loop.
-                If (t.Class < 20) Then
+                ' severities and the fifth failure are reported once and end the loop.
+                If (t.Class < 20 Or i = 5) Then
                     MsgBox("Caught exception: " & t.Message & Chr(13) & Chr(10) & t.StackTrace)
                     Exit For
                 End If
+            Finally
+                ' The shared connection takes no other command while a reader is open.
+                If lReader IsNot Nothing Then lReader.Close()
             End Try
         Next i
     End Sub
@@ -71,14 +75,14 @@ Partial Public Class frmArtistCheckout
                 lCmd.ExecuteNonQuery()
                 Exit For
             Catch t As SqlClient.SqlException
-                If (t.Class < 20) Then
+                If (t.Class < 20 Or i = 5) Then
                     MsgBox("Caught exception: " & t.Message & Chr(13) & Chr(10) & t.StackTrace)
-                    Exit For
+                    Exit Sub
                 End If
             End Try
         Next i
 
-        ' This is reached after every attempt, failed or not.
+        ' This is reached only when the update succeeded; after a failure the dialog stays open.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 

@@ -115,7 +115,7 @@ Partial Friend Class frmArtshow
 		Me.SqlDeleteBidderInfo.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Original_firstname", System.Data.SqlDbType.NVarChar, 40, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "firstname", System.Data.DataRowVersion.Original, Nothing))
 		Me.SqlDeleteBidderInfo.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Original_lastname", System.Data.SqlDbType.NVarChar, 40, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "lastname", System.Data.DataRowVersion.Original, Nothing))
 		Me.SqlDeleteBidderInfo.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Original_phone", System.Data.SqlDbType.NVarChar, 20, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "phone", System.Data.DataRowVersion.Original, Nothing))
-		Me.SqlDeleteBidderInfo.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Original_state", System.Data.SqlDbType.NVarChar, 10, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "state", System.Data.DataRowVersion.Original, Nothing))
+		Me.SqlDeleteBidderInfo.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Original_state", System.Data.SqlDbType.NVarChar, 20, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "state", System.Data.DataRowVersion.Original, Nothing))
 		Me.SqlDeleteBidderInfo.Parameters.Add(New System.Data.SqlClient.SqlParameter("@Original_zip", System.Data.SqlDbType.NVarChar, 20, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "zip", System.Data.DataRowVersion.Original, Nothing))
 		'	
 		'SqlInsertBidderInfo

@@ -51,8 +51,15 @@ Partial Friend Class frmArtshow
                 dc.Dispose()
                 cnArtshow.ConnectionString = "data source=" & pDataSource & ";initial catalog=" & pDatabase & ";user id=" & pUsername & ";password=" & pPassword & ";persist security info=True;workstation id=WORKSTATION1;packet size=4096"
                 ' The settings are written back only after this Open succeeds with the dialog
-                ' values, so a set that fails to connect is not stored for the next start.
-                cnArtshow.Open()
+                ' values, so a set that fails to connect is not stored for the next start. A set
+                ' that fails here closes the program, as Cancel does.
+                Try
+                    cnArtshow.Open()
+                Catch dberror
+                    MsgBox("Error opening Data Location:" & vbCrLf & vbCrLf & dberror.Message)
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Application.Exit))
+                    Exit Sub
+                End Try
                 fDBConnectionOpen = True
                 'save setting for next time
                 SaveSetting("Artshow", "DataEnv", "DataSource", pDataSource)
@@ -366,15 +373,14 @@ Partial Friend Class frmArtshow
 
         ' There are up to five attempts. Errors below severity 20 are shown once and end the loop.
         ' Severity 20 and above are fatal errors that usually drop the connection. StateChange
-        ' reopens it and the loop retries silently. After five such failures the loop ends with no
-        ' message.
+        ' reopens it and the loop retries silently. The fifth such failure is shown too.
         For iRetry = 1 To 5
             Try
                 Me.dsArtshow.ArtistType.Clear()
                 daArtistType.Fill(Me.dsArtshow.ArtistType)
                 Exit For
             Catch sqlerror As SqlException
-                If sqlerror.Class < 20 Then
+                If sqlerror.Class < 20 Or iRetry = 5 Then
                     MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
                     Exit For
                 End If
@@ -399,7 +405,7 @@ Partial Friend Class frmArtshow
                 End If
                 Exit For
             Catch sqlerror As SqlException
-                If sqlerror.Class < 20 Then
+                If sqlerror.Class < 20 Or iRetry = 5 Then
                     MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
                     Exit For
                 End If
@@ -469,7 +475,7 @@ Partial Friend Class frmArtshow
                     End If
                     Exit For
                 Catch sqlerror As SqlException
-                    If sqlerror.Class < 20 Then
+                    If sqlerror.Class < 20 Or iRetry = 5 Then
                         MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
                         Exit For
                     End If
@@ -498,6 +504,8 @@ Partial Friend Class frmArtshow
                             fMatch = Me.dsArtshow.ArtistInfo(0).IslastnameNull()
                         ElseIf Not Me.dsArtshow.ArtistInfo(0).IslastnameNull() Then
                             fMatch = (gAIanames(i, 2) = Me.dsArtshow.ArtistInfo(0).lastname)
+                        Else
+                            fMatch = False
                         End If
                     End If
                     If fMatch Then
@@ -596,7 +604,7 @@ Partial Friend Class frmArtshow
                 End If
                 Exit For
             Catch sqlerror As SqlException
-                If sqlerror.Class < 20 Then
+                If sqlerror.Class < 20 Or iRetry = 5 Then
                     MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
                     Exit For
                 End If
@@ -628,7 +636,7 @@ Partial Friend Class frmArtshow
                 iResult = cmd.ExecuteNonQuery()
                 Exit For
             Catch sqlerror As SqlException
-                If sqlerror.Class < 20 Then
+                If sqlerror.Class < 20 Or iRetry = 5 Then
                     MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
                     Exit For
                 End If

@@ -60,7 +60,7 @@ Partial Friend Class frmArtshow
 		firstmatch = -1
 		' This acts as an upper bound, so a last name sorting after it is never chosen as the
 		' nearest match. After an exact last-name hit, testname equals the search name, and later
-		' rows with greater last names can no longer replace the match.
+		' rows with greater last names replace the match only while none is found.
 		testname = "ZZZZZ"
 		lastupper = lastname.ToUpper()
 		firstupper = firstname.ToUpper()
@@ -93,7 +93,7 @@ Partial Friend Class frmArtshow
 					End If
 				Else
 					If gAIanames.Item(i, 2).ToUpper() > lastupper Then
-						If (testname > gAIanames.Item(i, 2).ToUpper()) Then
+						If (testname > gAIanames.Item(i, 2).ToUpper()) Or firstmatch = -1 Then
 							testname = gAIanames.Item(i, 2).ToUpper()
 							firstmatch = i
 						End If
@@ -163,8 +163,8 @@ Partial Friend Class frmArtshow
 				tAImailinfee.Text = (pMailinFee).ToString("c")
 			End If
 			' Errors of severity 20 or higher usually mean the connection broke, so they are
-			' retried silently up to five times. Lower severities are shown once and end the loop.
-			' If all five tries fail, nothing is reported and the payments grid stays empty.
+			' retried silently up to five times. Lower severities and the fifth failure are shown
+			' once and end the loop.
 			' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter
 			' list; the list is cleared while bound, which unselects them.
 			dsArtshow.ArtistPayments.Clear()
@@ -176,7 +176,7 @@ Partial Friend Class frmArtshow
 					daArtistPayments.SelectCommand.Parameters(0).Value = dsArtshow.ArtistShowInfo(0).artistid
 					daArtistPayments.Fill(dsArtshow.ArtistPayments)
 				Catch e As System.Data.SqlClient.SqlException
-					If e.Class < 20 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
+					If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
 					Continue For
 				End Try
 				Exit For
@@ -231,7 +231,7 @@ Partial Friend Class frmArtshow
 				ShowAIShowFields((ret_count <> 0))
 				tAIlastname.Focus()
 			Catch e As System.Data.SqlClient.SqlException
-				If e.Class < 20 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
+				If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
 				Continue For
 			End Try
 			Exit For
@@ -254,7 +254,7 @@ Partial Friend Class frmArtshow
 					daArtistNames.Fill(dsArtshow.ArtistNames)
 				End If
 			Catch e As System.Data.SqlClient.SqlException
-				If e.Class < 20 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
+				If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
 				Continue For
 			End Try
 			Exit For
@@ -496,7 +496,7 @@ Partial Friend Class frmArtshow
 				dsArtshow.ArtistGrid.Clear()
 				daArtistGrid.Fill(dsArtshow.ArtistGrid)
 			Catch e As System.Data.SqlClient.SqlException
-				If e.Class < 20 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
+				If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
 				Continue For
 			End Try
 			Exit For

@@ -16,8 +16,8 @@ Partial Friend Class frmArtshow
         dsArtshow.ArtistGrid.Clear()
         gAartists.DataSource = Nothing
         ' Up to five attempts. Only a SqlException of class 20 or higher, the SQL Server range for
-        ' fatal or connection-level errors, is retried, and it is retried silently. If all five
-        ' attempts fail that way, the loop ends with no message.
+        ' fatal or connection-level errors, is retried, and it is retried silently. The fifth
+        ' such failure is shown.
         For iCount = 1 To 5
             Try
 
@@ -29,7 +29,7 @@ Partial Friend Class frmArtshow
 
                 ' A lower-class error will not go away on retry, so it is shown once and the loop
                 ' stops.
-                If e.Class < 20 Then
+                If e.Class < 20 Or iCount = 5 Then
                     MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
                     Exit For
                 End If
@@ -78,7 +78,7 @@ Partial Friend Class frmArtshow
 
                 Catch e As SqlClient.SqlException
 
-                    If e.Class < 20 Then
+                    If e.Class < 20 Or iCount = 5 Then
                         MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
                         Exit For
                     End If
@@ -146,7 +146,7 @@ Partial Friend Class frmArtshow
 
             Catch ex As SqlClient.SqlException
 
-                If ex.Class < 20 Then
+                If ex.Class < 20 Or iCount = 5 Then
                     MsgBox("Caught exception: " + ex.Message + vbCrLf + ex.StackTrace)
                     Exit For
                 End If
@@ -253,8 +253,8 @@ Partial Friend Class frmArtshow
                     End If
                 ElseIf (gAartists(iCount, 1).ToUpper > lastnameUp) Then
                     ' Once a same-last-name row has been seen, lastnameStart equals that name, so
-                    ' later, greater last names can no longer replace foundRow.
-                    If (lastnameStart > gAartists(iCount, 1).ToUpper) Then
+                    ' later, greater last names replace foundRow only while no row is found.
+                    If (lastnameStart > gAartists(iCount, 1).ToUpper) Or foundRow = -1 Then
                         '
                         ' This will make foundRow equal to the index of the row
                         ' which contains the last name that is closest to but 
@@ -507,7 +507,7 @@ Partial Friend Class frmArtshow
 
             Catch e As SqlClient.SqlException
 
-                If e.Class < 20 Then
+                If e.Class < 20 Or iCount = 5 Then
                     MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
                     Exit For
                 End If
@@ -529,7 +529,7 @@ Partial Friend Class frmArtshow
                 daArtistShowNames.Fill(dsArtshow.ArtistShowNames)
                 Exit For
             Catch e As SqlClient.SqlException
-                If e.Class < 20 Then
+                If e.Class < 20 Or iCount = 5 Then
                     MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
                     Exit For
                 End If
@@ -571,7 +571,7 @@ Partial Friend Class frmArtshow
 
                 Catch e As SqlClient.SqlException
 
-                    If e.Class < 20 Then
+                    If e.Class < 20 Or iCount = 5 Then
                         MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
                         Exit For
                     End If

@@ -72,6 +72,7 @@ Partial Friend Class frmArtshow
 		Dim cmdResult As Integer = fc.ShowDialog(Me)
 		' Pieces are reloaded only when checkout ends with OK.
 		If cmdResult = DialogResult.OK Then UpdatePGrid(aid)
+		fc.Dispose()
 	End Sub
 	
 	Private Sub bPcontrolsheet_Click(ByVal eventSender As System.Object, ByVal eventArgs As EventArgs) Handles bPcontrolsheet.Click
@@ -87,21 +88,22 @@ Partial Friend Class frmArtshow
 		End If
 		Dim ds As New dsReportData
 		' Up to five attempts. Errors below severity class 20 are reported and not retried. Class
-		' 20 and above are retried silently. After the loop the report is built from whatever was
-		' filled.
+		' 20 and above are retried silently, each attempt from empty tables. The fifth failure is
+		' reported too, and after a reported error no report is built.
 		For tryNbr As Integer = 1 To 5
 			Try
 				daArtistControl.SelectCommand.Parameters(1).Value = aid
 				' pass commissionrate to storeproc
 				daArtistControl.SelectCommand.Parameters(2).Value = pCommission
 				daArtistControl.SelectCommand.Parameters(3).Value = pPrintshopCommission
+				ds.Clear()
 				daArtistControl.Fill(ds.ArtistControl)
 				daArtistControlDetail.SelectCommand.Parameters(0).Value = aid
 				daArtistControlDetail.Fill(ds.ArtistControlDetail)
 			Catch SqlE As SqlClient.SqlException
-				If SqlE.Class < 20 Then
+				If SqlE.Class < 20 Or tryNbr = 5 Then
 					MsgBox("Caught exception: " + SqlE.Message + vbCrLf + SqlE.StackTrace)
-					Exit For
+					Exit Sub
 				End If
 				Continue For
 			End Try
@@ -150,9 +152,9 @@ Partial Friend Class frmArtshow
 				daBidSheets.SelectCommand.Parameters(0).Value = aid
 				daBidSheets.Fill(ds.BidSheets)
 			Catch SqlE As SqlClient.SqlException
-				If SqlE.Class < 20 Then
+				If SqlE.Class < 20 Or tryNbr = 5 Then
 					MsgBox("Caught exception: " + SqlE.Message + vbCrLf + SqlE.StackTrace)
-					Exit For
+					Exit Sub
 				End If
 				Continue For
 			End Try
@@ -190,9 +192,9 @@ Partial Friend Class frmArtshow
 			Try
 				daAuctionList.Fill(ds.AuctionList)
 			Catch SqlE As SqlClient.SqlException
-				If SqlE.Class < 20 Then
+				If SqlE.Class < 20 Or tryNbr = 5 Then
 					MsgBox("Caught exception: " + SqlE.Message + vbCrLf + SqlE.StackTrace)
-					Exit For
+					Exit Sub
 				End If
 				Continue For
 			End Try
@@ -368,7 +370,7 @@ Partial Friend Class frmArtshow
 				daArtistPieces.SelectCommand.Parameters(0).Value = artistid
 				daArtistPieces.Fill(Me.dsArtshow.ArtistPieces)
 			Catch SqlE As SqlClient.SqlException
-				If SqlE.Class < 20 Then
+				If SqlE.Class < 20 Or tryNbr = 5 Then
 					MsgBox("Caught exception: " + SqlE.Message + vbCrLf + SqlE.StackTrace)
 					Exit For
 				End If
@@ -514,7 +516,7 @@ Partial Friend Class frmArtshow
 				Me.dsArtshow.PrintshopArtists.Clear()
 				daPrintshopArtists.Fill(Me.dsArtshow.PrintshopArtists)
 			Catch SqlE As SqlClient.SqlException
-				If SqlE.Class < 20 Then
+				If SqlE.Class < 20 Or tryNbr = 5 Then
 					MsgBox("Caught exception: " + SqlE.Message + vbCrLf + SqlE.StackTrace)
 					Exit For
 				End If

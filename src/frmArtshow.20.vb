@@ -18,9 +18,9 @@ Partial Friend Class frmArtshow
 				Exit For
 			Catch eX As SqlException
 				' A SqlException below severity 20 is shown and ends the attempt; severity 20 and
-				' above is retried silently, up to 5 tries. After 5 such failures nothing is
-				' reported and the table keeps whatever it held.
-				If eX.Class < 20 Then
+				' above is retried silently, up to 5 tries. The fifth such failure is shown too, and
+				' the table keeps whatever it held.
+				If eX.Class < 20 Or iTry = 5 Then
 					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
 					Exit For
 				End If
@@ -55,7 +55,7 @@ Partial Friend Class frmArtshow
 					retVal = daArtistPrints.Update(dsArtshow.ArtistPrints)
 					Exit For
 				Catch eSql As SqlException
-					If eSql.Class < 20 Then
+					If eSql.Class < 20 Or iTry = 5 Then
 						MsgBox("Caught exception: " & eSql.Message & vbCrLf & eSql.StackTrace)
 						Exit For
 					End If
@@ -172,7 +172,7 @@ Partial Friend Class frmArtshow
 				daPrintshopControlDetail.Fill(dsControlSheet.PrintshopControlDetail)
 				Exit For
 			Catch eX As SqlException
-				If eX.Class < 20 Then
+				If eX.Class < 20 Or iTry = 5 Then
 					MsgBox("Caught exception: " & eX.Message & vbCrLf & _
 					eX.StackTrace)
 					Exit For
@@ -231,7 +231,7 @@ Partial Friend Class frmArtshow
 				daPrintshopDisplaySheets.Fill(dsDisplaySheet.PrintshopDisplaySheets)
 				Exit For
 			Catch eX As SqlException
-				If eX.Class < 20 Then
+				If eX.Class < 20 Or iTry = 5 Then
 					MsgBox("Caught exception: " & eX.Message & vbCrLf & _
 					eX.StackTrace)
 					Exit For
@@ -268,6 +268,7 @@ Partial Friend Class frmArtshow
 		If fPrintshopSale.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 			UpdatePSGrid(GetPrintshopArtistID)
 		End If
+		fPrintshopSale.Dispose()
 	End Sub
 	Private Sub tPSsearch_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		If tPSsearch.Text <> "" Then
@@ -344,9 +345,10 @@ Partial Friend Class frmArtshow
 				End If
 			End If
 			' With no exact last name, this keeps the row with the smallest last name after the
-			' search. Once any exact last-name match sets curlast to sle, this can no longer fire.
+			' search. Once any exact last-name match sets curlast to sle, this fires only while no
+		' row is found.
 			' Names sorting at or after "ZZZZZ" are never picked here.
-			If gPSpsnames.Item(counter, collast).ToUpper > sle AndAlso curlast > gPSpsnames.Item(counter, collast).ToUpper Then
+			If gPSpsnames.Item(counter, collast).GetType IsNot GetType(DBNull) AndAlso gPSpsnames.Item(counter, collast).ToUpper > sle AndAlso (curlast > gPSpsnames.Item(counter, collast).ToUpper Or curRow = -1) Then
 				curlast = gPSpsnames.Item(counter, collast).ToUpper
 				curRow = counter
 			End If
@@ -378,7 +380,7 @@ Partial Friend Class frmArtshow
 				daArtistPrints.Fill(dsArtshow.ArtistPrints)
 				Exit For
 			Catch eX As SqlException
-				If eX.Class < 20 Then
+				If eX.Class < 20 Or iTry = 5 Then
 					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
 					Exit For
 				End If
@@ -435,7 +437,7 @@ Partial Friend Class frmArtshow
 				daBidderNames.Fill(dsArtshow.BidderNames)
 				Exit For
 			Catch eX As SqlException
-				If eX.Class < 20 Then
+				If eX.Class < 20 Or iTry = 5 Then
 					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
 					Exit For
 				End If
@@ -454,7 +456,7 @@ Partial Friend Class frmArtshow
 				daBidderNames.Fill(dsArtshow.BidderNames)
 				Exit For
 			Catch eX As SqlException
-				If eX.Class < 20 Then
+				If eX.Class < 20 Or iTry = 5 Then
 					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
 					Exit For
 				End If
@@ -513,7 +515,7 @@ Partial Friend Class frmArtshow
 							' and last name match, then selected.
 							If bBAddingBidder Then
 								irow = 0
-								For irow = 0 To gBbnames.BindingContext(dsArtshow.BidderNames).Count
+								For irow = 0 To gBbnames.BindingContext(dsArtshow.BidderNames).Count - 1
 									If gBbnames.Item(irow, 1).ToString = bfirst And gBbnames.Item(irow, 2).ToString = bid Then
 										gBbnames.CurrentRowIndex() = irow
 										Exit For
@@ -529,7 +531,7 @@ Partial Friend Class frmArtshow
 					End If
 					Exit For
 				Catch eSql As SqlException
-					If eSql.Class < 20 Then
+					If eSql.Class < 20 Or iTry = 5 Then
 						MsgBox("Caught exception: " & eSql.Message & vbCrLf & eSql.StackTrace)
 						Exit For
 					End If

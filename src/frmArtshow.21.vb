@@ -22,12 +22,13 @@ Partial Friend Class frmArtshow
         ' Fill Data Set
         dsReceipt = New dsReportData
 		' Up to five attempts. A SqlException of severity 20 or higher is a connection-level error
-		' and is retried silently; a lower severity is shown once and ends the loop. If all five
-		' attempts fail, nothing is shown.
+		' and is retried silently; a lower severity, or the fifth failure, is shown once, and then
+		' no receipt is printed.
 		For i = 1 To 5
 			Try
                 Me.daBidderReceipt.SelectCommand.Parameters(1).Value = Me.pTaxRate
                 Me.daBidderReceipt.SelectCommand.Parameters(2).Value = bidderID
+                dsReceipt.Clear()
                 Me.daBidderReceipt.Fill(dsReceipt.BidderReceipt)
 
                 Me.daBidderReceiptDetail.SelectCommand.Parameters(0).Value = bidderID
@@ -35,9 +36,9 @@ Partial Friend Class frmArtshow
 				
 				Exit For
 			Catch ex As System.Data.SqlClient.SqlException
-				If ex.Class < 20 Then
+				If ex.Class < 20 Or i = 5 Then
 					MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
-					Exit For
+					Exit Sub
 				End If
 			End Try
 		Next i
@@ -78,6 +79,7 @@ Partial Friend Class frmArtshow
             .pBidderID = bidderID
             .pArtshow = Me
             .ShowDialog(Me)
+            .Dispose()
         End With
 
 
@@ -187,7 +189,7 @@ Partial Friend Class frmArtshow
 				Exit For
 				
 			Catch ex As SqlException
-				If ex.Class < 20 Then
+				If ex.Class < 20 Or i = 5 Then
 					MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
 					Exit For
 				End If
@@ -322,7 +324,7 @@ Partial Friend Class frmArtshow
 				Me.daPaymentStats.Fill(Me.dsArtshow.PaymentStats)
 				Exit For
 			Catch ex As SqlException
-				If ex.Class < 20 Then
+				If ex.Class < 20 Or i = 5 Then
 					MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
 					Exit For
 				End If
@@ -359,7 +361,7 @@ Partial Friend Class frmArtshow
 
                     Exit For
                 Catch sqlEx
-                    If sqlEx.Class < 20 Then
+                    If sqlEx.Class < 20 Or i = 5 Then
                         MsgBox("Caught exception: " & sqlEx.Message & vbCrLf & sqlEx.StackTrace)
                         Exit For
                     End If

@@ -214,7 +214,7 @@ LoadStatsTryAgain:
                 daUncollectedBuyers.Fill(dsArtshow.UncollectedBuyers)
                 Exit For
             Catch ex As SqlException
-                If ex.Class < 20 Then
+                If ex.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " + ex.Message + vbCrLf + ex.StackTrace)
                     Exit For
                 End If
@@ -289,14 +289,13 @@ StatReportTryAgain:
                 daArtshowStats.SelectCommand.Parameters(1).Value = pTaxRate
                 daArtshowStats.SelectCommand.Parameters(2).Value = pCommission
                 daArtshowStats.SelectCommand.Parameters(3).Value = pPrintshopCommission
-                ' If every attempt fails, the report is still built from whatever rows were
-                ' filled.
+                ' After a reported failure no report is built.
                 daArtshowStats.Fill(rptdsStats.ArtshowStats)
                 Exit For
             Catch ex As SqlException
-                If ex.Class < 20 Then
+                If ex.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " + ex.Message + vbCrLf + ex.StackTrace)
-                    Exit For
+                    Exit Sub
                 End If
             End Try
         Next
@@ -346,6 +345,7 @@ TreasReportTryAgain:
                 daArtistControl.SelectCommand.Parameters(1).Value = "%"
                 daArtistControl.SelectCommand.Parameters(2).Value = pCommission
                 daArtistControl.SelectCommand.Parameters(3).Value = pPrintshopCommission
+                rptdsArtist.Clear()
                 daArtistControl.Fill(rptdsArtist.ArtistControl)
                 daArtshowStats.SelectCommand.Parameters(1).Value = pTaxRate
                 daArtshowStats.SelectCommand.Parameters(2).Value = pCommission
@@ -355,9 +355,9 @@ TreasReportTryAgain:
                 daArtshowStats.Fill(rptdsArtist.ArtshowStats)
                 Exit For
             Catch ex As SqlException
-                If ex.Class < 20 Then
+                If ex.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " + ex.Message + vbCrLf + ex.StackTrace)
-                    Exit For
+                    Exit Sub
                 End If
             End Try
         Next

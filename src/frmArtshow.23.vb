@@ -116,7 +116,7 @@ Partial Friend Class frmArtshow
                 dsArtshow.ArtshowConfig.Clear()
                 daConfiguration.Fill(dsArtshow.ArtshowConfig)
             Catch sqlExcept As SqlException
-                If sqlExcept.Class < 20 Then
+                If sqlExcept.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & sqlExcept.Message & ControlChars.CrLf & sqlExcept.StackTrace)
                 Else
                     Continue For
@@ -126,7 +126,8 @@ Partial Friend Class frmArtshow
         Next
 
         ' The configuration is a single row. The table is cleared before each Fill, so row 0
-        ' exists only if a Fill succeeded.
+        ' exists only if a Fill succeeded; otherwise the settings loaded before stay.
+        If dsArtshow.ArtshowConfig.Rows.Count = 0 Then Exit Sub
         dr = CType(dsArtshow.ArtshowConfig.Rows(0), dsArtshow.ArtshowConfigRow)
         ' The configuration is unlocked exactly when lock_key is null. bClockcfg_Click sets the
         ' key to lock and nulls it to unlock, and the Locked column in LoadDatabaseList follows
@@ -191,7 +192,7 @@ Partial Friend Class frmArtshow
             Try
                 nUpdated = daConfiguration.Update(dsArtshow.ArtshowConfig)
             Catch sqlExcept As SqlException
-                If sqlExcept.Class < 20 Then
+                If sqlExcept.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & sqlExcept.Message & ControlChars.CrLf & sqlExcept.StackTrace)
                 Else
                     Continue For
@@ -328,7 +329,7 @@ Partial Friend Class frmArtshow
             Try
                 nUpdated = daConfiguration.Update(dsArtshow.ArtshowConfig)
             Catch sqlExcept As SqlException
-                If sqlExcept.Class < 20 Then
+                If sqlExcept.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & sqlExcept.Message & ControlChars.CrLf & sqlExcept.StackTrace)
                 Else
                     Continue For
@@ -490,7 +491,7 @@ Partial Friend Class frmArtshow
 
                 Next
             Catch sqlExcept As SqlException
-                If sqlExcept.Class < 20 Then
+                If sqlExcept.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & sqlExcept.Message & ControlChars.CrLf & sqlExcept.StackTrace)
                 Else
                     Continue For

@@ -24,16 +24,17 @@ Public Class frmBidderCheckout
         dsCheckout = New dsReportData()
 
         ' Severity 20 and above ends the connection, so those errors are retried up to five times;
-        ' lower severities are shown once and not retried.
+        ' lower severities and the fifth failure are shown once and not retried.
         For iRetries = 1 To 5
             Try
                 pArtshow.daBidderReceipt.SelectCommand.Parameters(1).Value = pArtshow.pTaxRate
                 pArtshow.daBidderReceipt.SelectCommand.Parameters(2).Value = Me.pBidderID
+                dsCheckout.Clear()
                 pArtshow.daBidderReceipt.Fill(dsCheckout.BidderReceipt)
                 pArtshow.daBidderReceiptDetail.SelectCommand.Parameters(0).Value = Me.pBidderID
                 pArtshow.daBidderReceiptDetail.Fill(dsCheckout.BidderReceiptDetail)
             Catch oEx As SqlClient.SqlException
-                If oEx.Class >= 20 Then
+                If oEx.Class >= 20 And iRetries < 5 Then
                     Continue For
                 Else
                     MsgBox("Caught exception: " & oEx.Message & vbCrLf & oEx.StackTrace)
@@ -54,7 +55,11 @@ Public Class frmBidderCheckout
             End If
         Next
 
-        ' Requires the receipt query to return at least one row; Rows(0) throws on an empty table.
+        ' With no receipt row, after a failed fill, the dialog closes.
+        If dsCheckout.BidderReceipt.Rows.Count = 0 Then
+            Me.DialogResult = DialogResult.Cancel
+            Exit Sub
+        End If
         oRBR = dsCheckout.BidderReceipt.Rows(0)
         tBidderID.Text = Me.pBidderID
         tBidderName.Text = oRBR.name
@@ -83,6 +88,7 @@ Public Class frmBidderCheckout
         Dim cmCheckout As SqlClient.SqlCommand
         Dim sType As String
         Dim oEx As SqlClient.SqlException
+        Dim oTx As SqlClient.SqlTransaction = Nothing
 
         If tTellerID.Text = "" Then
             MsgBox("Please enter Teller ID.")
@@ -100,7 +106,11 @@ Public Class frmBidderCheckout
 
             For iRetries = 1 To 5
                 Try
+                    ' The payment and the pieces change together, so a retry records the payment
+                    ' once.
+                    oTx = pArtshow.cnArtshow.BeginTransaction()
                     cmCheckout = pArtshow.cnArtshow.CreateCommand()
+                    cmCheckout.Transaction = oTx
                     cmCheckout.CommandType = CommandType.Text
                     cmCheckout.CommandText = "insert into buyer_payments (teller, buyerid, amount, type, pieces) values (@teller, @buyerid, @amount, @type, @pieces)"
                     cmCheckout.Parameters.AddWithValue("@teller", tTellerID.Text)
@@ -111,18 +121,22 @@ Public Class frmBidderCheckout
                     cmCheckout.Parameters.AddWithValue("@pieces", sPieces)
                     cmCheckout.ExecuteNonQuery()
                     cmCheckout = pArtshow.cnArtshow.CreateCommand()
+                    cmCheckout.Transaction = oTx
                     cmCheckout.CommandType = CommandType.Text
                     ' Only pieces still in state 'S' change; sType is always "P" or "Q".
                     cmCheckout.CommandText = "update pieces set state = '" + sType + "' where state = 'S' and buyerid = @buyerid"
                     cmCheckout.Parameters.AddWithValue("@buyerid", pBidderID)
                     cmCheckout.ExecuteNonQuery()
+                    oTx.Commit()
 
                 Catch oEx
-                    If oEx.Class >= 20 Then
+                    If oEx.Class >= 20 And iRetries < 5 Then
                         Continue For
                     Else
+                        ' A broken connection has rolled the transaction back already.
+                        If oTx IsNot Nothing AndAlso oTx.Connection IsNot Nothing Then oTx.Rollback()
                         MsgBox("Caught exception: " & oEx.Message & vbCrLf & oEx.StackTrace)
-                        Exit For
+                        Exit Sub
                     End If
                 End Try
                 Exit For
@@ -134,7 +148,8 @@ Public Class frmBidderCheckout
             pArtshow.pQuicksale = chkQuicksale.Checked
         End If
 
-        ' bOK has no DialogResult of its own, so this line is what closes the dialog.
+        ' bOK has no DialogResult of its own, so this line is what closes the dialog. After a
+        ' failed save it stays open.
         Me.DialogResult = DialogResult.OK
     End Sub
 End Class

@@ -112,6 +112,7 @@ Partial Class frmDataConfig
         Me.tPassword.Location = New System.Drawing.Point(112, 144)
         Me.tPassword.Name = "tPassword"
         Me.tPassword.TabIndex = 8
+        Me.tPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.tPassword.Text = ""
         '
         'bOK

@@ -242,7 +242,7 @@ Public Class frmPrintshopSale
         gPSnames.DataSource = Nothing
         ' Up to five attempts. Errors below class 20 are shown and stop the loop. Class 20 and
         ' above break the connection, and StateChange reopens it, so those are retried silently.
-        ' After five such failures nothing is reported.
+        ' The fifth such failure is shown too.
         For i = 1 To 5
             Try
                 ' Cleared before each Fill so a retry does not add the artists a second time.
@@ -250,7 +250,7 @@ Public Class frmPrintshopSale
                 daPrintshopArtists.Fill(Me.dsPrintshop.PrintshopArtists)
                 Exit For
             Catch SQLexc As SqlException
-                If SQLexc.Class < 20 Then
+                If SQLexc.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
                     Exit For
                 Else
@@ -294,7 +294,7 @@ Public Class frmPrintshopSale
                 daArtistPrints.Fill(Me.dsPrintshop.ArtistPrints)
                 Exit For
             Catch SQLexc As SqlException
-                If SQLexc.Class < 20 Then
+                If SQLexc.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
                     Exit For
                 Else
@@ -362,9 +362,9 @@ Public Class frmPrintshopSale
                     cmdUpdateNumberSold.ExecuteNonQuery()
                     Exit For
                 Catch SQLexc As SqlException
-                    If SQLexc.Class < 20 Then
+                    If SQLexc.Class < 20 Or j = 5 Then
                         MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
-                        Exit For
+                        Exit Sub
                     Else
                     End If
                 End Try
@@ -382,18 +382,18 @@ Public Class frmPrintshopSale
                 ' registered buyer.
                 cm.CommandText = "insert into buyer_payments (teller, buyerid, amount, type, pieces) values (@teller,'PSHOP',@amount,@type,@pieces)"
                 cm.Parameters.AddWithValue("@teller", tTellerID.Text)
-                ' Rounded to cents to match the total shown on screen, for example 25 at a rate of
-                ' 0.0725 gives 26.8125, stored as 26.81.
-                cm.Parameters.AddWithValue("@amount", Decimal.Round(CDec(nTotalSale * (1 + pArtshow.pTaxRate)), 2))
+                ' Rounded to cents, half away from zero as the total shown on screen, for example 25
+                ' at a rate of 0.0725 gives 26.8125, stored as 26.81, and 15 gives 16.0875, 16.09.
+                cm.Parameters.AddWithValue("@amount", Decimal.Round(CDec(nTotalSale * (1 + pArtshow.pTaxRate)), 2, MidpointRounding.AwayFromZero))
                 cm.Parameters.AddWithValue("@type", cbPaymentType.Text)
                 cm.Parameters.AddWithValue("@pieces", prints)
 
                 cm.ExecuteNonQuery()
                 Exit For
             Catch SQLexc As SqlException
-                If SQLexc.Class < 20 Then
+                If SQLexc.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
-                    Exit For
+                    Exit Sub
                 Else
                 End If
             End Try
@@ -466,7 +466,8 @@ Public Class frmPrintshopSale
     End Sub
 
     Private Sub bDelPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bDelPrint.Click
-        ' find the selected item
+        ' find the selected item; an empty list has none
+        If dvPrintsSold.Count = 0 Then Exit Sub
         Dim artistid As String = CType(gPrintshopItems(gPrintshopItems.CurrentRowIndex, 0), String)
         Dim printno As Integer = CType(gPrintshopItems(gPrintshopItems.CurrentRowIndex, 1), Integer)
 

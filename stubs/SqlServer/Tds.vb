@@ -1,4 +1,4 @@
-' Stand-in for Microsoft SQL Server: one client connection speaking TDS 7.x (PRELOGIN, LOGIN7,
+' Stand-in for Microsoft SQL Server: one client connection speaking TDS 7.x (PRELOGIN, LOGIN7, transactions,
 ' SQL batches, RPC requests) and the tokens of its answers.
 Partial Class Session
     Private ReadOnly C As TcpClient, S As NetworkStream
@@ -29,6 +29,7 @@ Partial Class Session
                         Case 1 : Batch(Encoding.Unicode.GetString(d, Hdr(d), d.Length - Hdr(d)))
                         Case 3 : Rpc(d)
                         Case 6 : Done(&HFD, &H20, 0, 0) ' attention
+                        Case 14 : Tm(BitConverter.ToUInt16(d, Hdr(d)))
                     End Select
                 End SyncLock
                 Send()
@@ -37,6 +38,11 @@ Partial Class Session
         Catch ex As Exception
             Console.Error.WriteLine(ex.Message)
         Finally
+            If InTx Then
+                SyncLock Lk
+                    Tm(8)
+                End SyncLock
+            End If
             C.Close()
         End Try
     End Sub
@@ -277,6 +283,20 @@ Partial Class Session
     Private Sub Done(tok As Byte, st As Integer, cmd As Integer, n As Long)
         W.Write(tok) : W.Write(CUShort(st)) : W.Write(CUShort(cmd))
         If V72 Then W.Write(n) Else W.Write(CInt(n))
+    End Sub
+
+    ' A transaction manager request: begin (5), commit (7) or roll back (8) the session's
+    ' transaction on its database file; the answer names it by the session id.
+    Private InTx As Boolean
+    Private Sub Tm(k As Integer)
+        Using cmd = Cn.CreateCommand()
+            cmd.CommandText = If(k = 5, "BEGIN", If(k = 7, "COMMIT", "ROLLBACK"))
+            cmd.ExecuteNonQuery()
+        End Using
+        InTx = (k = 5)
+        W.Write(CByte(&HE3)) : W.Write(CUShort(11)) : W.Write(CByte(If(k = 5, 8, k + 2)))
+        If k = 5 Then W.Write(CByte(8)) : W.Write(CLng(Id)) : W.Write(CByte(0)) Else W.Write(CByte(0)) : W.Write(CByte(8)) : W.Write(CLng(Id))
+        Done(&HFD, 0, 0, 0)
     End Sub
 
     Private Sub Env(ty As Byte, nv As String, ov As String)
