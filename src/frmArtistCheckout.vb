@@ -17,7 +17,7 @@ Partial Public Class frmArtistCheckout
     Private Sub frmArtistCheckout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Dim lCmd As System.Data.SqlClient.SqlCommand
-        Dim lReader As SqlClient.SqlDataReader
+        Dim lReader As SqlClient.SqlDataReader = Nothing
 
         For i = 1 To 5
             Try

@@ -787,6 +787,7 @@ Partial Friend Class frmArtshow
         Me.tCpassword.Location = New System.Drawing.Point(96, 128)
         Me.tCpassword.Name = "tCpassword"
         Me.tCpassword.TabIndex = 4
+        Me.tCpassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.tCpassword.Text = ""
         '
         'tCusername

@@ -185,6 +185,40 @@ Public Class BidderTests
         Assert.IsEmpty(Errors)
     End Sub
 
+    ' A checkout whose save fails records nothing, keeps the saved preferences and stays open; one
+    ' whose receipt cannot be read closes.
+    <Test>
+    Public Sub CheckoutThatFailsRecordsNothing()
+        SeedBidders()
+        Form.tBsearch.Text = "B2"
+        Pump()
+        Dim result As DialogResult = DialogResult.Abort
+        Answer(Function(f)
+                   Dim c As frmBidderCheckout = CType(f, frmBidderCheckout)
+                   Exec("DROP TABLE dbo.pieces")
+                   c.tTellerID.Text = "T9"
+                   c.BeginInvoke(New MethodInvoker(Sub()
+                                                       CallHandler("bOK_Click", c)
+                                                       result = c.DialogResult
+                                                       c.DialogResult = DialogResult.Cancel
+                                                   End Sub))
+                   Return True
+               End Function)
+        Answer(Function(f) Reply(f, DialogResult.OK))
+        CallHandler("bBcheckout_Click")
+        Pump(300)
+        Assert.AreEqual(DialogResult.None, result)
+        StringAssert.StartsWith("Caught exception", Messages(0))
+        Assert.AreEqual(0, Scalar("SELECT COUNT(*) FROM dbo.buyer_payments"))
+        Assert.AreNotEqual("T9", Form.pTellerID)
+
+        Answer(Function(f) Reply(f, DialogResult.OK))
+        CallHandler("bBcheckout_Click")
+        Pump(300)
+        StringAssert.StartsWith("Caught exception", Messages(1))
+        Assert.IsEmpty(Errors)
+    End Sub
+
     Private Sub SeedPayments()
         Exec("INSERT INTO dbo.bidders (bidderid, lastname, firstname) VALUES ('B0001', 'Smith', 'Ann')")
         Exec("INSERT INTO dbo.buyer_payments (teller, buyerid, amount, type) VALUES ('T1', 'B0001', 10, 'Cash')")

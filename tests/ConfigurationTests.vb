@@ -82,6 +82,7 @@ Public Class ConfigurationTests
         Assert.IsTrue(Form.cbCshowmedium.Checked And Form.cbCshowprintshop.Checked And Form.cbCshowartistalley.Checked And Form.cbCallowdeleteartist.Checked)
         Assert.IsTrue(Form.grpCfees.Enabled And Form.grpCoptions.Enabled And Form.bCupdate.Enabled And Form.grpCprintshop.Enabled)
         Assert.AreEqual("Lock", Form.bClockcfg.Text)
+        Assert.AreEqual("*"c, Form.tCpassword.PasswordChar)
         Assert.IsEmpty(Errors)
     End Sub
 
@@ -218,6 +219,21 @@ Public Class ConfigurationTests
         StringAssert.StartsWith("Error updating Data Location", Messages(0))
         Assert.AreEqual(ConnectionState.Open, Form.cnArtshow.State)
         Assert.AreEqual(Harness.Password, GetSetting("Artshow", "DataEnv", "Password"))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    ' Job 5: a database with no configuration shows its errors and keeps the configuration in use
+    <Test>
+    Public Sub ConnectToADatabaseWithoutConfigurationKeepsTheOneInUse()
+        Exec(Db, "CREATE DATABASE [NoConfig]")
+        ShowConfiguration()
+        Form.tCdatabase.Text = "NoConfig"
+        For i As Integer = 1 To 40
+            Answer(Function(f) Reply(f, DialogResult.OK))
+        Next
+        CallHandler("bCDBupdate_Click")
+        StringAssert.StartsWith("Caught exception", Messages(0))
+        Assert.AreEqual("Art Show", Form.pConName)
         Assert.IsEmpty(Errors)
     End Sub
 

@@ -416,4 +416,19 @@ Public Class PiecesTests
         Assert.AreEqual("R", Form.dsArtshow.ArtistPieces.FindByartistidpieceno(aid, 4).state)
         Assert.IsEmpty(Errors)
     End Sub
+
+    <Test>
+    Public Sub CheckoutOfAnArtistGoneFromTheShowShowsNoCounts()
+        NewArtist("Smith", "Sam")
+        OpenPieces()
+        Harness.Scalar(Db, "EXEC sp_drop_artist 'A001'")
+        Dim shown As String = Nothing
+        Answer(Function(f)
+                   shown = CType(f, frmArtistCheckout).tArtistName.Text & CType(f, frmArtistCheckout).tNumSold.Text
+                   Return Reply(f, DialogResult.Cancel)
+               End Function)
+        CallHandler("bPcheckout_Click")
+        Assert.AreEqual("", shown)
+        Assert.IsEmpty(Errors)
+    End Sub
 End Class

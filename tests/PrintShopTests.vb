@@ -47,8 +47,10 @@ Public Class PrintShopTests
     <Test>
     Public Sub ListsPrintShopArtistsAndSearchesByNameOrId()
         SeedArtists()
+        ' An artist with no last name is passed over by the search.
+        Harness.Scalar(Db, "insert into dbo.artinfo (firstname, type, releaseaddr, releaseinet) values ('Ed', 'F', 0, 0); exec dbo.sp_add_artist 5; update dbo.artists set printshop = 1 where artistid = 'A005'")
         OpenTab()
-        Assert.AreEqual(3, Rows(Form.gPSpsnames))
+        Assert.AreEqual(4, Rows(Form.gPSpsnames))
         Form.tPSsearch.Text = "baker"
         Pump()
         Assert.AreEqual("A002", Form.gPSpsnames(Form.gPSpsnames.CurrentRowIndex, 0))
@@ -202,6 +204,37 @@ Public Class PrintShopTests
         Dim receipt As String() = NewPrints(before)
         StringAssert.StartsWith("crPrintshopReceipt", receipt(0))
         StringAssert.Contains("Castle", receipt(0))
+        Assert.IsEmpty(Errors)
+    End Sub
+
+    ' A sale whose payment cannot be saved keeps the dialog open; Delete Print with no print in
+    ' the sale does nothing.
+    <Test>
+    Public Sub SaleThatCannotBeSavedStaysOpen()
+        SeedArtists()
+        OpenTab()
+        Harness.Scalar(Db, "drop table dbo.buyer_payments")
+        Dim result As DialogResult = DialogResult.Abort
+        Answer(Function(f)
+                   Dim s As frmPrintshopSale = CType(f, frmPrintshopSale)
+                   s.BeginInvoke(New MethodInvoker(
+                       Sub()
+                           Try
+                               CallHandler("bDelPrint_Click", s)
+                               CallHandler("bAddPrint_Click", s)
+                               s.tTellerID.Text = "T1"
+                               Answer(Function(m) Reply(m, DialogResult.OK))
+                               CallHandler("bOK_Click", s)
+                               result = s.DialogResult
+                           Finally
+                               CallHandler("bCancel_Click", s)
+                           End Try
+                       End Sub))
+                   Return True
+               End Function)
+        CallHandler("bPSsellprints_Click")
+        Assert.AreEqual(DialogResult.None, result)
+        StringAssert.StartsWith("Caught exception", Messages(0))
         Assert.IsEmpty(Errors)
     End Sub
 

@@ -32,6 +32,7 @@ Public Class StartTests
         frmArtshow.Main()
         Pump()
         Assert.IsInstanceOf(Of frmDataConfig)(shown)
+        Assert.AreEqual("*"c, CType(shown, frmDataConfig).tPassword.PasswordChar)
         Assert.AreEqual("NONE", GetSetting("Artshow", "DataEnv", "DataSource", "NONE"))
     End Sub
 
