@@ -1,5 +1,5 @@
-' Stand-in for Microsoft SQL Server: one client connection speaking TDS 7.x (PRELOGIN, LOGIN7, transactions,
-' SQL batches, RPC requests) and the tokens of its answers.
+' Stand-in for Microsoft SQL Server: one client connection speaking TDS 7.x (PRELOGIN, LOGIN7,
+' SQL batches, RPC requests, transaction requests) and the tokens of its answers.
 Partial Class Session
     Private ReadOnly C As TcpClient, S As NetworkStream
     Private ReadOnly Out As New MemoryStream, W As BinaryWriter
@@ -289,14 +289,20 @@ Partial Class Session
     ' transaction on its database file; the answer names it by the session id.
     Private InTx As Boolean
     Private Sub Tm(k As Integer)
-        Using cmd = Cn.CreateCommand()
-            cmd.CommandText = If(k = 5, "BEGIN", If(k = 7, "COMMIT", "ROLLBACK"))
-            cmd.ExecuteNonQuery()
-        End Using
-        InTx = (k = 5)
-        W.Write(CByte(&HE3)) : W.Write(CUShort(11)) : W.Write(CByte(If(k = 5, 8, k + 2)))
-        If k = 5 Then W.Write(CByte(8)) : W.Write(CLng(Id)) : W.Write(CByte(0)) Else W.Write(CByte(0)) : W.Write(CByte(8)) : W.Write(CLng(Id))
-        Done(&HFD, 0, 0, 0)
+        Dim st = 0
+        Try
+            Using cmd = Cn.CreateCommand()
+                cmd.CommandText = If(k = 5, "BEGIN", If(k = 7, "COMMIT", "ROLLBACK"))
+                cmd.ExecuteNonQuery()
+            End Using
+            InTx = (k = 5)
+            W.Write(CByte(&HE3)) : W.Write(CUShort(11)) : W.Write(CByte(If(k = 5, 8, k + 2)))
+            If k = 5 Then W.Write(CByte(8)) : W.Write(CLng(Id)) : W.Write(CByte(0)) Else W.Write(CByte(0)) : W.Write(CByte(8)) : W.Write(CLng(Id))
+        Catch ex As Exception
+            Fault(ex)
+            st = 2
+        End Try
+        Done(&HFD, st, 0, 0)
     End Sub
 
     Private Sub Env(ty As Byte, nv As String, ov As String)
