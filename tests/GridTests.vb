@@ -140,22 +140,6 @@ Public Class GridTests
 
     Private Const TwoPrintArtists As String = "INSERT INTO dbo.artinfo (lastname, firstname, type, releaseaddr, releaseinet) VALUES ('Carter', 'Cal', 'F', 0, 0); EXEC sp_add_artist 2; UPDATE dbo.artists SET printshop = 1; INSERT INTO dbo.prints (artistid, printno, description, medium, numberofcopies, numbersold, price) VALUES ('A001', 1, 'Harbor', 'Ink', 5, 0, 10), ('A001', 2, 'Gull', 'Ink', 5, 0, 20), ('A002', 1, 'Lone', 'Ink', 5, 0, 40)"
 
-    ''' <summary>Opens Sell Prints, works the dialog, and cancels the sale.</summary>
-    Private Sub InSaleDialog(ByVal work As Action(Of frmPrintshopSale))
-        Answer(Function(f)
-                   Dim s As frmPrintshopSale = CType(f, frmPrintshopSale)
-                   s.BeginInvoke(New MethodInvoker(Sub()
-                                                       Try
-                                                           work(s)
-                                                       Finally
-                                                           CallHandler("bCancel_Click", s)
-                                                       End Try
-                                                   End Sub))
-                   Return True
-               End Function)
-        CallHandler("bPSsellprints_Click")
-    End Sub
-
     <Test>
     Public Sub SalePrintsListTakesAClickAfterAnArtistWithFewerPrints()
         Given(Baker & TwoPrintArtists, Form.tabArtshow_PrintShop)

@@ -223,6 +223,22 @@ Public MustInherit Class ProgramTest
         Return If(m.GetParameters().Length = 2, args(1), result)
     End Function
 
+    ''' <summary>Opens Sell Prints, works the dialog, and cancels the sale.</summary>
+    Protected Sub InSaleDialog(ByVal work As Action(Of frmPrintshopSale))
+        Answer(Function(f)
+                   Dim s As frmPrintshopSale = CType(f, frmPrintshopSale)
+                   s.BeginInvoke(New MethodInvoker(Sub()
+                                                       Try
+                                                           work(s)
+                                                       Finally
+                                                           CallHandler("bCancel_Click", s)
+                                                       End Try
+                                                   End Sub))
+                   Return True
+               End Function)
+        CallHandler("bPSsellprints_Click")
+    End Sub
+
     Protected Function Field(Of T)(ByVal name As String, Optional ByVal target As Object = Nothing) As T
         If target Is Nothing Then target = Form
         Return CType(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target), T)

@@ -215,24 +215,14 @@ Public Class PrintShopTests
         OpenTab()
         Harness.Scalar(Db, "drop table dbo.buyer_payments")
         Dim result As DialogResult = DialogResult.Abort
-        Answer(Function(f)
-                   Dim s As frmPrintshopSale = CType(f, frmPrintshopSale)
-                   s.BeginInvoke(New MethodInvoker(
-                       Sub()
-                           Try
-                               CallHandler("bDelPrint_Click", s)
-                               CallHandler("bAddPrint_Click", s)
-                               s.tTellerID.Text = "T1"
-                               Answer(Function(m) Reply(m, DialogResult.OK))
-                               CallHandler("bOK_Click", s)
-                               result = s.DialogResult
-                           Finally
-                               CallHandler("bCancel_Click", s)
-                           End Try
-                       End Sub))
-                   Return True
-               End Function)
-        CallHandler("bPSsellprints_Click")
+        InSaleDialog(Sub(s)
+                         CallHandler("bDelPrint_Click", s)
+                         CallHandler("bAddPrint_Click", s)
+                         s.tTellerID.Text = "T1"
+                         Answer(Function(m) Reply(m, DialogResult.OK))
+                         CallHandler("bOK_Click", s)
+                         result = s.DialogResult
+                     End Sub)
         Assert.AreEqual(DialogResult.None, result)
         StringAssert.StartsWith("Caught exception", Messages(0))
         Assert.IsEmpty(Errors)
