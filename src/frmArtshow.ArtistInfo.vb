@@ -1,10 +1,474 @@
 Option Strict Off
 Option Explicit On
 Imports CrystalDecisions.CrystalReports.Engine
+Imports System.Data.SqlClient
 Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
-	
-	
+
+    Private Sub InitArtistInfoPage(ByVal bInit As Boolean)
+        Dim bnd As Binding
+        Dim col As DataGridTextBoxColumn
+        Dim ts As DataGridTableStyle
+        Dim iRetry As Integer
+
+        If bInit Then
+            'artist names grid
+            ts = New DataGridTableStyle
+            ts.MappingName = "ArtistNames"
+            ts.RowHeaderWidth = 15
+            ts.GridLineColor = System.Drawing.SystemColors.ControlDarkDark
+
+            col = New DataGridTextBoxColumn
+            col.MappingName = "ainfoid"
+            col.HeaderText = "Artist Info ID"
+            ' Width 0 hides the id column but keeps it as column 0. LoadArtistInfo reads the id by
+            ' that index, and UpdateArtistInfo reads first and last name as columns 1 and 2.
+            col.Width = 0
+            col.NullText = ""
+            ts.GridColumnStyles.Add(col)
+
+            col = New DataGridTextBoxColumn
+            col.MappingName = "firstname"
+            col.HeaderText = "First Name"
+            col.Width = 92
+            col.NullText = ""
+            ts.GridColumnStyles.Add(col)
+
+            col = New DataGridTextBoxColumn
+            col.MappingName = "lastname"
+            col.HeaderText = "Last Name"
+            col.NullText = ""
+            col.Width = 95
+            ts.GridColumnStyles.Add(col)
+
+            gAIanames.TableStyles.Add(ts)
+
+            'artist payments grid
+            ts = New DataGridTableStyle
+            ts.MappingName = "ArtistPayments"
+            ts.RowHeaderWidth = 15
+            ts.GridLineColor = System.Drawing.SystemColors.ControlDarkDark
+
+            col = New DataGridTextBoxColumn
+            col.MappingName = "amount"
+            col.HeaderText = "Amount"
+            col.Alignment = HorizontalAlignment.Right
+            col.Format = "c"
+            col.NullText = ""
+            col.Width = 75
+            ts.GridColumnStyles.Add(col)
+
+            col = New DataGridTextBoxColumn
+            col.MappingName = "type"
+            col.HeaderText = "Payment Type"
+            col.NullText = ""
+            col.Width = 100
+            ts.GridColumnStyles.Add(col)
+
+            col = New DataGridTextBoxColumn
+            col.MappingName = "received"
+            col.HeaderText = "Received"
+            col.Format = "g"
+            col.NullText = ""
+            col.Width = 120
+            ts.GridColumnStyles.Add(col)
+
+            gAIpayments.TableStyles.Add(ts)
+
+            'currency formatting of bound text boxes
+            bnd = tAIretpostage.DataBindings(0)
+            AddHandler bnd.Format, AddressOf DecimalToCurrencyString
+            AddHandler bnd.Parse, AddressOf CurrencyStringToDecimal
+            bnd = tAIaward.DataBindings(0)
+            AddHandler bnd.Format, AddressOf DecimalToCurrencyString
+            AddHandler bnd.Parse, AddressOf CurrencyStringToDecimal
+            bnd = tAIadjust.DataBindings(0)
+            AddHandler bnd.Format, AddressOf DecimalToCurrencyString
+            AddHandler bnd.Parse, AddressOf CurrencyStringToDecimal
+
+            AddHandler Me.dsArtshow.ArtistPayments.RowChanged, AddressOf UpdateTotalPayments
+            ' A payment removed before it was saved raises no RowChanged.
+            AddHandler Me.dsArtshow.ArtistPayments.RowDeleted, AddressOf UpdateTotalPayments
+            AddHandler tAIsearch.TextChanged, AddressOf tAIsearch_TextChanged
+        End If
+
+        bAIdelete.Enabled = pAllowDeleteArtist
+        dvArtistPayments.AllowDelete = pAllowDeletePayment
+        ' With delete rights the list starts with all artists, otherwise only artists in the show.
+        ' The button text names the mode a click will switch to.
+        If pAllowDeleteArtist Then
+            fAInameFilter = False
+            bAInameFilter.Text = "Show"
+        Else
+            fAInameFilter = True
+            bAInameFilter.Text = "All"
+        End If
+
+        ' There are up to five attempts. Errors below severity 20 are shown once and end the loop.
+        ' Severity 20 and above are fatal errors that usually drop the connection. StateChange
+        ' reopens it and the loop retries silently. The fifth such failure is shown too.
+        For iRetry = 1 To 5
+            Try
+                Me.dsArtshow.ArtistType.Clear()
+                daArtistType.Fill(Me.dsArtshow.ArtistType)
+                Exit For
+            Catch sqlerror As SqlException
+                If sqlerror.Class < 20 Or iRetry = 5 Then
+                    MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
+                    Exit For
+                End If
+            End Try
+        Next
+
+        UpdateArtistNames()
+    End Sub
+
+    Private Sub LoadArtistInfo()
+        Dim iRetry As Integer
+        ' Mono's DataGrid breaks on a Fill into its empty list, so then it is bound again after the Fill.
+        Dim fEmpty As Boolean = (Me.dsArtshow.ArtistNames.Count = 0)
+
+        If fEmpty Then gAIanames.DataSource = Nothing
+        For iRetry = 1 To 5
+            Try
+                If fAInameFilter Then
+                    daArtistNamesInShow.Fill(Me.dsArtshow.ArtistNames)
+                Else
+                    daArtistNames.Fill(Me.dsArtshow.ArtistNames)
+                End If
+                Exit For
+            Catch sqlerror As SqlException
+                If sqlerror.Class < 20 Or iRetry = 5 Then
+                    MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
+                    Exit For
+                End If
+            End Try
+        Next
+        If fEmpty Then gAIanames.DataSource = dvArtistNames
+
+        ' CurrentRowIndex is -1 when the grid has no rows.
+        If gAIanames.CurrentRowIndex >= 0 And gAIanames.BindingContext(gAIanames.DataSource, gAIanames.DataMember).Count > 0 Then
+            UpdateAIFields(CInt(gAIanames(gAIanames.CurrentRowIndex, 0)))
+            gAIanames.Select(gAIanames.CurrentRowIndex)
+        End If
+
+        ' This reselects the artist whose names were captured at the end of the last
+        ' UpdateArtistInfo.
+        If Not bInitializing Then
+            FindInfoArtist(sCurrentArtistLast, sCurrentArtistFirst)
+        End If
+    End Sub
+
+    Private Sub UpdateArtistInfo()
+        Dim cm As CurrencyManager
+        Dim cmd As SqlCommand
+        Dim iRows As Integer
+        Dim iRetry As Integer
+        Dim fMatch As Boolean
+        Dim fEmpty As Boolean
+        Dim i As Integer
+
+        ' A reentrant call returns at once. The flag is cleared in Finally even when a
+        ' DataException ends the update.
+        If bAIInUpdate Then Exit Sub
+
+        Try
+            bAIInUpdate = True
+
+            For iRetry = 1 To 5
+                Try
+                    ' EndCurrentEdit pushes an edit still in progress in a bound control into the
+                    ' row. Without it, that edit would not reach Update.
+                    cm = CType(Me.BindingContext(Me.dsArtshow, "ArtistInfo"), CurrencyManager)
+                    cm.EndCurrentEdit()
+                    iRows = daArtistInfo.Update(Me.dsArtshow.ArtistInfo)
+                    cm = CType(Me.BindingContext(Me.dsArtshow, "ArtistShowInfo"), CurrencyManager)
+                    cm.EndCurrentEdit()
+                    iRows = iRows + daArtistShowInfo.Update(Me.dsArtshow.ArtistShowInfo)
+                    iRows = iRows + daArtistPayments.Update(Me.dsArtshow.ArtistPayments)
+                    ' The names list is refilled so that a new or renamed artist is present for
+                    ' the match below. Mono's DataGrid breaks on a Fill into its empty list, and
+                    ' a new artist's row moves its current row while the Fill's reader is open, so
+                    ' then it is bound again after the Fill.
+                    fEmpty = (Me.dsArtshow.ArtistNames.Count = 0) Or bAIAddingArtist
+                    If fEmpty Then gAIanames.DataSource = Nothing
+                    If fAInameFilter Then
+                        daArtistNamesInShow.Fill(Me.dsArtshow.ArtistNames)
+                    Else
+                        daArtistNames.Fill(Me.dsArtshow.ArtistNames)
+                    End If
+                    If fEmpty Then gAIanames.DataSource = dvArtistNames
+                    ' A list of the show lacks a new artist, so then its database id is read by name.
+                    If bAIAddingArtist And fAInameFilter Then
+                        cmd = cnArtshow.CreateCommand()
+                        cmd.CommandText = "SELECT MAX(ainfoid) FROM dbo.artinfo WHERE lastname = @lastname AND firstname = @firstname"
+                        cmd.Parameters.AddWithValue("@lastname", Me.dsArtshow.ArtistInfo(0).lastname)
+                        cmd.Parameters.AddWithValue("@firstname", Me.dsArtshow.ArtistInfo(0).firstname)
+                        UpdateAIFields(cmd.ExecuteScalar())
+                    End If
+                    Exit For
+                Catch sqlerror As SqlException
+                    If sqlerror.Class < 20 Or iRetry = 5 Then
+                        MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
+                        Exit For
+                    End If
+                End Try
+            Next
+
+            'select the newly added artist in the names grid
+            If bAIAddingArtist Then
+                ' ArtistInfo holds the single artist being edited as row 0. A null name matches
+                ' only a null name. With duplicate names, the first matching row is selected. If
+                ' ArtistInfo is empty, row 0 is selected.
+                fMatch = False
+                i = 0
+                For i = 0 To gAIanames.BindingContext(Me.dsArtshow.ArtistNames).Count - 1
+                    If Me.dsArtshow.ArtistInfo.Rows.Count = 0 Then
+                        gAIanames.CurrentRowIndex = i
+                        Exit For
+                    End If
+                    If gAIanames(i, 1).GetType() Is GetType(DBNull) Then
+                        fMatch = Me.dsArtshow.ArtistInfo(0).IsfirstnameNull()
+                    ElseIf Not Me.dsArtshow.ArtistInfo(0).IsfirstnameNull() Then
+                        fMatch = (gAIanames(i, 1) = Me.dsArtshow.ArtistInfo(0).firstname)
+                    End If
+                    If fMatch Then
+                        If gAIanames(i, 2).GetType() Is GetType(DBNull) Then
+                            fMatch = Me.dsArtshow.ArtistInfo(0).IslastnameNull()
+                        ElseIf Not Me.dsArtshow.ArtistInfo(0).IslastnameNull() Then
+                            fMatch = (gAIanames(i, 2) = Me.dsArtshow.ArtistInfo(0).lastname)
+                        Else
+                            fMatch = False
+                        End If
+                    End If
+                    If fMatch Then
+                        gAIanames.CurrentRowIndex = i
+                        Exit For
+                    End If
+                Next
+                bAIAddingArtist = False
+            End If
+        Catch dataerror As DataException
+            MsgBox("Update Failed: " & dataerror.Message)
+        Finally
+            bAIInUpdate = False
+        End Try
+
+        ' These are taken from the text boxes after the save and used by LoadArtistInfo to find
+        ' the artist again.
+        sCurrentArtistLast = tAIlastname.Text
+        sCurrentArtistFirst = tAIfirstname.Text
+    End Sub
+
+    Private Sub bAInameFilter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bAInameFilter.Click
+        If bAInameFilter.Text = "Show" Then
+            fAInameFilter = True
+            bAInameFilter.Text = "All"
+        Else
+            fAInameFilter = False
+            bAInameFilter.Text = "Show"
+        End If
+        UpdateArtistNames()
+    End Sub
+
+    Private Sub bAIaddnew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bAIaddnew.Click
+        Dim cm As CurrencyManager
+
+        ' The current artist is saved before the single-row ArtistInfo table is cleared for the
+        ' blank entry.
+        UpdateArtistInfo()
+        Me.dsArtshow.ArtistInfo.Clear()
+        Me.dsArtshow.ArtistInfo.AddArtistInfoRow("", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "F", False, False)
+        cm = CType(Me.BindingContext(Me.dsArtshow, "ArtistInfo"), CurrencyManager)
+        cm.Refresh()
+        ShowAIShowFields(False)
+        ' This makes the next UpdateArtistInfo select the newly saved artist in the names grid.
+        bAIAddingArtist = True
+    End Sub
+
+    Private Sub bAIaddshow_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bAIaddshow.Click
+        UpdateArtistInfo()
+
+        ' The id is read after the save, so a new artist has its database id here.
+        Dim ainfoid As Integer = Me.dsArtshow.ArtistInfo(0).ainfoid
+        Dim cmd As SqlCommand
+        Dim iResult As Integer
+        Dim iRetry As Integer
+
+        ' The button caption decides between adding and dropping. Dropping needs delete rights and
+        ' a confirmation.
+        If bAIaddshow.Text = "Add Artist to Show" Then
+            cmd = cnArtshow.CreateCommand()
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.CommandText = "sp_add_artist"
+            cmd.Parameters.Add("@ainfoid", ainfoid)
+        Else
+            If Not pAllowDeleteArtist Then
+                MsgBox("Drop Artist from Show not allowed", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            iResult = MsgBox("Are you sure you want to drop " & tAIfirstname.Text & " " & tAIlastname.Text & " from the Show?", MsgBoxStyle.YesNo)
+            If iResult = MsgBoxResult.No Then Exit Sub
+            cmd = cnArtshow.CreateCommand()
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.CommandText = "sp_drop_artist"
+            cmd.Parameters.Add("@artistid", Me.dsArtshow.ArtistShowInfo(0).artistid)
+        End If
+
+        ' The same command object is reused on every attempt. After it succeeds, the artist's
+        ' fields and the show names list are reloaded.
+        For iRetry = 1 To 5
+            Try
+                iResult = cmd.ExecuteNonQuery()
+                UpdateAIFields(ainfoid)
+                ' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter
+                ' list; the list is cleared while bound, which unselects them.
+                Me.dsArtshow.ArtistShowNames.Clear()
+                ' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+                gPsnames.DataSource = Nothing
+                daArtistShowNames.Fill(Me.dsArtshow.ArtistShowNames)
+                gPsnames.DataSource = dvArtistShowNames
+                ' A list of the show gets the added artist, and stays on the artist.
+                If fAInameFilter Then
+                    gAIanames.DataSource = Nothing
+                    daArtistNamesInShow.Fill(Me.dsArtshow.ArtistNames)
+                    gAIanames.DataSource = dvArtistNames
+                    FindInfoArtist(tAIlastname.Text, tAIfirstname.Text)
+                End If
+                Exit For
+            Catch sqlerror As SqlException
+                If sqlerror.Class < 20 Or iRetry = 5 Then
+                    MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
+                    Exit For
+                End If
+            End Try
+        Next
+    End Sub
+
+    Private Sub bAIdelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bAIdelete.Click
+        If Not pAllowDeleteArtist Then
+            MsgBox("Delete Artist not allowed", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        Dim ainfoid As Integer = Me.dsArtshow.ArtistInfo(0).ainfoid
+        Dim iResult As Integer
+        Dim iRetry As Integer
+        Dim cmd As SqlCommand
+
+        iResult = MsgBox("Are you sure you want to delete " & tAIfirstname.Text & " " & tAIlastname.Text & "?", MsgBoxStyle.YesNo)
+        If iResult = MsgBoxResult.No Then Exit Sub
+
+        For iRetry = 1 To 5
+            Try
+                ' Here the command is built fresh on each attempt.
+                cmd = cnArtshow.CreateCommand()
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.CommandText = "sp_delete_artist"
+                cmd.Parameters.Add("@ainfoid", ainfoid)
+                iResult = cmd.ExecuteNonQuery()
+                Exit For
+            Catch sqlerror As SqlException
+                If sqlerror.Class < 20 Or iRetry = 5 Then
+                    MsgBox("Caught exception: " & sqlerror.Message & vbCrLf & sqlerror.StackTrace)
+                    Exit For
+                End If
+            End Try
+        Next
+
+        ' The deleted artist's rows are dropped, so that reselecting an artist saves nothing for them
+        ' (under Mono the bound current row counts as changed).
+        Me.dsArtshow.ArtistInfo.Clear()
+        Me.dsArtshow.ArtistShowInfo.Clear()
+        Me.dsArtshow.ArtistPayments.Clear()
+        UpdateArtistNames()
+    End Sub
+
+    Private Sub bAIupdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bAIupdate.Click
+        UpdateArtistInfo()
+    End Sub
+
+    Private Sub bAIaddpayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bAIaddpayment.Click
+        ' The new payment starts at zero with an empty type and the current time. It reaches the
+        ' database on the next UpdateArtistInfo.
+        ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+        gAIpayments.DataSource = Nothing
+        Me.dsArtshow.ArtistPayments.AddArtistPaymentsRow(Me.dsArtshow.ArtistShowInfo(0).artistid, Decimal.Zero, "", Now)
+        gAIpayments.DataSource = dvArtistPayments
+    End Sub
+
+    ' The given INSERT does not read back the new payment's id, so the row kept its temporary id and
+    ' a later UPDATE or DELETE of it matched no row; the row takes the id from @@IDENTITY.
+    Private Sub daArtistPayments_RowUpdated(ByVal sender As Object, ByVal e As SqlRowUpdatedEventArgs) Handles daArtistPayments.RowUpdated
+        If e.StatementType <> StatementType.Insert Or e.Status <> UpdateStatus.Continue Then Exit Sub
+        Me.dsArtshow.ArtistPayments.paymentidColumn.ReadOnly = False
+        e.Row("paymentid") = New SqlCommand("SELECT @@IDENTITY", cnArtshow).ExecuteScalar()
+        Me.dsArtshow.ArtistPayments.paymentidColumn.ReadOnly = True
+    End Sub
+
+    Private Sub tAIpanels_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIpanels.Validating
+        ' Cancelling keeps focus in the box with its text selected, and fees are recalculated only
+        ' for numeric input.
+        If Not IsNumeric(tAIpanels.Text) Then
+            MsgBox("Please enter a valid number")
+            tAIpanels.SelectionStart = 0
+            tAIpanels.SelectionLength = Len(tAIpanels.Text)
+            eventArgs.Cancel = True
+        Else
+            UpdateAIFees()
+        End If
+    End Sub
+
+    Private Sub tAItables_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAItables.Validating
+        If Not IsNumeric(tAItables.Text) Then
+            MsgBox("Please enter a valid number")
+            tAItables.SelectionStart = 0
+            tAItables.SelectionLength = Len(tAItables.Text)
+            eventArgs.Cancel = True
+        Else
+            UpdateAIFees()
+        End If
+    End Sub
+
+    Private Sub tAIprints_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIprints.Validating
+        If Not IsNumeric(tAIprints.Text) Then
+            MsgBox("Please enter a valid number")
+            tAIprints.SelectionStart = 0
+            tAIprints.SelectionLength = Len(tAIprints.Text)
+            eventArgs.Cancel = True
+        Else
+            UpdateAIFees()
+        End If
+    End Sub
+
+    Private Sub tAIalley_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIalley.Validating
+        If Not IsNumeric(tAIalley.Text) Then
+            MsgBox("Please enter a valid number")
+            tAIalley.SelectionStart = 0
+            tAIalley.SelectionLength = Len(tAIalley.Text)
+            eventArgs.Cancel = True
+        Else
+            UpdateAIFees()
+        End If
+    End Sub
+
+    Private Sub cbAImailin_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles cbAImailin.Validating
+        UpdateAIFees()
+    End Sub
+
+    Private Sub tAIaward_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIaward.Validating
+        ' This field feeds the fee balance, not the fees, so UpdateFeeBalance is called instead of
+        ' UpdateAIFees.
+        If Not IsNumeric(tAIaward.Text) Then
+            MsgBox("Please enter a valid number")
+            tAIaward.SelectionStart = 0
+            tAIaward.SelectionLength = Len(tAIaward.Text)
+            eventArgs.Cancel = True
+        Else
+            UpdateFeeBalance()
+        End If
+    End Sub
+
 	Private Sub tAIretpostage_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles tAIretpostage.Validating
 		' An empty box is allowed and counts as zero in the balance.
 		If tAIretpostage.Text = "" Then Exit Sub
@@ -326,185 +790,4 @@ Partial Friend Class frmArtshow
 		balance = paid - fee - mailinfee + award - retpostage - adjust
 		tAIbalance.Text = Format(balance, "Currency")
 	End Sub
-	
-	Private Sub InitArtistShowPage(ByVal bInit As Boolean)
-		Dim aTableStyle As New DataGridTableStyle()
-		Dim aTextBoxColumn As DataGridTextBoxColumn
-		Dim aBoolColumn As DataGridBoolColumn
-		
-		' This must match the DataTable name, or the grid ignores the style.
-		aTableStyle.MappingName = "ArtistGrid"
-		aTableStyle.RowHeaderWidth = 15
-		aTableStyle.GridLineColor = System.Drawing.SystemColors.ControlDarkDark
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "artistid"
-		aTextBoxColumn.HeaderText = "Artist ID"
-		aTextBoxColumn.Width = 50
-		aTextBoxColumn.ReadOnly = True
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "lastname"
-		aTextBoxColumn.HeaderText = "Last Name"
-		aTextBoxColumn.Width = 100
-		aTextBoxColumn.ReadOnly = True
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "firstname"
-		aTextBoxColumn.HeaderText = "First Name"
-		aTextBoxColumn.Width = 100
-		aTextBoxColumn.ReadOnly = True
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "panels"
-		aTextBoxColumn.HeaderText = "Panels"
-		aTextBoxColumn.Width = 50
-		aTextBoxColumn.Alignment = HorizontalAlignment.Right
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "tables"
-		aTextBoxColumn.HeaderText = "Tables"
-		aTextBoxColumn.Width = 50
-		aTextBoxColumn.Alignment = HorizontalAlignment.Right
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		If (pShowPrintshop) Then
-			aTextBoxColumn = New DataGridTextBoxColumn
-			aTextBoxColumn.MappingName = "prints"
-			aTextBoxColumn.HeaderText = "Prints"
-			aTextBoxColumn.Width = 50
-			aTextBoxColumn.Alignment = HorizontalAlignment.Right
-			aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		End If
-		
-		If (pShowArtistAlley) Then
-			aTextBoxColumn = New DataGridTextBoxColumn
-			aTextBoxColumn.MappingName = "alley"
-			aTextBoxColumn.HeaderText = "A Alley"
-			aTextBoxColumn.Width = 50
-			aTextBoxColumn.Alignment = HorizontalAlignment.Right
-			aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		End If
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "fees"
-		aTextBoxColumn.HeaderText = "Fees"
-		aTextBoxColumn.Width = 50
-		aTextBoxColumn.Alignment = HorizontalAlignment.Right
-		aTextBoxColumn.NullText = ""
-		aTextBoxColumn.Format = "c02"
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "feeadjust"
-		aTextBoxColumn.HeaderText = "Adjust"
-		aTextBoxColumn.Width = 50
-		aTextBoxColumn.Alignment = HorizontalAlignment.Right
-		aTextBoxColumn.NullText = ""
-		aTextBoxColumn.Format = "c02"
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aBoolColumn = New DataGridBoolColumn()
-		aBoolColumn.MappingName = "mailin"
-		aBoolColumn.HeaderText = "Mail In"
-		aBoolColumn.Width = 50
-		aBoolColumn.Alignment = HorizontalAlignment.Center
-		aBoolColumn.AllowNull = False
-		aTableStyle.GridColumnStyles.Add(aBoolColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "retpostage"
-		aTextBoxColumn.HeaderText = "Postage"
-		aTextBoxColumn.Width = 50
-		aTextBoxColumn.Alignment = HorizontalAlignment.Right
-		aTextBoxColumn.NullText = ""
-		aTextBoxColumn.Format = "c02"
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "award"
-		aTextBoxColumn.HeaderText = "Award"
-		aTextBoxColumn.Width = 50
-		aTextBoxColumn.Alignment = HorizontalAlignment.Right
-		aTextBoxColumn.NullText = ""
-		' Awards show whole currency units, while the other money columns show two decimals.
-		aTextBoxColumn.Format = "c00"
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aBoolColumn = New DataGridBoolColumn()
-		aBoolColumn.MappingName = "wantpower"
-		aBoolColumn.HeaderText = "Power"
-		aBoolColumn.Width = 50
-		aBoolColumn.Alignment = HorizontalAlignment.Center
-		aBoolColumn.AllowNull = False
-		aTableStyle.GridColumnStyles.Add(aBoolColumn)
-		
-		aBoolColumn = New DataGridBoolColumn()
-		aBoolColumn.MappingName = "wantlights"
-		aBoolColumn.HeaderText = "Lights"
-		aBoolColumn.Width = 50
-		aBoolColumn.Alignment = HorizontalAlignment.Center
-		aBoolColumn.AllowNull = False
-		aTableStyle.GridColumnStyles.Add(aBoolColumn)
-		
-		aBoolColumn = New DataGridBoolColumn()
-		aBoolColumn.MappingName = "wantdoublewide"
-		aBoolColumn.HeaderText = "DWide"
-		aBoolColumn.Width = 50
-		aBoolColumn.Alignment = HorizontalAlignment.Center
-		aBoolColumn.AllowNull = False
-		aTableStyle.GridColumnStyles.Add(aBoolColumn)
-		If (pShowPrintshop) Then
-			aBoolColumn = New DataGridBoolColumn()
-			aBoolColumn.MappingName = "printshop"
-			aBoolColumn.HeaderText = "Printshop"
-			aBoolColumn.Width = 50
-			aBoolColumn.Alignment = HorizontalAlignment.Center
-			aBoolColumn.AllowNull = False
-			aTableStyle.GridColumnStyles.Add(aBoolColumn)
-		End If
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "location"
-		aTextBoxColumn.HeaderText = "Location"
-		aTextBoxColumn.Width = 100
-		aTextBoxColumn.NullText = ""
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		aTextBoxColumn = New DataGridTextBoxColumn
-		aTextBoxColumn.MappingName = "comment"
-		aTextBoxColumn.HeaderText = "Comment"
-		aTextBoxColumn.Width = 55
-		aTextBoxColumn.NullText = ""
-		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
-		
-		' Existing styles are cleared, so repeated calls replace the style rather than adding
-		' another.
-		gAartists.TableStyles.Clear()
-		gAartists.TableStyles.Add(aTableStyle)
-		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
-		' the list is cleared while bound, which unselects them.
-		dsArtshow.ArtistGrid.Clear()
-		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
-		gAartists.DataSource = Nothing
-		For retry As Integer = 1 To 5
-			Try
-				dsArtshow.ArtistGrid.Clear()
-				daArtistGrid.Fill(dsArtshow.ArtistGrid)
-			Catch e As System.Data.SqlClient.SqlException
-				If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
-				Continue For
-			End Try
-			Exit For
-		Next 
-		gAartists.DataSource = dvArtistGrid
-		If gAartists.CurrentRowIndex >= 0 And gAartists.BindingContext(gAartists.DataSource, gAartists.DataMember).Count > 0 Then
-			gAartists.Select(gAartists.CurrentRowIndex)
-		End If
-	End Sub
-	
 End Class

@@ -4,6 +4,186 @@ Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form
 
+	Private Sub InitArtistShowPage(ByVal bInit As Boolean)
+		Dim aTableStyle As New DataGridTableStyle()
+		Dim aTextBoxColumn As DataGridTextBoxColumn
+		Dim aBoolColumn As DataGridBoolColumn
+		
+		' This must match the DataTable name, or the grid ignores the style.
+		aTableStyle.MappingName = "ArtistGrid"
+		aTableStyle.RowHeaderWidth = 15
+		aTableStyle.GridLineColor = System.Drawing.SystemColors.ControlDarkDark
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "artistid"
+		aTextBoxColumn.HeaderText = "Artist ID"
+		aTextBoxColumn.Width = 50
+		aTextBoxColumn.ReadOnly = True
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "lastname"
+		aTextBoxColumn.HeaderText = "Last Name"
+		aTextBoxColumn.Width = 100
+		aTextBoxColumn.ReadOnly = True
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "firstname"
+		aTextBoxColumn.HeaderText = "First Name"
+		aTextBoxColumn.Width = 100
+		aTextBoxColumn.ReadOnly = True
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "panels"
+		aTextBoxColumn.HeaderText = "Panels"
+		aTextBoxColumn.Width = 50
+		aTextBoxColumn.Alignment = HorizontalAlignment.Right
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "tables"
+		aTextBoxColumn.HeaderText = "Tables"
+		aTextBoxColumn.Width = 50
+		aTextBoxColumn.Alignment = HorizontalAlignment.Right
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		If (pShowPrintshop) Then
+			aTextBoxColumn = New DataGridTextBoxColumn
+			aTextBoxColumn.MappingName = "prints"
+			aTextBoxColumn.HeaderText = "Prints"
+			aTextBoxColumn.Width = 50
+			aTextBoxColumn.Alignment = HorizontalAlignment.Right
+			aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		End If
+		
+		If (pShowArtistAlley) Then
+			aTextBoxColumn = New DataGridTextBoxColumn
+			aTextBoxColumn.MappingName = "alley"
+			aTextBoxColumn.HeaderText = "A Alley"
+			aTextBoxColumn.Width = 50
+			aTextBoxColumn.Alignment = HorizontalAlignment.Right
+			aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		End If
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "fees"
+		aTextBoxColumn.HeaderText = "Fees"
+		aTextBoxColumn.Width = 50
+		aTextBoxColumn.Alignment = HorizontalAlignment.Right
+		aTextBoxColumn.NullText = ""
+		aTextBoxColumn.Format = "c02"
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "feeadjust"
+		aTextBoxColumn.HeaderText = "Adjust"
+		aTextBoxColumn.Width = 50
+		aTextBoxColumn.Alignment = HorizontalAlignment.Right
+		aTextBoxColumn.NullText = ""
+		aTextBoxColumn.Format = "c02"
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aBoolColumn = New DataGridBoolColumn()
+		aBoolColumn.MappingName = "mailin"
+		aBoolColumn.HeaderText = "Mail In"
+		aBoolColumn.Width = 50
+		aBoolColumn.Alignment = HorizontalAlignment.Center
+		aBoolColumn.AllowNull = False
+		aTableStyle.GridColumnStyles.Add(aBoolColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "retpostage"
+		aTextBoxColumn.HeaderText = "Postage"
+		aTextBoxColumn.Width = 50
+		aTextBoxColumn.Alignment = HorizontalAlignment.Right
+		aTextBoxColumn.NullText = ""
+		aTextBoxColumn.Format = "c02"
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "award"
+		aTextBoxColumn.HeaderText = "Award"
+		aTextBoxColumn.Width = 50
+		aTextBoxColumn.Alignment = HorizontalAlignment.Right
+		aTextBoxColumn.NullText = ""
+		' Awards show whole currency units, while the other money columns show two decimals.
+		aTextBoxColumn.Format = "c00"
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aBoolColumn = New DataGridBoolColumn()
+		aBoolColumn.MappingName = "wantpower"
+		aBoolColumn.HeaderText = "Power"
+		aBoolColumn.Width = 50
+		aBoolColumn.Alignment = HorizontalAlignment.Center
+		aBoolColumn.AllowNull = False
+		aTableStyle.GridColumnStyles.Add(aBoolColumn)
+		
+		aBoolColumn = New DataGridBoolColumn()
+		aBoolColumn.MappingName = "wantlights"
+		aBoolColumn.HeaderText = "Lights"
+		aBoolColumn.Width = 50
+		aBoolColumn.Alignment = HorizontalAlignment.Center
+		aBoolColumn.AllowNull = False
+		aTableStyle.GridColumnStyles.Add(aBoolColumn)
+		
+		aBoolColumn = New DataGridBoolColumn()
+		aBoolColumn.MappingName = "wantdoublewide"
+		aBoolColumn.HeaderText = "DWide"
+		aBoolColumn.Width = 50
+		aBoolColumn.Alignment = HorizontalAlignment.Center
+		aBoolColumn.AllowNull = False
+		aTableStyle.GridColumnStyles.Add(aBoolColumn)
+		If (pShowPrintshop) Then
+			aBoolColumn = New DataGridBoolColumn()
+			aBoolColumn.MappingName = "printshop"
+			aBoolColumn.HeaderText = "Printshop"
+			aBoolColumn.Width = 50
+			aBoolColumn.Alignment = HorizontalAlignment.Center
+			aBoolColumn.AllowNull = False
+			aTableStyle.GridColumnStyles.Add(aBoolColumn)
+		End If
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "location"
+		aTextBoxColumn.HeaderText = "Location"
+		aTextBoxColumn.Width = 100
+		aTextBoxColumn.NullText = ""
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		aTextBoxColumn = New DataGridTextBoxColumn
+		aTextBoxColumn.MappingName = "comment"
+		aTextBoxColumn.HeaderText = "Comment"
+		aTextBoxColumn.Width = 55
+		aTextBoxColumn.NullText = ""
+		aTableStyle.GridColumnStyles.Add(aTextBoxColumn)
+		
+		' Existing styles are cleared, so repeated calls replace the style rather than adding
+		' another.
+		gAartists.TableStyles.Clear()
+		gAartists.TableStyles.Add(aTableStyle)
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them.
+		dsArtshow.ArtistGrid.Clear()
+		' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+		gAartists.DataSource = Nothing
+		For retry As Integer = 1 To 5
+			Try
+				dsArtshow.ArtistGrid.Clear()
+				daArtistGrid.Fill(dsArtshow.ArtistGrid)
+			Catch e As System.Data.SqlClient.SqlException
+				If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
+				Continue For
+			End Try
+			Exit For
+		Next 
+		gAartists.DataSource = dvArtistGrid
+		If gAartists.CurrentRowIndex >= 0 And gAartists.BindingContext(gAartists.DataSource, gAartists.DataMember).Count > 0 Then
+			gAartists.Select(gAartists.CurrentRowIndex)
+		End If
+	End Sub
+
     ''' <summary>
     ''' Refills ArtistGrid from the database, then reselects the remembered artist.
     ''' </summary>
@@ -274,342 +454,5 @@ Partial Friend Class frmArtshow
             gAartists.CurrentRowIndex = foundRow
         End If
 
-    End Sub
-
-    ''' <summary>
-    ''' Builds the pieces grid style from the current p* display flags and reloads piece states and
-    ''' artist names. Pass True only once. A second True call would add a duplicate ArtistShowNames
-    ''' style and a second search handler.
-    ''' </summary>
-    Private Sub InitPiecesPage(ByVal bInit As Boolean)
-
-        Dim cboColumn As DataGridComboBoxColumn
-        Dim txttablestyle As DataGridTableStyle
-        Dim textcolumn As DataGridTextBoxColumn
-
-        'Create a DataGridTableStyle object named ArtistShowNames.
-        If bInit Then
-            txttablestyle = New DataGridTableStyle()
-            txttablestyle.MappingName = "ArtistShowNames"
-            txttablestyle.RowHeaderWidth = 15
-            txttablestyle.GridLineColor = SystemColors.ControlDarkDark
-
-            'Create a dataColumnstyle object named artistid.
-            textcolumn = New DataGridTextBoxColumn()
-            textcolumn.MappingName = "artistid"
-            textcolumn.HeaderText = "Artist ID"
-            textcolumn.Width = 50
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-
-            'Create a dataColumnstyle object named firstname.
-            textcolumn = New DataGridTextBoxColumn()
-            textcolumn.MappingName = "firstname"
-            textcolumn.HeaderText = "First Name"
-            textcolumn.Width = 100
-            textcolumn.NullText = ""
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-
-            'Create a dataColumnstyle object named lastname.
-            textcolumn = New DataGridTextBoxColumn()
-            textcolumn.MappingName = "lastname"
-            textcolumn.HeaderText = "Last Name"
-            textcolumn.Width = 100
-            textcolumn.NullText = ""
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-
-            gPsnames.TableStyles.Add(txttablestyle)
-
-            ' the search textbox
-            AddHandler tPsearch.TextChanged, AddressOf tPsearch_TextChanged
-        End If
-
-        ' Rebuilt on every call, so toggling a display flag takes effect when this runs again.
-        txttablestyle = New DataGridTableStyle()
-        txttablestyle.MappingName = "ArtistPieces"
-        txttablestyle.RowHeaderWidth = 20
-        txttablestyle.GridLineColor = SystemColors.ControlDarkDark
-
-        'Create a dataColumnstyle object named PieceNo.
-        textcolumn = New DataGridTextBoxColumn()
-        textcolumn.MappingName = "pieceno"
-        textcolumn.HeaderText = "#"
-        textcolumn.Width = 20
-        textcolumn.Alignment = HorizontalAlignment.Right
-        textcolumn.ReadOnly = True
-        txttablestyle.GridColumnStyles.Add(textcolumn)
-
-        'Create a dataColumnstyle object named Description.
-        textcolumn = New DataGridTextBoxColumn()
-        textcolumn.MappingName = "description"
-        textcolumn.HeaderText = "Title"
-        textcolumn.Width = 170
-
-        ' The title widens by each hidden column's width, keeping the row width steady. With all
-        ' three hidden, the width is 170 + 150 + 70 + 50 = 440.
-        If (Not pShowMedium) Then textcolumn.Width += 150
-        If (Not pShowPrintInfo) Then textcolumn.Width += 70
-        If (Not pShowQuicksale) Then textcolumn.Width += 50
-        textcolumn.NullText = ""
-        txttablestyle.GridColumnStyles.Add(textcolumn)
-
-        If (pShowMedium) Then
-            'Create a dataColumnstyle object named Medium
-            textcolumn = New DataGridTextBoxColumn()
-            textcolumn.MappingName = "medium"
-            textcolumn.HeaderText = "Medium"
-            textcolumn.Width = 150
-            textcolumn.NullText = ""
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-        End If
-
-        If (pShowPrintInfo) Then
-            'Create a dataColumnstyle object named PrintNo
-            textcolumn = New DataGridTextBoxColumn()
-            textcolumn.MappingName = "printno"
-            textcolumn.HeaderText = "Prt #"
-            textcolumn.Width = 35
-            textcolumn.Alignment = HorizontalAlignment.Right
-            textcolumn.NullText = ""
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-
-            'Create a dataColumnstyle object named PrintRun
-            textcolumn = New DataGridTextBoxColumn()
-            textcolumn.MappingName = "printrun"
-            textcolumn.HeaderText = "Run #"
-            textcolumn.Width = 35
-            textcolumn.Alignment = HorizontalAlignment.Right
-            textcolumn.NullText = ""
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-        End If
-
-        'Create a dataColumnstyle object named MinBid.
-        textcolumn = New DataGridTextBoxColumn()
-        textcolumn.MappingName = "minbid"
-        textcolumn.HeaderText = "Min Bid"
-        textcolumn.Width = 50
-        textcolumn.Alignment = HorizontalAlignment.Right
-        textcolumn.NullText = ""
-        textcolumn.Format = "c00"
-        ' Each call makes new column objects, so handlers attach to new text boxes rather than
-        ' stacking on old ones.
-        AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
-        txttablestyle.GridColumnStyles.Add(textcolumn)
-
-        If (pShowQuicksale) Then
-            'Create a dataColumnstyle object named QuickSale.
-            textcolumn = New DataGridTextBoxColumn()
-            textcolumn.MappingName = "quicksale"
-            textcolumn.HeaderText = "QSale"
-            textcolumn.Width = 50
-            textcolumn.Alignment = HorizontalAlignment.Right
-            textcolumn.NullText = ""
-            textcolumn.Format = "c00"
-            AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-        End If
-
-        'Create a dataColumnstyle object named AfterAuction.
-        textcolumn = New DataGridTextBoxColumn()
-        ' Shows either the after-auction amount or a yes/no choice bound to minafterauction, never
-        ' both.
-        If (pShowAfterAuction) Then
-            textcolumn.MappingName = "afterauction"
-            textcolumn.HeaderText = "Aft Auc"
-            textcolumn.Width = 50
-            textcolumn.Alignment = HorizontalAlignment.Right
-            textcolumn.NullText = ""
-            textcolumn.Format = "c00"
-            AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
-            txttablestyle.GridColumnStyles.Add(textcolumn)
-        Else
-            cboColumn = New DataGridComboBoxColumn()
-            cboColumn.MappingName = "minafterauction"
-            cboColumn.HeaderText = "After Auc"
-            cboColumn.Width = 50
-            cboColumn.ColumnComboBox.DataSource = dsArtshow.YesNo.DefaultView
-            cboColumn.ColumnComboBox.DisplayMember = "yesnodesc"
-            cboColumn.ColumnComboBox.ValueMember = "yesnoid"
-            txttablestyle.GridColumnStyles.Add(cboColumn)
-        End If
-
-        'Create a ComboBoxColumnstyle object named PieceState
-        cboColumn = New DataGridComboBoxColumn()
-        cboColumn.MappingName = "state"
-        cboColumn.HeaderText = "State"
-        cboColumn.Width = 80
-        cboColumn.ColumnComboBox.DataSource = dsArtshow.PieceStates.DefaultView
-        cboColumn.ColumnComboBox.DisplayMember = "pstatename"
-        cboColumn.ColumnComboBox.ValueMember = "pstateid"
-
-        ' Sets the row height to the combo box height so the state dropdown fits within a row.
-        txttablestyle.PreferredRowHeight = cboColumn.ColumnComboBox.Height
-        txttablestyle.GridColumnStyles.Add(cboColumn)
-
-        'Create a dataColumnstyle object named BuyerId.
-        textcolumn = New DataGridTextBoxColumn()
-        textcolumn.MappingName = "buyerid"
-        textcolumn.HeaderText = "Buyer"
-        textcolumn.Width = 50
-        textcolumn.NullText = ""
-        RemoveHandler dsArtshow.ArtistPieces.ColumnChanging, AddressOf tcPbuyer_ColumnChanging
-        AddHandler dsArtshow.ArtistPieces.ColumnChanging, AddressOf tcPbuyer_ColumnChanging
-        txttablestyle.GridColumnStyles.Add(textcolumn)
-
-        'Create a dataColumnstyle object named Sold.
-        textcolumn = New DataGridTextBoxColumn()
-        textcolumn.MappingName = "sold"
-        textcolumn.HeaderText = "Sold At"
-        textcolumn.Width = 50
-        textcolumn.Alignment = HorizontalAlignment.Right
-        textcolumn.NullText = ""
-        textcolumn.Format = "c00"
-        AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
-        txttablestyle.GridColumnStyles.Add(textcolumn)
-
-        'Create a dataColumnstyle object named AuctionSeq.
-        textcolumn = New DataGridTextBoxColumn()
-        textcolumn.MappingName = "auctionseq"
-        textcolumn.HeaderText = "A Seq"
-        textcolumn.Width = 50
-        textcolumn.Alignment = HorizontalAlignment.Right
-        textcolumn.NullText = ""
-        txttablestyle.GridColumnStyles.Add(textcolumn)
-
-        ' An ArgumentException from Clear is ignored, so the new style is still added.
-        Try
-            gPpieces.TableStyles.Clear()
-        Catch e As System.ArgumentException
-
-        End Try
-        gPpieces.TableStyles.Add(txttablestyle)
-
-        ' Deleting piece rows through the view follows pAllowDeletePiece.
-        dvArtistPieces.AllowDelete = pAllowDeletePiece
-
-        ' Load the data for the first time
-        Dim iCount As Integer
-
-        For iCount = 1 To 5
-
-            Try
-
-                ' Cleared first so a reload drops rows no longer returned. PieceStates must hold
-                ' its rows before the State combo can show names.
-                dsArtshow.PieceStates.Clear()
-                daPieceStates.Fill(dsArtshow.PieceStates)
-
-                dsArtshow.ArtistShowNames.Clear()
-                ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
-                gPsnames.DataSource = Nothing
-                daArtistShowNames.Fill(dsArtshow.ArtistShowNames)
-
-                Exit For
-
-            Catch e As SqlClient.SqlException
-
-                If e.Class < 20 Or iCount = 5 Then
-                    MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
-                    Exit For
-                End If
-
-            End Try
-        Next
-        gPsnames.DataSource = dvArtistShowNames
-
-    End Sub
-    Private Sub LoadArtistPieces()
-        Dim iCount As Integer
-        ' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
-        gPsnames.DataSource = Nothing
-
-        For iCount = 1 To 5
-            Try
-                ' Not cleared first, so Fill merges into the existing rows. Without a primary key,
-                ' it would append duplicates.
-                daArtistShowNames.Fill(dsArtshow.ArtistShowNames)
-                Exit For
-            Catch e As SqlClient.SqlException
-                If e.Class < 20 Or iCount = 5 Then
-                    MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
-                    Exit For
-                End If
-            End Try
-        Next
-        gPsnames.DataSource = dvArtistShowNames
-
-        ' Column 0 is the artist id. The pieces grid is refreshed for the highlighted artist.
-        If gPsnames.CurrentRowIndex >= 0 And gPsnames.BindingContext(gPsnames.DataSource, gPsnames.DataMember).Count > 0 Then
-            UpdatePGrid(gPsnames(gPsnames.CurrentRowIndex, 0))
-            gPsnames.Select(gPsnames.CurrentRowIndex)
-        End If
-
-        If Not bInitializing Then FindPieceArtist(sCurrentArtistLast, sCurrentArtistFirst)
-    End Sub
-    Private Sub UpdateArtistPieces()
-        If bPInUpdate Then Exit Sub
-        Try
-            bPInUpdate = True
-
-            Dim cm As CurrencyManager
-            Dim iRowsChanged As Integer
-            Dim iCount As Integer
-
-            For iCount = 1 To 5
-                Try
-
-                    cm = CType(Me.BindingContext.Item(dsArtshow, "ArtistPieces"), CurrencyManager)
-                    ' Commits the in-progress cell before Update, so the edited piece value is
-                    ' included.
-                    cm.EndCurrentEdit()
-
-                    iRowsChanged = daArtistPieces.Update(dsArtshow.ArtistPieces)
-
-                    ' The message box text is cleared only after a successful save.
-                    tPmessage.Text = ""
-
-                    Exit For
-
-                Catch e As SqlClient.SqlException
-
-                    If e.Class < 20 Or iCount = 5 Then
-                        MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
-                        Exit For
-                    End If
-
-                End Try
-            Next
-
-        Catch e As DataException
-            MsgBox("Update Failed: " & e.Message)
-        Finally
-            bPInUpdate = False
-        End Try
-
-        ' save off the highlighted ArtistLast
-        If Not bInitializing Then
-            If (gPsnames.CurrentRowIndex < 0 Or gPsnames.BindingContext(gPsnames.DataSource, gPsnames.DataMember).Count = 0) Then
-                sCurrentArtistLast = ""
-                sCurrentArtistFirst = ""
-            Else
-                ' In this grid, column 1 is the first name and column 2 the last name, the reverse
-                ' of gAartists. With no current row, both names are cleared.
-                If (gPsnames.Item(gPsnames.CurrentRowIndex, 2).GetType() Is GetType(DBNull)) Then
-                    sCurrentArtistLast = ""
-                Else
-                    sCurrentArtistLast = gPsnames.Item(gPsnames.CurrentRowIndex, 2)
-                End If
-
-                If (gPsnames.Item(gPsnames.CurrentRowIndex, 1).GetType() Is GetType(DBNull)) Then
-                    sCurrentArtistFirst = ""
-                Else
-                    sCurrentArtistFirst = gPsnames.Item(gPsnames.CurrentRowIndex, 1)
-                End If
-            End If
-        End If
-
-    End Sub
-
-    Private Sub bPupdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bPupdate.Click
-        UpdateArtistPieces()
     End Sub
 End Class

@@ -2,6 +2,185 @@ Imports System.Data.SqlClient
 Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
 
+	'  BIDDER SUBS
+	Private Sub InitBiddersPage(ByVal bInit As Boolean)
+		Dim cBidderID As System.Windows.Forms.DataGridTextBoxColumn
+		Dim cFirstName As System.Windows.Forms.DataGridTextBoxColumn
+		Dim cLastName As System.Windows.Forms.DataGridTextBoxColumn
+		Dim gBBidderNameTableStyle As System.Windows.Forms.DataGridTableStyle
+		Dim iTry As Integer
+		' Styles and the search handler are set up only when bInit is true. Running that part
+		' again would add a duplicate table style and a second handler.
+		If bInit Then
+			' set up bidder names
+			gBBidderNameTableStyle = New System.Windows.Forms.DataGridTableStyle
+			gBBidderNameTableStyle.MappingName = "BidderNames"
+			gBBidderNameTableStyle.RowHeaderWidth = 15
+			gBBidderNameTableStyle.GridLineColor = System.Drawing.SystemColors.ControlDarkDark
+
+			cBidderID = New System.Windows.Forms.DataGridTextBoxColumn
+			cBidderID.MappingName = "bidderid"
+			cBidderID.HeaderText = "Bidder ID"
+			cBidderID.Width = 55
+			cBidderID.NullText = ""
+			gBBidderNameTableStyle.GridColumnStyles.Add(cBidderID)
+
+			cFirstName = New System.Windows.Forms.DataGridTextBoxColumn
+			cFirstName.MappingName = "firstname"
+			cFirstName.HeaderText = "First Name"
+			cFirstName.Width = 100
+			cFirstName.NullText = ""
+			gBBidderNameTableStyle.GridColumnStyles.Add(cFirstName)
+
+			cLastName = New System.Windows.Forms.DataGridTextBoxColumn
+			cLastName.MappingName = "lastname"
+			cLastName.HeaderText = "Last Name"
+			cLastName.NullText = ""
+			cLastName.Width = 105
+			gBBidderNameTableStyle.GridColumnStyles.Add(cLastName)
+			gBbnames.TableStyles.Add(gBBidderNameTableStyle)
+			AddHandler tBsearch.TextChanged, AddressOf tBsearch_TextChanged
+		End If
+
+		For iTry = 1 To 5
+			Try
+				dsArtshow.BidderNames.Clear()
+				' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+				gBbnames.DataSource = Nothing
+				daBidderNames.Fill(dsArtshow.BidderNames)
+				Exit For
+			Catch eX As SqlException
+				If eX.Class < 20 Or iTry = 5 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+		gBbnames.DataSource = dvBidderNames
+
+	End Sub
+
+	Private Sub LoadBidderInfo()
+		Dim iTry As Integer
+		' Mono's DataGrid breaks on a Fill into its empty list, so it is unbound while the list is filled.
+		gBbnames.DataSource = Nothing
+		For iTry = 1 To 5
+			Try
+				daBidderNames.Fill(dsArtshow.BidderNames)
+				Exit For
+			Catch eX As SqlException
+				If eX.Class < 20 Or iTry = 5 Then
+					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
+					Exit For
+				End If
+			End Try
+		Next
+		gBbnames.DataSource = dvBidderNames
+
+		If gBbnames.CurrentRowIndex >= 0 And gBbnames.BindingContext(gBbnames.DataSource, gBbnames.DataMember).Count > 0 Then
+			UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
+			gBbnames.Select(gBbnames.CurrentRowIndex)
+		End If
+		If Not bInitializing Then
+			FindBidder(sCurrentBidderID)
+		End If
+
+	End Sub
+
+	Private Sub UpdateBidderInfo()
+		Dim CurMgr As CurrencyManager
+		Dim retval As Integer
+		Dim bid As String = ""
+		Dim bfirst As String = ""
+		Dim irow As Integer
+		Dim iTry As Integer
+
+		If bBInUpdate Then
+			Exit Sub
+		End If
+
+		Try
+			bBInUpdate = True
+			For iTry = 1 To 5
+				Try
+					CurMgr = CType(Me.BindingContext(dsArtshow, "BidderInfo"), CurrencyManager)
+					CurMgr.EndCurrentEdit()
+					' Only a row with a non-empty last name is saved. Otherwise the fields are
+					' reloaded for the selected bidder, discarding the blank entry.
+					If dsArtshow.BidderInfo.Rows.Count > 0 Then
+						If Not dsArtshow.BidderInfo(0).IslastnameNull Then
+							bid = dsArtshow.BidderInfo(0).lastname
+						End If
+						If bid <> "" Then
+							If Not dsArtshow.BidderInfo(0).IsfirstnameNull Then
+								bfirst = dsArtshow.BidderInfo(0).firstname
+							End If
+
+							retval = daBidderInfo.Update(dsArtshow.BidderInfo)
+
+							' Under Mono a Fill that adds a row moves the grid's current row while the Fill's
+							' reader is open, so the grid is unbound while a new bidder's row is filled, and
+							' bound again at row 0.
+							If bBAddingBidder Then gBbnames.DataSource = Nothing
+							daBidderNames.Fill(dsArtshow.BidderNames)
+							If bBAddingBidder Then BindingContext(dvBidderNames).Position = 0 : gBbnames.DataSource = dvBidderNames
+							' A newly added bidder is found in the refilled list by an exact first
+							' and last name match, then selected.
+							If bBAddingBidder Then
+								irow = 0
+								For irow = 0 To gBbnames.BindingContext(dsArtshow.BidderNames).Count - 1
+									If gBbnames.Item(irow, 1).ToString = bfirst And gBbnames.Item(irow, 2).ToString = bid Then
+										gBbnames.CurrentRowIndex() = irow
+										Exit For
+									End If
+								Next
+
+
+							End If
+						Else
+							UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
+						End If
+
+					End If
+					Exit For
+				Catch eSql As SqlException
+					If eSql.Class < 20 Or iTry = 5 Then
+						MsgBox("Caught exception: " & eSql.Message & vbCrLf & eSql.StackTrace)
+						Exit For
+					End If
+				End Try
+			Next
+
+		Catch eX As Data.DataException
+			MsgBox("Update Failed: " & eX.Message)
+		Finally
+			' The adding flag is always cleared here, so bBaddnew must set it after calling
+			' UpdateBidderInfo.
+			bBAddingBidder = False
+			bBInUpdate = False
+		End Try
+		sCurrentBidderID = tBbidderid.Text
+
+	End Sub
+
+	Private Sub bBaddnew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBaddnew.Click
+		Dim CurMgr As CurrencyManager
+
+		' The shown bidder is saved before the single BidderInfo row is replaced by a blank one.
+		UpdateBidderInfo()
+		dsArtshow.BidderInfo.Clear()
+		dsArtshow.BidderInfo.AddBidderInfoRow("", "", "", "", "", "", "", "", "", "", "", "", "", "")
+		CurMgr = CType(Me.BindingContext(dsArtshow, "BidderInfo"), CurrencyManager)
+		' Refresh makes the bound fields show the blank row.
+		CurMgr.Refresh()
+		bBAddingBidder = True
+
+	End Sub
+
+	Private Sub bBupdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBupdate.Click
+		UpdateBidderInfo()
+	End Sub
+
     Private Sub bBreceipt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBreceipt.Click
         Dim bidderID As String
 		Dim dsReceipt As dsReportData
@@ -197,225 +376,5 @@ Partial Friend Class frmArtshow
 		Next 
 		
 		Me.tBlastname.Focus()	
-	End Sub
-	
-	Private Sub InitPaymentsPage(ByVal bInit As Boolean)
-		Dim b As Binding
-		Dim col As DataGridComboBoxColumn
-		Dim col2 As DataGridTextBoxColumn
-        Dim t As DataGridTableStyle
-
-        ' Styles and Format handlers are added only on the first call; repeating them would attach
-        ' each handler again.
-        If bInit Then
-            t = New DataGridTableStyle
-            ' Must equal the table name, or the grid ignores this style.
-            t.MappingName = "BuyerPayments"
-            t.RowHeaderWidth = 15
-            t.GridLineColor = SystemColors.ControlDarkDark
-
-            col2 = New DataGridTextBoxColumn
-            col2.MappingName = "buyerid"
-            col2.HeaderText = "Buyer ID"
-            col2.Width = 50
-            col2.ReadOnly = True
-            t.GridColumnStyles.Add(col2)
-
-            col2 = New DataGridTextBoxColumn
-            col2.MappingName = "lastname"
-            col2.HeaderText = "Last Name"
-            col2.Width = 100
-            col2.ReadOnly = True
-            ' A payment with no buyer name shows as "Printshop".
-            col2.NullText = "Printshop"
-            t.GridColumnStyles.Add(col2)
-
-            col2 = New DataGridTextBoxColumn
-            col2.MappingName = "firstname"
-            col2.HeaderText = "First Name"
-            col2.Width = 100
-            col2.ReadOnly = True
-            col2.NullText = ""
-            t.GridColumnStyles.Add(col2)
-
-            col2 = New DataGridTextBoxColumn
-            col2.MappingName = "amount"
-            col2.HeaderText = "Amount"
-            col2.Width = 100
-            col2.Alignment = HorizontalAlignment.Right
-            col2.Format = "c02"
-            t.GridColumnStyles.Add(col2)
-
-            col = New DataGridComboBoxColumn
-            col.MappingName = "type"
-            col.HeaderText = "Type"
-            col.Width = 100
-            col.ColumnComboBox.DataSource = dsArtshow.PaymentTypes.DefaultView
-            col.ColumnComboBox.DisplayMember = "pmttype"
-            col.ColumnComboBox.ValueMember = "pmttype"
-            ' Rows take the combo box height so the Type dropdown fits inside a row.
-            t.PreferredRowHeight = col.ColumnComboBox.Height
-            t.GridColumnStyles.Add(col)
-
-            col2 = New DataGridTextBoxColumn
-            col2.MappingName = "pieces"
-            col2.HeaderText = "Pieces"
-            col2.Width = 200
-            col2.Alignment = HorizontalAlignment.Left
-            col2.NullText = ""
-            t.GridColumnStyles.Add(col2)
-
-            col2 = New DataGridTextBoxColumn
-            col2.MappingName = "received"
-            col2.HeaderText = "Received"
-            col2.Width = 150
-            col2.Alignment = HorizontalAlignment.Left
-            col2.NullText = ""
-            col2.ReadOnly = True
-            t.GridColumnStyles.Add(col2)
-
-            col2 = New DataGridTextBoxColumn
-            col2.MappingName = "teller"
-            col2.HeaderText = "Teller"
-            col2.Width = 50
-            col2.Alignment = HorizontalAlignment.Left
-            col2.NullText = ""
-            t.GridColumnStyles.Add(col2)
-
-            Me.gBPpayments.TableStyles.Clear()
-            Me.gBPpayments.TableStyles.Add(t)
-
-            ' Each total box must already have one binding; its Format handler shows the value as
-            ' currency.
-            b = Me.tBPcashTotal.DataBindings(0)
-            AddHandler b.Format, AddressOf DecimalToCurrencyString
-
-            b = Me.tBPcheckTotal.DataBindings(0)
-            AddHandler b.Format, AddressOf DecimalToCurrencyString
-
-            b = Me.tBPcreditTotal.DataBindings(0)
-            AddHandler b.Format, AddressOf DecimalToCurrencyString
-        End If
-
-        ' Applied on every call so a changed setting takes effect without rebuilding the grid.
-        Me.dvBuyerPayments.AllowDelete = Me.pAllowDeletePayment
-
-        LoadPaymentsInfo()
-        If Me.gBPpayments.CurrentRowIndex >= 0 And Me.gBPpayments.BindingContext(Me.gBPpayments.DataSource, Me.gBPpayments.DataMember).Count > 0 Then
-            Me.gBPpayments.Select(Me.gBPpayments.CurrentRowIndex)
-        End If
-
-	End Sub
-	
-	Private Sub LoadPaymentsInfo()
-		Dim i As Integer
-		
-		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
-		' the list is cleared while bound, which unselects them. It breaks on a Fill into its empty
-		' list, so it is unbound while the list is filled.
-		Me.dsArtshow.BuyerPayments.Clear()
-		Me.gBPpayments.DataSource = Nothing
-		For i = 1 To 5
-			Try
-				Me.daBuyerPayments.Fill(Me.dsArtshow.BuyerPayments)
-				' Stats are cleared so the cash, check and credit totals are not doubled by a
-				' second fill.
-				Me.dsArtshow.PaymentStats.Clear()
-				Me.daPaymentStats.Fill(Me.dsArtshow.PaymentStats)
-				Exit For
-			Catch ex As SqlException
-				If ex.Class < 20 Or i = 5 Then
-					MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
-					Exit For
-				End If
-			End Try
-		Next 
-		Me.gBPpayments.DataSource = Me.dvBuyerPayments
-		
-		' Skipped while the form is initializing.
-		If Not bInitializing Then FindBuyerPayment(sCurrentBidderID)
-	End Sub
-	
-	Private Sub UpdatePaymentsInfo()
-		Dim cm As CurrencyManager
-		Dim rowsAffected As Integer
-		Dim i As Integer
-		Dim sqlEx As SqlException
-		
-		Dim dtEx As DataException
-		
-        ' Guards against re-entry while Update is still running; the Finally below always clears
-        ' it, even after an error.
-        If bBPInUpdate Then Exit Sub
-
-        Try
-            bBPInUpdate = True
-
-            For i = 1 To 5
-                Try
-                    cm = DirectCast(BindingContext(Me.dsArtshow, "BuyerPayments"), CurrencyManager)
-                    ' Commits any cell still being edited so the change is included in the Update.
-                    cm.EndCurrentEdit()
-
-                    rowsAffected = daBuyerPayments.Update(Me.dsArtshow.BuyerPayments)
-
-                    Exit For
-                Catch sqlEx
-                    If sqlEx.Class < 20 Or i = 5 Then
-                        MsgBox("Caught exception: " & sqlEx.Message & vbCrLf & sqlEx.StackTrace)
-                        Exit For
-                    End If
-                End Try
-            Next
-        Catch dtEx
-            ' A DataException, such as a constraint violation, ends all attempts with one message.
-            MsgBox("Update Failed: " & dtEx.Message)
-        Finally
-            bBPInUpdate = False
-        End Try
-
-        If Not bInitializing Then
-            If Me.gBPpayments.CurrentRowIndex >= 0 And Me.gBPpayments.BindingContext(Me.gBPpayments.DataSource, Me.gBPpayments.DataMember).Count > 0 Then
-                ' Remembers the current buyer so FindBuyerPayment can return to it after the next
-                ' reload.
-                sCurrentBidderID = Me.gBPpayments.Item(Me.gBPpayments.CurrentRowIndex, 0)
-            End If
-        End If
-
-	End Sub
-	
-	Private Sub bBPupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bBPupdate.Click
-		UpdatePaymentsInfo()
-	End Sub
-	
-	Private Sub FindBuyerPayment(ByVal bidderid As String)
-		Dim i, bestrow As Integer
-		Dim match, searchfor As String
-		
-		If bidderid = "" Then Exit Sub
-		
-		bestrow = -1
-		match = "ZZZZZ"
-		' No padding here, so the ID must already be in the grid's form.
-		searchfor = bidderid.ToUpper
-		
-		For i = 0 To Me.gBPpayments.BindingContext.Item(Me.dsArtshow.BuyerPayments).Count - 1
-			'if unread row, these aren't set
-			If Me.gBPpayments.Item(i, 0).GetType IsNot GetType(System.DBNull) Then
-				If Me.gBPpayments.Item(i, 0).ToUpper = searchfor Then
-					bestrow = i
-					Exit For
-				ElseIf Me.gBPpayments.Item(i, 0).ToUpper > searchfor AndAlso Me.gBPpayments.Item(i, 0).ToUpper < match Then 
-					match = Me.gBPpayments.Item(i, 0).ToUpper
-					bestrow = i
-				End If
-			End If
-		Next 
-		
-		If bestrow >= 0 Then
-			' Only moves the current row; no fields are reloaded.
-			Me.gBPpayments.UnSelect(Me.gBPpayments.CurrentRowIndex)
-			Me.gBPpayments.CurrentRowIndex = bestrow
-		End If
 	End Sub
 End Class

@@ -5,6 +5,343 @@ Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
 	
 	
+    ''' <summary>
+    ''' Builds the pieces grid style from the current p* display flags and reloads piece states and
+    ''' artist names. Pass True only once. A second True call would add a duplicate ArtistShowNames
+    ''' style and a second search handler.
+    ''' </summary>
+    Private Sub InitPiecesPage(ByVal bInit As Boolean)
+
+        Dim cboColumn As DataGridComboBoxColumn
+        Dim txttablestyle As DataGridTableStyle
+        Dim textcolumn As DataGridTextBoxColumn
+
+        'Create a DataGridTableStyle object named ArtistShowNames.
+        If bInit Then
+            txttablestyle = New DataGridTableStyle()
+            txttablestyle.MappingName = "ArtistShowNames"
+            txttablestyle.RowHeaderWidth = 15
+            txttablestyle.GridLineColor = SystemColors.ControlDarkDark
+
+            'Create a dataColumnstyle object named artistid.
+            textcolumn = New DataGridTextBoxColumn()
+            textcolumn.MappingName = "artistid"
+            textcolumn.HeaderText = "Artist ID"
+            textcolumn.Width = 50
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+
+            'Create a dataColumnstyle object named firstname.
+            textcolumn = New DataGridTextBoxColumn()
+            textcolumn.MappingName = "firstname"
+            textcolumn.HeaderText = "First Name"
+            textcolumn.Width = 100
+            textcolumn.NullText = ""
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+
+            'Create a dataColumnstyle object named lastname.
+            textcolumn = New DataGridTextBoxColumn()
+            textcolumn.MappingName = "lastname"
+            textcolumn.HeaderText = "Last Name"
+            textcolumn.Width = 100
+            textcolumn.NullText = ""
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+
+            gPsnames.TableStyles.Add(txttablestyle)
+
+            ' the search textbox
+            AddHandler tPsearch.TextChanged, AddressOf tPsearch_TextChanged
+        End If
+
+        ' Rebuilt on every call, so toggling a display flag takes effect when this runs again.
+        txttablestyle = New DataGridTableStyle()
+        txttablestyle.MappingName = "ArtistPieces"
+        txttablestyle.RowHeaderWidth = 20
+        txttablestyle.GridLineColor = SystemColors.ControlDarkDark
+
+        'Create a dataColumnstyle object named PieceNo.
+        textcolumn = New DataGridTextBoxColumn()
+        textcolumn.MappingName = "pieceno"
+        textcolumn.HeaderText = "#"
+        textcolumn.Width = 20
+        textcolumn.Alignment = HorizontalAlignment.Right
+        textcolumn.ReadOnly = True
+        txttablestyle.GridColumnStyles.Add(textcolumn)
+
+        'Create a dataColumnstyle object named Description.
+        textcolumn = New DataGridTextBoxColumn()
+        textcolumn.MappingName = "description"
+        textcolumn.HeaderText = "Title"
+        textcolumn.Width = 170
+
+        ' The title widens by each hidden column's width, keeping the row width steady. With all
+        ' three hidden, the width is 170 + 150 + 70 + 50 = 440.
+        If (Not pShowMedium) Then textcolumn.Width += 150
+        If (Not pShowPrintInfo) Then textcolumn.Width += 70
+        If (Not pShowQuicksale) Then textcolumn.Width += 50
+        textcolumn.NullText = ""
+        txttablestyle.GridColumnStyles.Add(textcolumn)
+
+        If (pShowMedium) Then
+            'Create a dataColumnstyle object named Medium
+            textcolumn = New DataGridTextBoxColumn()
+            textcolumn.MappingName = "medium"
+            textcolumn.HeaderText = "Medium"
+            textcolumn.Width = 150
+            textcolumn.NullText = ""
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+        End If
+
+        If (pShowPrintInfo) Then
+            'Create a dataColumnstyle object named PrintNo
+            textcolumn = New DataGridTextBoxColumn()
+            textcolumn.MappingName = "printno"
+            textcolumn.HeaderText = "Prt #"
+            textcolumn.Width = 35
+            textcolumn.Alignment = HorizontalAlignment.Right
+            textcolumn.NullText = ""
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+
+            'Create a dataColumnstyle object named PrintRun
+            textcolumn = New DataGridTextBoxColumn()
+            textcolumn.MappingName = "printrun"
+            textcolumn.HeaderText = "Run #"
+            textcolumn.Width = 35
+            textcolumn.Alignment = HorizontalAlignment.Right
+            textcolumn.NullText = ""
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+        End If
+
+        'Create a dataColumnstyle object named MinBid.
+        textcolumn = New DataGridTextBoxColumn()
+        textcolumn.MappingName = "minbid"
+        textcolumn.HeaderText = "Min Bid"
+        textcolumn.Width = 50
+        textcolumn.Alignment = HorizontalAlignment.Right
+        textcolumn.NullText = ""
+        textcolumn.Format = "c00"
+        ' Each call makes new column objects, so handlers attach to new text boxes rather than
+        ' stacking on old ones.
+        AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
+        txttablestyle.GridColumnStyles.Add(textcolumn)
+
+        If (pShowQuicksale) Then
+            'Create a dataColumnstyle object named QuickSale.
+            textcolumn = New DataGridTextBoxColumn()
+            textcolumn.MappingName = "quicksale"
+            textcolumn.HeaderText = "QSale"
+            textcolumn.Width = 50
+            textcolumn.Alignment = HorizontalAlignment.Right
+            textcolumn.NullText = ""
+            textcolumn.Format = "c00"
+            AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+        End If
+
+        'Create a dataColumnstyle object named AfterAuction.
+        textcolumn = New DataGridTextBoxColumn()
+        ' Shows either the after-auction amount or a yes/no choice bound to minafterauction, never
+        ' both.
+        If (pShowAfterAuction) Then
+            textcolumn.MappingName = "afterauction"
+            textcolumn.HeaderText = "Aft Auc"
+            textcolumn.Width = 50
+            textcolumn.Alignment = HorizontalAlignment.Right
+            textcolumn.NullText = ""
+            textcolumn.Format = "c00"
+            AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
+            txttablestyle.GridColumnStyles.Add(textcolumn)
+        Else
+            cboColumn = New DataGridComboBoxColumn()
+            cboColumn.MappingName = "minafterauction"
+            cboColumn.HeaderText = "After Auc"
+            cboColumn.Width = 50
+            cboColumn.ColumnComboBox.DataSource = dsArtshow.YesNo.DefaultView
+            cboColumn.ColumnComboBox.DisplayMember = "yesnodesc"
+            cboColumn.ColumnComboBox.ValueMember = "yesnoid"
+            txttablestyle.GridColumnStyles.Add(cboColumn)
+        End If
+
+        'Create a ComboBoxColumnstyle object named PieceState
+        cboColumn = New DataGridComboBoxColumn()
+        cboColumn.MappingName = "state"
+        cboColumn.HeaderText = "State"
+        cboColumn.Width = 80
+        cboColumn.ColumnComboBox.DataSource = dsArtshow.PieceStates.DefaultView
+        cboColumn.ColumnComboBox.DisplayMember = "pstatename"
+        cboColumn.ColumnComboBox.ValueMember = "pstateid"
+
+        ' Sets the row height to the combo box height so the state dropdown fits within a row.
+        txttablestyle.PreferredRowHeight = cboColumn.ColumnComboBox.Height
+        txttablestyle.GridColumnStyles.Add(cboColumn)
+
+        'Create a dataColumnstyle object named BuyerId.
+        textcolumn = New DataGridTextBoxColumn()
+        textcolumn.MappingName = "buyerid"
+        textcolumn.HeaderText = "Buyer"
+        textcolumn.Width = 50
+        textcolumn.NullText = ""
+        RemoveHandler dsArtshow.ArtistPieces.ColumnChanging, AddressOf tcPbuyer_ColumnChanging
+        AddHandler dsArtshow.ArtistPieces.ColumnChanging, AddressOf tcPbuyer_ColumnChanging
+        txttablestyle.GridColumnStyles.Add(textcolumn)
+
+        'Create a dataColumnstyle object named Sold.
+        textcolumn = New DataGridTextBoxColumn()
+        textcolumn.MappingName = "sold"
+        textcolumn.HeaderText = "Sold At"
+        textcolumn.Width = 50
+        textcolumn.Alignment = HorizontalAlignment.Right
+        textcolumn.NullText = ""
+        textcolumn.Format = "c00"
+        AddHandler textcolumn.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
+        txttablestyle.GridColumnStyles.Add(textcolumn)
+
+        'Create a dataColumnstyle object named AuctionSeq.
+        textcolumn = New DataGridTextBoxColumn()
+        textcolumn.MappingName = "auctionseq"
+        textcolumn.HeaderText = "A Seq"
+        textcolumn.Width = 50
+        textcolumn.Alignment = HorizontalAlignment.Right
+        textcolumn.NullText = ""
+        txttablestyle.GridColumnStyles.Add(textcolumn)
+
+        ' An ArgumentException from Clear is ignored, so the new style is still added.
+        Try
+            gPpieces.TableStyles.Clear()
+        Catch e As System.ArgumentException
+
+        End Try
+        gPpieces.TableStyles.Add(txttablestyle)
+
+        ' Deleting piece rows through the view follows pAllowDeletePiece.
+        dvArtistPieces.AllowDelete = pAllowDeletePiece
+
+        ' Load the data for the first time
+        Dim iCount As Integer
+
+        For iCount = 1 To 5
+
+            Try
+
+                ' Cleared first so a reload drops rows no longer returned. PieceStates must hold
+                ' its rows before the State combo can show names.
+                dsArtshow.PieceStates.Clear()
+                daPieceStates.Fill(dsArtshow.PieceStates)
+
+                dsArtshow.ArtistShowNames.Clear()
+                ' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+                gPsnames.DataSource = Nothing
+                daArtistShowNames.Fill(dsArtshow.ArtistShowNames)
+
+                Exit For
+
+            Catch e As SqlClient.SqlException
+
+                If e.Class < 20 Or iCount = 5 Then
+                    MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
+                    Exit For
+                End If
+
+            End Try
+        Next
+        gPsnames.DataSource = dvArtistShowNames
+
+    End Sub
+    Private Sub LoadArtistPieces()
+        Dim iCount As Integer
+        ' Mono's DataGrid breaks on a Fill into its list; it is bound again after the Fill.
+        gPsnames.DataSource = Nothing
+
+        For iCount = 1 To 5
+            Try
+                ' Not cleared first, so Fill merges into the existing rows. Without a primary key,
+                ' it would append duplicates.
+                daArtistShowNames.Fill(dsArtshow.ArtistShowNames)
+                Exit For
+            Catch e As SqlClient.SqlException
+                If e.Class < 20 Or iCount = 5 Then
+                    MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
+                    Exit For
+                End If
+            End Try
+        Next
+        gPsnames.DataSource = dvArtistShowNames
+
+        ' Column 0 is the artist id. The pieces grid is refreshed for the highlighted artist.
+        If gPsnames.CurrentRowIndex >= 0 And gPsnames.BindingContext(gPsnames.DataSource, gPsnames.DataMember).Count > 0 Then
+            UpdatePGrid(gPsnames(gPsnames.CurrentRowIndex, 0))
+            gPsnames.Select(gPsnames.CurrentRowIndex)
+        End If
+
+        If Not bInitializing Then FindPieceArtist(sCurrentArtistLast, sCurrentArtistFirst)
+    End Sub
+    Private Sub UpdateArtistPieces()
+        If bPInUpdate Then Exit Sub
+        Try
+            bPInUpdate = True
+
+            Dim cm As CurrencyManager
+            Dim iRowsChanged As Integer
+            Dim iCount As Integer
+
+            For iCount = 1 To 5
+                Try
+
+                    cm = CType(Me.BindingContext.Item(dsArtshow, "ArtistPieces"), CurrencyManager)
+                    ' Commits the in-progress cell before Update, so the edited piece value is
+                    ' included.
+                    cm.EndCurrentEdit()
+
+                    iRowsChanged = daArtistPieces.Update(dsArtshow.ArtistPieces)
+
+                    ' The message box text is cleared only after a successful save.
+                    tPmessage.Text = ""
+
+                    Exit For
+
+                Catch e As SqlClient.SqlException
+
+                    If e.Class < 20 Or iCount = 5 Then
+                        MsgBox("Caught exception: " + e.Message + vbCrLf + e.StackTrace)
+                        Exit For
+                    End If
+
+                End Try
+            Next
+
+        Catch e As DataException
+            MsgBox("Update Failed: " & e.Message)
+        Finally
+            bPInUpdate = False
+        End Try
+
+        ' save off the highlighted ArtistLast
+        If Not bInitializing Then
+            If (gPsnames.CurrentRowIndex < 0 Or gPsnames.BindingContext(gPsnames.DataSource, gPsnames.DataMember).Count = 0) Then
+                sCurrentArtistLast = ""
+                sCurrentArtistFirst = ""
+            Else
+                ' In this grid, column 1 is the first name and column 2 the last name, the reverse
+                ' of gAartists. With no current row, both names are cleared.
+                If (gPsnames.Item(gPsnames.CurrentRowIndex, 2).GetType() Is GetType(DBNull)) Then
+                    sCurrentArtistLast = ""
+                Else
+                    sCurrentArtistLast = gPsnames.Item(gPsnames.CurrentRowIndex, 2)
+                End If
+
+                If (gPsnames.Item(gPsnames.CurrentRowIndex, 1).GetType() Is GetType(DBNull)) Then
+                    sCurrentArtistFirst = ""
+                Else
+                    sCurrentArtistFirst = gPsnames.Item(gPsnames.CurrentRowIndex, 1)
+                End If
+            End If
+        End If
+
+    End Sub
+
+    Private Sub bPupdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bPupdate.Click
+        UpdateArtistPieces()
+    End Sub
+
 	Private Sub bPaddpiece_Click(ByVal eventSender As System.Object, ByVal eventArgs As EventArgs) Handles bPaddpiece.Click
 		Dim aid As String = GetArtistID()  'id of artist current has focus
 		Dim r, newp As Integer
@@ -379,152 +716,5 @@ Partial Friend Class frmArtshow
 			Exit For
 		Next
 		gPpieces.DataSource = dvArtistPieces
-	End Sub
-	
-	Private Sub InitPrintShopPage(ByVal bInit As Boolean)
-		' show printshop page
-		Dim ts As DataGridTableStyle
-		Dim cs As DataGridTextBoxColumn
-		' Tabs are re-added in display order. The Print Shop tab is shown only when pShowPrintshop
-		' is set.
-		tabArtshow.Controls.Clear()
-		tabArtshow.Controls.Add(Me.tabArtshow_ArtistInfo)
-		tabArtshow.Controls.Add(Me.tabArtshow_ArtistShow)
-		tabArtshow.Controls.Add(tabArtshow_Pieces)
-		If pShowPrintshop Then tabArtshow.Controls.Add(Me.tabArtshow_PrintShop)
-		tabArtshow.Controls.Add(Me.tabArtshow_Bidders)
-		tabArtshow.Controls.Add(Me.tabArtshow_Payments)
-		tabArtshow.Controls.Add(Me.tabArtshow_Statistics)
-		tabArtshow.Controls.Add(Me.tabArtshow_Configuration)
-		' The artist grid style and the search handler are added only when bInit is True. Passing
-		' True again would add a second handler.
-		If bInit Then
-			' select artist grid 
-			ts = New DataGridTableStyle
-			ts.MappingName = "PrintshopArtists"
-			ts.RowHeaderWidth = 15
-			ts.GridLineColor = SystemColors.ControlDarkDark
-
-			cs = New DataGridTextBoxColumn
-			cs.MappingName = "artistid"
-			cs.HeaderText = "Artist ID"
-			cs.Width = 50
-			ts.GridColumnStyles.Add(cs)
-
-			cs = New DataGridTextBoxColumn
-			cs.MappingName = "firstname"
-			cs.HeaderText = "First Name"
-			cs.Width = 100
-			cs.NullText = ""
-			ts.GridColumnStyles.Add(cs)
-
-			cs = New DataGridTextBoxColumn
-			cs.MappingName = "lastname"
-			cs.HeaderText = "Last Name"
-			cs.Width = 100
-			cs.NullText = ""
-			ts.GridColumnStyles.Add(cs)
-
-			gPSpsnames.TableStyles.Add(ts)
-			AddHandler tPSsearch.TextChanged, AddressOf tPSsearch_TextChanged
-		End If
-
-
-		' prints grid for printshops
-		ts = New DataGridTableStyle
-		ts.MappingName = "ArtistPrints"
-		ts.RowHeaderWidth = 20
-		ts.GridLineColor = SystemColors.ControlDarkDark
-
-		cs = New DataGridTextBoxColumn
-		cs.MappingName = "printno"
-		cs.HeaderText = "#"
-		cs.Width = 20
-		cs.Alignment = HorizontalAlignment.Right
-		cs.ReadOnly = True
-		ts.GridColumnStyles.Add(cs)
-
-		cs = New DataGridTextBoxColumn
-		cs.MappingName = "description"
-		cs.HeaderText = "Description"
-		cs.Width = 300
-		' Description takes the medium column's 150 pixels when medium is hidden, so the grid
-		' width stays the same.
-		If pShowMedium = False Then
-			cs.Width += 150
-		End If
-		cs.NullText = ""
-		ts.GridColumnStyles.Add(cs)
-
-		If pShowMedium Then
-			cs = New DataGridTextBoxColumn
-			cs.MappingName = "medium"
-			cs.HeaderText = "Medium"
-			cs.Width = 150
-			cs.NullText = ""
-			ts.GridColumnStyles.Add(cs)
-		End If
-
-		cs = New DataGridTextBoxColumn
-		cs.MappingName = "numberofcopies"
-		cs.HeaderText = "# Copies "
-		cs.Width = 50
-		cs.Alignment = HorizontalAlignment.Right
-		cs.NullText = ""
-		ts.GridColumnStyles.Add(cs)
-
-		cs = New DataGridTextBoxColumn
-		cs.MappingName = "price"
-		cs.HeaderText = "Price "
-		cs.Width = 50
-		cs.Alignment = HorizontalAlignment.Right
-		cs.NullText = ""
-		' Currency with no decimal places. tcPcurrency_TextChanged removes the "$" while editing.
-		cs.Format = "c00"
-		AddHandler cs.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
-		ts.GridColumnStyles.Add(cs)
-
-		cs = New DataGridTextBoxColumn
-		cs.MappingName = "numbersold"
-		cs.HeaderText = "# Sold"
-		cs.Width = 50
-		cs.Alignment = HorizontalAlignment.Right
-		cs.NullText = ""
-		ts.GridColumnStyles.Add(cs)
-
-		' prevent add if table already active
-		Try
-			' The old style is removed first because a second style with the same MappingName
-			' cannot be added.
-			gPSprints.TableStyles.Clear()
-		Catch argE As ArgumentException
-		End Try
-		gPSprints.TableStyles.Add(ts)
-		' Print deletion follows the same setting as piece deletion.
-		dvArtistPrints.AllowDelete = pAllowDeletePiece
-
-		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
-		' the list is cleared while bound, which unselects them.
-		Me.dsArtshow.PrintshopArtists.Clear()
-		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
-		gPSpsnames.DataSource = Nothing
-
-		' load artists who have delivery pieces that need to be updated
-		Dim tryNbr As Integer
-		For tryNbr = 1 To 5
-			Try
-				Me.dsArtshow.PrintshopArtists.Clear()
-				daPrintshopArtists.Fill(Me.dsArtshow.PrintshopArtists)
-			Catch SqlE As SqlClient.SqlException
-				If SqlE.Class < 20 Or tryNbr = 5 Then
-					MsgBox("Caught exception: " + SqlE.Message + vbCrLf + SqlE.StackTrace)
-					Exit For
-				End If
-				Continue For
-			End Try
-			Exit For
-		Next
-		gPSpsnames.DataSource = dvPrintshopArtists
-
 	End Sub
 End Class

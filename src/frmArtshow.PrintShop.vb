@@ -5,6 +5,153 @@ Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
 
 	' PRINT SHOP SUBS
+	Private Sub InitPrintShopPage(ByVal bInit As Boolean)
+		' show printshop page
+		Dim ts As DataGridTableStyle
+		Dim cs As DataGridTextBoxColumn
+		' Tabs are re-added in display order. The Print Shop tab is shown only when pShowPrintshop
+		' is set.
+		tabArtshow.Controls.Clear()
+		tabArtshow.Controls.Add(Me.tabArtshow_ArtistInfo)
+		tabArtshow.Controls.Add(Me.tabArtshow_ArtistShow)
+		tabArtshow.Controls.Add(tabArtshow_Pieces)
+		If pShowPrintshop Then tabArtshow.Controls.Add(Me.tabArtshow_PrintShop)
+		tabArtshow.Controls.Add(Me.tabArtshow_Bidders)
+		tabArtshow.Controls.Add(Me.tabArtshow_Payments)
+		tabArtshow.Controls.Add(Me.tabArtshow_Statistics)
+		tabArtshow.Controls.Add(Me.tabArtshow_Configuration)
+		' The artist grid style and the search handler are added only when bInit is True. Passing
+		' True again would add a second handler.
+		If bInit Then
+			' select artist grid 
+			ts = New DataGridTableStyle
+			ts.MappingName = "PrintshopArtists"
+			ts.RowHeaderWidth = 15
+			ts.GridLineColor = SystemColors.ControlDarkDark
+
+			cs = New DataGridTextBoxColumn
+			cs.MappingName = "artistid"
+			cs.HeaderText = "Artist ID"
+			cs.Width = 50
+			ts.GridColumnStyles.Add(cs)
+
+			cs = New DataGridTextBoxColumn
+			cs.MappingName = "firstname"
+			cs.HeaderText = "First Name"
+			cs.Width = 100
+			cs.NullText = ""
+			ts.GridColumnStyles.Add(cs)
+
+			cs = New DataGridTextBoxColumn
+			cs.MappingName = "lastname"
+			cs.HeaderText = "Last Name"
+			cs.Width = 100
+			cs.NullText = ""
+			ts.GridColumnStyles.Add(cs)
+
+			gPSpsnames.TableStyles.Add(ts)
+			AddHandler tPSsearch.TextChanged, AddressOf tPSsearch_TextChanged
+		End If
+
+
+		' prints grid for printshops
+		ts = New DataGridTableStyle
+		ts.MappingName = "ArtistPrints"
+		ts.RowHeaderWidth = 20
+		ts.GridLineColor = SystemColors.ControlDarkDark
+
+		cs = New DataGridTextBoxColumn
+		cs.MappingName = "printno"
+		cs.HeaderText = "#"
+		cs.Width = 20
+		cs.Alignment = HorizontalAlignment.Right
+		cs.ReadOnly = True
+		ts.GridColumnStyles.Add(cs)
+
+		cs = New DataGridTextBoxColumn
+		cs.MappingName = "description"
+		cs.HeaderText = "Description"
+		cs.Width = 300
+		' Description takes the medium column's 150 pixels when medium is hidden, so the grid
+		' width stays the same.
+		If pShowMedium = False Then
+			cs.Width += 150
+		End If
+		cs.NullText = ""
+		ts.GridColumnStyles.Add(cs)
+
+		If pShowMedium Then
+			cs = New DataGridTextBoxColumn
+			cs.MappingName = "medium"
+			cs.HeaderText = "Medium"
+			cs.Width = 150
+			cs.NullText = ""
+			ts.GridColumnStyles.Add(cs)
+		End If
+
+		cs = New DataGridTextBoxColumn
+		cs.MappingName = "numberofcopies"
+		cs.HeaderText = "# Copies "
+		cs.Width = 50
+		cs.Alignment = HorizontalAlignment.Right
+		cs.NullText = ""
+		ts.GridColumnStyles.Add(cs)
+
+		cs = New DataGridTextBoxColumn
+		cs.MappingName = "price"
+		cs.HeaderText = "Price "
+		cs.Width = 50
+		cs.Alignment = HorizontalAlignment.Right
+		cs.NullText = ""
+		' Currency with no decimal places. tcPcurrency_TextChanged removes the "$" while editing.
+		cs.Format = "c00"
+		AddHandler cs.TextBox.TextChanged, AddressOf tcPcurrency_TextChanged
+		ts.GridColumnStyles.Add(cs)
+
+		cs = New DataGridTextBoxColumn
+		cs.MappingName = "numbersold"
+		cs.HeaderText = "# Sold"
+		cs.Width = 50
+		cs.Alignment = HorizontalAlignment.Right
+		cs.NullText = ""
+		ts.GridColumnStyles.Add(cs)
+
+		' prevent add if table already active
+		Try
+			' The old style is removed first because a second style with the same MappingName
+			' cannot be added.
+			gPSprints.TableStyles.Clear()
+		Catch argE As ArgumentException
+		End Try
+		gPSprints.TableStyles.Add(ts)
+		' Print deletion follows the same setting as piece deletion.
+		dvArtistPrints.AllowDelete = pAllowDeletePiece
+
+		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
+		' the list is cleared while bound, which unselects them.
+		Me.dsArtshow.PrintshopArtists.Clear()
+		' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
+		gPSpsnames.DataSource = Nothing
+
+		' load artists who have delivery pieces that need to be updated
+		Dim tryNbr As Integer
+		For tryNbr = 1 To 5
+			Try
+				Me.dsArtshow.PrintshopArtists.Clear()
+				daPrintshopArtists.Fill(Me.dsArtshow.PrintshopArtists)
+			Catch SqlE As SqlClient.SqlException
+				If SqlE.Class < 20 Or tryNbr = 5 Then
+					MsgBox("Caught exception: " + SqlE.Message + vbCrLf + SqlE.StackTrace)
+					Exit For
+				End If
+				Continue For
+			End Try
+			Exit For
+		Next
+		gPSpsnames.DataSource = dvPrintshopArtists
+
+	End Sub
+
 	Private Sub LoadArtistPrints()
 		Dim iTry As Integer
 		' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
@@ -387,184 +534,5 @@ Partial Friend Class frmArtshow
 			End Try
 		Next
 		gPSprints.DataSource = dvArtistPrints
-	End Sub
-
-	'  BIDDER SUBS
-	Private Sub InitBiddersPage(ByVal bInit As Boolean)
-		Dim cBidderID As System.Windows.Forms.DataGridTextBoxColumn
-		Dim cFirstName As System.Windows.Forms.DataGridTextBoxColumn
-		Dim cLastName As System.Windows.Forms.DataGridTextBoxColumn
-		Dim gBBidderNameTableStyle As System.Windows.Forms.DataGridTableStyle
-		Dim iTry As Integer
-		' Styles and the search handler are set up only when bInit is true. Running that part
-		' again would add a duplicate table style and a second handler.
-		If bInit Then
-			' set up bidder names
-			gBBidderNameTableStyle = New System.Windows.Forms.DataGridTableStyle
-			gBBidderNameTableStyle.MappingName = "BidderNames"
-			gBBidderNameTableStyle.RowHeaderWidth = 15
-			gBBidderNameTableStyle.GridLineColor = System.Drawing.SystemColors.ControlDarkDark
-
-			cBidderID = New System.Windows.Forms.DataGridTextBoxColumn
-			cBidderID.MappingName = "bidderid"
-			cBidderID.HeaderText = "Bidder ID"
-			cBidderID.Width = 55
-			cBidderID.NullText = ""
-			gBBidderNameTableStyle.GridColumnStyles.Add(cBidderID)
-
-			cFirstName = New System.Windows.Forms.DataGridTextBoxColumn
-			cFirstName.MappingName = "firstname"
-			cFirstName.HeaderText = "First Name"
-			cFirstName.Width = 100
-			cFirstName.NullText = ""
-			gBBidderNameTableStyle.GridColumnStyles.Add(cFirstName)
-
-			cLastName = New System.Windows.Forms.DataGridTextBoxColumn
-			cLastName.MappingName = "lastname"
-			cLastName.HeaderText = "Last Name"
-			cLastName.NullText = ""
-			cLastName.Width = 105
-			gBBidderNameTableStyle.GridColumnStyles.Add(cLastName)
-			gBbnames.TableStyles.Add(gBBidderNameTableStyle)
-			AddHandler tBsearch.TextChanged, AddressOf tBsearch_TextChanged
-		End If
-
-		For iTry = 1 To 5
-			Try
-				dsArtshow.BidderNames.Clear()
-				' Mono's DataGrid breaks on rows added to its list while bound; it is bound again after.
-				gBbnames.DataSource = Nothing
-				daBidderNames.Fill(dsArtshow.BidderNames)
-				Exit For
-			Catch eX As SqlException
-				If eX.Class < 20 Or iTry = 5 Then
-					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
-					Exit For
-				End If
-			End Try
-		Next
-		gBbnames.DataSource = dvBidderNames
-
-	End Sub
-
-	Private Sub LoadBidderInfo()
-		Dim iTry As Integer
-		' Mono's DataGrid breaks on a Fill into its empty list, so it is unbound while the list is filled.
-		gBbnames.DataSource = Nothing
-		For iTry = 1 To 5
-			Try
-				daBidderNames.Fill(dsArtshow.BidderNames)
-				Exit For
-			Catch eX As SqlException
-				If eX.Class < 20 Or iTry = 5 Then
-					MsgBox("Caught exception: " & eX.Message & vbCrLf & eX.StackTrace)
-					Exit For
-				End If
-			End Try
-		Next
-		gBbnames.DataSource = dvBidderNames
-
-		If gBbnames.CurrentRowIndex >= 0 And gBbnames.BindingContext(gBbnames.DataSource, gBbnames.DataMember).Count > 0 Then
-			UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
-			gBbnames.Select(gBbnames.CurrentRowIndex)
-		End If
-		If Not bInitializing Then
-			FindBidder(sCurrentBidderID)
-		End If
-
-	End Sub
-
-	Private Sub UpdateBidderInfo()
-		Dim CurMgr As CurrencyManager
-		Dim retval As Integer
-		Dim bid As String = ""
-		Dim bfirst As String = ""
-		Dim irow As Integer
-		Dim iTry As Integer
-
-		If bBInUpdate Then
-			Exit Sub
-		End If
-
-		Try
-			bBInUpdate = True
-			For iTry = 1 To 5
-				Try
-					CurMgr = CType(Me.BindingContext(dsArtshow, "BidderInfo"), CurrencyManager)
-					CurMgr.EndCurrentEdit()
-					' Only a row with a non-empty last name is saved. Otherwise the fields are
-					' reloaded for the selected bidder, discarding the blank entry.
-					If dsArtshow.BidderInfo.Rows.Count > 0 Then
-						If Not dsArtshow.BidderInfo(0).IslastnameNull Then
-							bid = dsArtshow.BidderInfo(0).lastname
-						End If
-						If bid <> "" Then
-							If Not dsArtshow.BidderInfo(0).IsfirstnameNull Then
-								bfirst = dsArtshow.BidderInfo(0).firstname
-							End If
-
-							retval = daBidderInfo.Update(dsArtshow.BidderInfo)
-
-							' Under Mono a Fill that adds a row moves the grid's current row while the Fill's
-							' reader is open, so the grid is unbound while a new bidder's row is filled, and
-							' bound again at row 0.
-							If bBAddingBidder Then gBbnames.DataSource = Nothing
-							daBidderNames.Fill(dsArtshow.BidderNames)
-							If bBAddingBidder Then BindingContext(dvBidderNames).Position = 0 : gBbnames.DataSource = dvBidderNames
-							' A newly added bidder is found in the refilled list by an exact first
-							' and last name match, then selected.
-							If bBAddingBidder Then
-								irow = 0
-								For irow = 0 To gBbnames.BindingContext(dsArtshow.BidderNames).Count - 1
-									If gBbnames.Item(irow, 1).ToString = bfirst And gBbnames.Item(irow, 2).ToString = bid Then
-										gBbnames.CurrentRowIndex() = irow
-										Exit For
-									End If
-								Next
-
-
-							End If
-						Else
-							UpdateBFields(gBbnames.Item(gBbnames.CurrentRowIndex, 0))
-						End If
-
-					End If
-					Exit For
-				Catch eSql As SqlException
-					If eSql.Class < 20 Or iTry = 5 Then
-						MsgBox("Caught exception: " & eSql.Message & vbCrLf & eSql.StackTrace)
-						Exit For
-					End If
-				End Try
-			Next
-
-		Catch eX As Data.DataException
-			MsgBox("Update Failed: " & eX.Message)
-		Finally
-			' The adding flag is always cleared here, so bBaddnew must set it after calling
-			' UpdateBidderInfo.
-			bBAddingBidder = False
-			bBInUpdate = False
-		End Try
-		sCurrentBidderID = tBbidderid.Text
-
-	End Sub
-
-	Private Sub bBaddnew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBaddnew.Click
-		Dim CurMgr As CurrencyManager
-
-		' The shown bidder is saved before the single BidderInfo row is replaced by a blank one.
-		UpdateBidderInfo()
-		dsArtshow.BidderInfo.Clear()
-		dsArtshow.BidderInfo.AddBidderInfoRow("", "", "", "", "", "", "", "", "", "", "", "", "", "")
-		CurMgr = CType(Me.BindingContext(dsArtshow, "BidderInfo"), CurrencyManager)
-		' Refresh makes the bound fields show the blank row.
-		CurMgr.Refresh()
-		bBAddingBidder = True
-
-	End Sub
-
-	Private Sub bBupdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles bBupdate.Click
-		UpdateBidderInfo()
 	End Sub
 End Class
