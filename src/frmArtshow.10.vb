@@ -1,8 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Data.OleDb
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
 
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form

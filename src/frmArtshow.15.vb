@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On 
-Imports CrystalDecisions.CrystalReports.Engine
-Imports System.Data.SqlClient
 Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "

@@ -1,7 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.ReportSource
-Imports CrystalDecisions.Shared
-
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form
 

@@ -1,13 +1,6 @@
 Option Strict On
 Option Explicit On 
 
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
-Imports CrystalDecisions.ReportSource
-
-Imports System
-Imports Microsoft.Win32
-
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form
 

@@ -1,4 +1,3 @@
-Imports Crystaldecisions.CrystalReports.Engine
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form
 

@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports System.Data.SqlClient
-Imports System.Data.OleDb
 Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Imports System.ComponentModel
-Imports System.Data.SqlClient
-
 Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
 	

@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports CrystalDecisions.CrystalReports.Engine
 Partial Friend Class frmArtshow
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Imports System.Data.SqlClient
-
-
 Friend Partial Class frmArtshow
     Inherits System.Windows.Forms.Form
 

@@ -1,8 +1,5 @@
 Imports System.Data.SqlClient
 
-Imports CrystalDecisions.Shared
-Imports CrystalDecisions.CrystalReports.Engine
-
 Public Class frmPrintshopSale
     Inherits System.Windows.Forms.Form
 
