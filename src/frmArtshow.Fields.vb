@@ -8,6 +8,7 @@ Partial Friend Class frmArtshow
 	Public WithEvents bPcontrolsheet As System.Windows.Forms.Button
 	Public WithEvents tPmessage As System.Windows.Forms.TextBox
 	Public WithEvents bPcheckout As System.Windows.Forms.Button
+	Public WithEvents bPupdate As System.Windows.Forms.Button
 	Public WithEvents tPsearch As System.Windows.Forms.TextBox
 	Public WithEvents bPbidsheet As System.Windows.Forms.Button
 	Public WithEvents bPScontrolsheet As System.Windows.Forms.Button

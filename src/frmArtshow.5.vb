@@ -1,8 +1,0 @@
-Partial Friend Class frmArtshow
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
-
-#End Region
-
-End Class

@@ -1,8 +1,0 @@
-#Region " Imports "
-#End Region
-
-Partial Friend Class frmArtshow
-    Inherits System.Windows.Forms.Form
-
-
-End Class
