@@ -680,4 +680,684 @@ Partial Public Class dsArtshow
         
     End Class
     
+    Partial Public Class ArtshowStatsDataTable
+
+        Public Event ArtshowStatsRowChanging As ArtshowStatsRowChangeEventHandler
+        Public Event ArtshowStatsRowChanged As ArtshowStatsRowChangeEventHandler
+        Public Event ArtshowStatsRowDeleting As ArtshowStatsRowChangeEventHandler
+        Public Event ArtshowStatsRowDeleted As ArtshowStatsRowChangeEventHandler
+
+        Private columnnumartists As DataColumn
+
+        Private columnnumpanels As DataColumn
+
+        Private columnnumtables As DataColumn
+
+        Private columnnummailin As DataColumn
+
+        Private columnnumpower As DataColumn
+
+        Private columnnumlights As DataColumn
+
+        Private columnnumdwide As DataColumn
+
+        Private columnnumprintshop As DataColumn
+
+        Private columnnumprints As DataColumn
+
+        Private columnnumalley As DataColumn
+
+        Private columnnumbidders As DataColumn
+
+        Private columnnumbuyers As DataColumn
+
+        Private columnnumcollected As DataColumn
+
+        Private columnnumuncollected As DataColumn
+
+        Private columnnumpieces As DataColumn
+
+        Private columnnumdisplayed As DataColumn
+
+        Private columnnumnfs As DataColumn
+
+        Private columnnumbroken As DataColumn
+
+        Private columnnummissing As DataColumn
+
+        Private columnnumwithdrawn As DataColumn
+
+        Private columnnumereturned As DataColumn
+
+        Private columnnumquicksale As DataColumn
+
+        Private columnnumsold As DataColumn
+
+        Private columnnumpaid As DataColumn
+
+        Private columnnumauction As DataColumn
+
+        Private columnnumpsartists As DataColumn
+
+        Private columnnumpsprints As DataColumn
+
+        Private columnnumpsdistinct As DataColumn
+
+        Private columnnumpssold As DataColumn
+
+        Private columnamtapayments As DataColumn
+
+        Private columnamtafees As DataColumn
+
+        Private columnamtretpostage As DataColumn
+
+        Private columnamtawards As DataColumn
+
+        Private columnamtsales As DataColumn
+
+        Private columnamtauction As DataColumn
+
+        Private columnamtquicksale As DataColumn
+
+        Private columnamttaxcoll As DataColumn
+
+        Private columnamtcommission As DataColumn
+
+        Private columnamtbpayments As DataColumn
+
+        Private columnamtbcash As DataColumn
+
+        Private columnamtbcheck As DataColumn
+
+        Private columnamtbccard As DataColumn
+
+        Private columnamtpssales As DataColumn
+
+        Private columnamtpstaxcoll As DataColumn
+
+        Private columnamtpscommission As DataColumn
+
+        Friend Sub New()
+            MyBase.New("ArtshowStats")
+            Me.InitClass()
+        End Sub
+
+        Friend Sub New(ByVal table As DataTable)
+            MyBase.New(table.TableName)
+            If table.CaseSensitive <> table.DataSet.CaseSensitive Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If table.Locale.ToString() <> table.DataSet.Locale.ToString() Then
+                Me.Locale = table.Locale
+            End If
+            If table.Namespace <> table.DataSet.Namespace Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+            Me.DisplayExpression = table.DisplayExpression
+        End Sub
+
+        <System.ComponentModel.Browsable(False)> _
+        Public ReadOnly Property Count() As Integer
+            Get
+                Return Me.Rows.Count
+            End Get
+        End Property
+
+        Friend ReadOnly Property numartistsColumn() As DataColumn
+            Get
+                Return Me.columnnumartists
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpanelsColumn() As DataColumn
+            Get
+                Return Me.columnnumpanels
+            End Get
+        End Property
+
+        Friend ReadOnly Property numtablesColumn() As DataColumn
+            Get
+                Return Me.columnnumtables
+            End Get
+        End Property
+
+        Friend ReadOnly Property nummailinColumn() As DataColumn
+            Get
+                Return Me.columnnummailin
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpowerColumn() As DataColumn
+            Get
+                Return Me.columnnumpower
+            End Get
+        End Property
+
+        Friend ReadOnly Property numlightsColumn() As DataColumn
+            Get
+                Return Me.columnnumlights
+            End Get
+        End Property
+
+        Friend ReadOnly Property numdwideColumn() As DataColumn
+            Get
+                Return Me.columnnumdwide
+            End Get
+        End Property
+
+        Friend ReadOnly Property numprintshopColumn() As DataColumn
+            Get
+                Return Me.columnnumprintshop
+            End Get
+        End Property
+
+        Friend ReadOnly Property numprintsColumn() As DataColumn
+            Get
+                Return Me.columnnumprints
+            End Get
+        End Property
+
+        Friend ReadOnly Property numalleyColumn() As DataColumn
+            Get
+                Return Me.columnnumalley
+            End Get
+        End Property
+
+        Friend ReadOnly Property numbiddersColumn() As DataColumn
+            Get
+                Return Me.columnnumbidders
+            End Get
+        End Property
+
+        Friend ReadOnly Property numbuyersColumn() As DataColumn
+            Get
+                Return Me.columnnumbuyers
+            End Get
+        End Property
+
+        Friend ReadOnly Property numcollectedColumn() As DataColumn
+            Get
+                Return Me.columnnumcollected
+            End Get
+        End Property
+
+        Friend ReadOnly Property numuncollectedColumn() As DataColumn
+            Get
+                Return Me.columnnumuncollected
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpiecesColumn() As DataColumn
+            Get
+                Return Me.columnnumpieces
+            End Get
+        End Property
+
+        Friend ReadOnly Property numdisplayedColumn() As DataColumn
+            Get
+                Return Me.columnnumdisplayed
+            End Get
+        End Property
+
+        Friend ReadOnly Property numnfsColumn() As DataColumn
+            Get
+                Return Me.columnnumnfs
+            End Get
+        End Property
+
+        Friend ReadOnly Property numbrokenColumn() As DataColumn
+            Get
+                Return Me.columnnumbroken
+            End Get
+        End Property
+
+        Friend ReadOnly Property nummissingColumn() As DataColumn
+            Get
+                Return Me.columnnummissing
+            End Get
+        End Property
+
+        Friend ReadOnly Property numwithdrawnColumn() As DataColumn
+            Get
+                Return Me.columnnumwithdrawn
+            End Get
+        End Property
+
+        Friend ReadOnly Property numereturnedColumn() As DataColumn
+            Get
+                Return Me.columnnumereturned
+            End Get
+        End Property
+
+        Friend ReadOnly Property numquicksaleColumn() As DataColumn
+            Get
+                Return Me.columnnumquicksale
+            End Get
+        End Property
+
+        Friend ReadOnly Property numsoldColumn() As DataColumn
+            Get
+                Return Me.columnnumsold
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpaidColumn() As DataColumn
+            Get
+                Return Me.columnnumpaid
+            End Get
+        End Property
+
+        Friend ReadOnly Property numauctionColumn() As DataColumn
+            Get
+                Return Me.columnnumauction
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpsartistsColumn() As DataColumn
+            Get
+                Return Me.columnnumpsartists
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpsprintsColumn() As DataColumn
+            Get
+                Return Me.columnnumpsprints
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpsdistinctColumn() As DataColumn
+            Get
+                Return Me.columnnumpsdistinct
+            End Get
+        End Property
+
+        Friend ReadOnly Property numpssoldColumn() As DataColumn
+            Get
+                Return Me.columnnumpssold
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtapaymentsColumn() As DataColumn
+            Get
+                Return Me.columnamtapayments
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtafeesColumn() As DataColumn
+            Get
+                Return Me.columnamtafees
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtretpostageColumn() As DataColumn
+            Get
+                Return Me.columnamtretpostage
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtawardsColumn() As DataColumn
+            Get
+                Return Me.columnamtawards
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtsalesColumn() As DataColumn
+            Get
+                Return Me.columnamtsales
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtauctionColumn() As DataColumn
+            Get
+                Return Me.columnamtauction
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtquicksaleColumn() As DataColumn
+            Get
+                Return Me.columnamtquicksale
+            End Get
+        End Property
+
+        Friend ReadOnly Property amttaxcollColumn() As DataColumn
+            Get
+                Return Me.columnamttaxcoll
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtcommissionColumn() As DataColumn
+            Get
+                Return Me.columnamtcommission
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtbpaymentsColumn() As DataColumn
+            Get
+                Return Me.columnamtbpayments
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtbcashColumn() As DataColumn
+            Get
+                Return Me.columnamtbcash
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtbcheckColumn() As DataColumn
+            Get
+                Return Me.columnamtbcheck
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtbccardColumn() As DataColumn
+            Get
+                Return Me.columnamtbccard
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtpssalesColumn() As DataColumn
+            Get
+                Return Me.columnamtpssales
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtpstaxcollColumn() As DataColumn
+            Get
+                Return Me.columnamtpstaxcoll
+            End Get
+        End Property
+
+        Friend ReadOnly Property amtpscommissionColumn() As DataColumn
+            Get
+                Return Me.columnamtpscommission
+            End Get
+        End Property
+
+        Public Default ReadOnly Property Item(ByVal index As Integer) As ArtshowStatsRow
+            Get
+                Return CType(Me.Rows(index), ArtshowStatsRow)
+            End Get
+        End Property
+
+        Public Overloads Sub AddArtshowStatsRow(ByVal row As ArtshowStatsRow)
+            Me.Rows.Add(row)
+        End Sub
+
+        Public Function GetEnumerator() As System.Collections.IEnumerator Implements System.Collections.IEnumerable.GetEnumerator
+            Return Me.Rows.GetEnumerator
+        End Function
+
+        Public Overrides Function Clone() As DataTable
+            Dim cln As ArtshowStatsDataTable = CType(MyBase.Clone, ArtshowStatsDataTable)
+            cln.InitVars()
+            Return cln
+        End Function
+
+        Protected Overrides Function CreateInstance() As DataTable
+            Return New ArtshowStatsDataTable
+        End Function
+
+        Friend Sub InitVars()
+            Me.columnnumartists = Me.Columns("numartists")
+            Me.columnnumpanels = Me.Columns("numpanels")
+            Me.columnnumtables = Me.Columns("numtables")
+            Me.columnnummailin = Me.Columns("nummailin")
+            Me.columnnumpower = Me.Columns("numpower")
+            Me.columnnumlights = Me.Columns("numlights")
+            Me.columnnumdwide = Me.Columns("numdwide")
+            Me.columnnumprintshop = Me.Columns("numprintshop")
+            Me.columnnumprints = Me.Columns("numprints")
+            Me.columnnumalley = Me.Columns("numalley")
+            Me.columnnumbidders = Me.Columns("numbidders")
+            Me.columnnumbuyers = Me.Columns("numbuyers")
+            Me.columnnumcollected = Me.Columns("numcollected")
+            Me.columnnumuncollected = Me.Columns("numuncollected")
+            Me.columnnumpieces = Me.Columns("numpieces")
+            Me.columnnumdisplayed = Me.Columns("numdisplayed")
+            Me.columnnumnfs = Me.Columns("numnfs")
+            Me.columnnumbroken = Me.Columns("numbroken")
+            Me.columnnummissing = Me.Columns("nummissing")
+            Me.columnnumwithdrawn = Me.Columns("numwithdrawn")
+            Me.columnnumereturned = Me.Columns("numereturned")
+            Me.columnnumquicksale = Me.Columns("numquicksale")
+            Me.columnnumsold = Me.Columns("numsold")
+            Me.columnnumpaid = Me.Columns("numpaid")
+            Me.columnnumauction = Me.Columns("numauction")
+            Me.columnnumpsartists = Me.Columns("numpsartists")
+            Me.columnnumpsprints = Me.Columns("numpsprints")
+            Me.columnnumpsdistinct = Me.Columns("numpsdistinct")
+            Me.columnnumpssold = Me.Columns("numpssold")
+            Me.columnamtapayments = Me.Columns("amtapayments")
+            Me.columnamtafees = Me.Columns("amtafees")
+            Me.columnamtretpostage = Me.Columns("amtretpostage")
+            Me.columnamtawards = Me.Columns("amtawards")
+            Me.columnamtsales = Me.Columns("amtsales")
+            Me.columnamtauction = Me.Columns("amtauction")
+            Me.columnamtquicksale = Me.Columns("amtquicksale")
+            Me.columnamttaxcoll = Me.Columns("amttaxcoll")
+            Me.columnamtcommission = Me.Columns("amtcommission")
+            Me.columnamtbpayments = Me.Columns("amtbpayments")
+            Me.columnamtbcash = Me.Columns("amtbcash")
+            Me.columnamtbcheck = Me.Columns("amtbcheck")
+            Me.columnamtbccard = Me.Columns("amtbccard")
+            Me.columnamtpssales = Me.Columns("amtpssales")
+            Me.columnamtpstaxcoll = Me.Columns("amtpstaxcoll")
+            Me.columnamtpscommission = Me.Columns("amtpscommission")
+        End Sub
+    End Class
+
+    Partial Public Class ArtshowStatsRow
+
+        Public Property amtretpostage() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtretpostageColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtretpostageColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtawards() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtawardsColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtawardsColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtsales() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtsalesColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtsalesColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtauction() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtauctionColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtauctionColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtquicksale() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtquicksaleColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtquicksaleColumn) = Value
+            End Set
+        End Property
+
+        Public Property amttaxcoll() As Single
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amttaxcollColumn), Single)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Single)
+                Me(Me.tableArtshowStats.amttaxcollColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtcommission() As Single
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtcommissionColumn), Single)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Single)
+                Me(Me.tableArtshowStats.amtcommissionColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtbpayments() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtbpaymentsColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtbpaymentsColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtbcash() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtbcashColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtbcashColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtbcheck() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtbcheckColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtbcheckColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtbccard() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtbccardColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtbccardColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtpssales() As Decimal
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtpssalesColumn), Decimal)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Decimal)
+                Me(Me.tableArtshowStats.amtpssalesColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtpstaxcoll() As Single
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtpstaxcollColumn), Single)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Single)
+                Me(Me.tableArtshowStats.amtpstaxcollColumn) = Value
+            End Set
+        End Property
+
+        Public Property amtpscommission() As Single
+            Get
+                Try
+                    Return CType(Me(Me.tableArtshowStats.amtpscommissionColumn), Single)
+                Catch e As InvalidCastException
+                    Throw New StrongTypingException("Cannot get value because it is DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal Value As Single)
+                Me(Me.tableArtshowStats.amtpscommissionColumn) = Value
+            End Set
+        End Property
+    End Class
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Public Class ArtshowStatsRowChangeEvent
+        Inherits EventArgs
+
+        Private eventRow As ArtshowStatsRow
+
+        Private eventAction As DataRowAction
+
+        Public Sub New(ByVal row As ArtshowStatsRow, ByVal action As DataRowAction)
+            MyBase.New()
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+
+        Public ReadOnly Property Row() As ArtshowStatsRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+
+        Public ReadOnly Property Action() As DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+
 End Class
