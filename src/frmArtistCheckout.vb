@@ -43,11 +43,11 @@ Partial Public Class frmArtistCheckout
                 lReader.Close()
                 Exit For
 
-            Catch t As SqlClient.SqlException
+            Catch ex As SqlClient.SqlException
                 ' Errors of severity 20 or above are retried, up to five attempts; lower
                 ' severities and the fifth failure are reported once and end the loop.
-                If (t.Class < 20 Or i = 5) Then
-                    MsgBox("Caught exception: " & t.Message & Chr(13) & Chr(10) & t.StackTrace)
+                If (ex.Class < 20 Or i = 5) Then
+                    MsgBox("Caught exception: " & ex.Message & Chr(13) & Chr(10) & ex.StackTrace)
                     Exit For
                 End If
             Finally
@@ -74,9 +74,9 @@ Partial Public Class frmArtistCheckout
                 lCmd.Parameters.AddWithValue("@artistid", If(pArtistID, ""))
                 lCmd.ExecuteNonQuery()
                 Exit For
-            Catch t As SqlClient.SqlException
-                If (t.Class < 20 Or i = 5) Then
-                    MsgBox("Caught exception: " & t.Message & Chr(13) & Chr(10) & t.StackTrace)
+            Catch ex As SqlClient.SqlException
+                If (ex.Class < 20 Or i = 5) Then
+                    MsgBox("Caught exception: " & ex.Message & Chr(13) & Chr(10) & ex.StackTrace)
                     Exit Sub
                 End If
             End Try

@@ -515,16 +515,16 @@ Partial Friend Class frmArtshow
 	
 	Private Sub FindInfoArtist(ByVal lastname As String, Optional ByVal firstname As String = "")
 		Dim i As Integer
-		Dim testname As Object
+		Dim nearestname As Object
 		Dim firstmatch As Integer
 		Dim lastupper, firstupper As String
 		
 		If lastname = "" Then Exit Sub
 		firstmatch = -1
 		' This acts as an upper bound, so a last name sorting after it is never chosen as the
-		' nearest match. After an exact last-name hit, testname equals the search name, and later
+		' nearest match. After an exact last-name hit, nearestname equals the search name, and later
 		' rows with greater last names replace the match only while none is found.
-		testname = "ZZZZZ"
+		nearestname = "ZZZZZ"
 		lastupper = lastname.ToUpper()
 		firstupper = firstname.ToUpper()
 		
@@ -533,7 +533,7 @@ Partial Friend Class frmArtshow
 		For i = 0 To gAIanames.BindingContext(dsArtshow.ArtistNames).Count() - 1
 			If gAIanames.Item(i, 2).GetType().ToString() <> "System.DBNull" Then
 				If gAIanames.Item(i, 2).ToUpper() = lastupper Then
-					testname = gAIanames.Item(i, 2).ToUpper()
+					nearestname = gAIanames.Item(i, 2).ToUpper()
 					' A row with no first name counts as an exact match only when no first name
 					' was searched for.
 					If gAIanames.Item(i, 1).GetType().ToString() = "System.DBNull" Then
@@ -556,8 +556,8 @@ Partial Friend Class frmArtshow
 					End If
 				Else
 					If gAIanames.Item(i, 2).ToUpper() > lastupper Then
-						If (testname > gAIanames.Item(i, 2).ToUpper()) Or firstmatch = -1 Then
-							testname = gAIanames.Item(i, 2).ToUpper()
+						If (nearestname > gAIanames.Item(i, 2).ToUpper()) Or firstmatch = -1 Then
+							nearestname = gAIanames.Item(i, 2).ToUpper()
 							firstmatch = i
 						End If
 					End If
@@ -654,7 +654,7 @@ Partial Friend Class frmArtshow
 	
 	
 	Private Sub UpdateAIFees()
-		Dim panelcnt, print_count, alley_count, tablecnt As Integer
+		Dim panelcnt, printcnt, alleycnt, tablecnt As Integer
 		Dim fees As Decimal
 		Dim mailinfee As Decimal
 		Dim cm As CurrencyManager
@@ -665,10 +665,10 @@ Partial Friend Class frmArtshow
 		' CInt accepts only numeric text here, and an empty box counts as zero.
 		If tAIpanels.Text = "" Then panelcnt = 0 Else panelcnt = CInt(tAIpanels.Text)
 		If tAItables.Text = "" Then tablecnt = 0 Else tablecnt = CInt(tAItables.Text)
-		If tAIprints.Text = "" Then print_count = 0 Else print_count = CInt(tAIprints.Text)
-		If tAIalley.Text = "" Then alley_count = 0 Else alley_count = CInt(tAIalley.Text)
+		If tAIprints.Text = "" Then printcnt = 0 Else printcnt = CInt(tAIprints.Text)
+		If tAIalley.Text = "" Then alleycnt = 0 Else alleycnt = CInt(tAIalley.Text)
 		If cbAImailin.CheckState = 0 Then mailinfee = 0 Else mailinfee = pMailinFee
-		fees = panelcnt * pPanelFee + tablecnt * pTableFee + print_count * pPrintFee + alley_count * pAlleyFee
+		fees = panelcnt * pPanelFee + tablecnt * pTableFee + printcnt * pPrintFee + alleycnt * pAlleyFee
 		tAIfees.Text = fees.ToString("c")
 		tAImailinfee.Text = mailinfee.ToString("c")
 		' The stored fee includes the mail-in fee, while the text boxes show the two parts
@@ -680,7 +680,7 @@ Partial Friend Class frmArtshow
 	End Sub
 	
 	Private Sub UpdateAIFields(ByVal ainfoid As Integer)
-		Dim ret_count As Integer
+		Dim retcnt As Integer
 		For retry As Integer = 1 To 5
 			Try
 				dsArtshow.ArtistInfo.Clear()
@@ -688,10 +688,10 @@ Partial Friend Class frmArtshow
 				daArtistInfo.Fill(dsArtshow.ArtistInfo)
 				dsArtshow.ArtistShowInfo.Clear()
 				daArtistShowInfo.SelectCommand.Parameters(0).Value = ainfoid
-				ret_count = daArtistShowInfo.Fill(dsArtshow.ArtistShowInfo)
+				retcnt = daArtistShowInfo.Fill(dsArtshow.ArtistShowInfo)
 				' When the artist has no show record, the show fields are hidden and the button
 				' offers to add the artist instead.
-				ShowAIShowFields((ret_count <> 0))
+				ShowAIShowFields((retcnt <> 0))
 				tAIlastname.Focus()
 			Catch e As System.Data.SqlClient.SqlException
 				If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
@@ -745,12 +745,12 @@ Partial Friend Class frmArtshow
 	End Sub
 	
 	Private Sub ComputeTotalPayments()
-		Dim pit_row As dsArtshow.ArtistPaymentsRow
+		Dim payment As dsArtshow.ArtistPaymentsRow
 		Dim total As Decimal
 		total = 0
 		' With no payment rows the total is zero.
-		For Each pit_row In dsArtshow.ArtistPayments
-			If pit_row.RowState <> DataRowState.Deleted Then total = total + pit_row.amount
+		For Each payment In dsArtshow.ArtistPayments
+			If payment.RowState <> DataRowState.Deleted Then total = total + payment.amount
 		Next 
 		tAIpaid.Text = Format(total, "Currency")
 		UpdateFeeBalance()

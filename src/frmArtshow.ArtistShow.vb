@@ -372,7 +372,7 @@ Partial Friend Class frmArtshow
         Dim firstnameUp As String
         Dim lastnameUp As String
         Dim foundRow As Integer
-        Dim lastnameStart As Object
+        Dim nearestname As Object
         Dim iCount As Integer
         Dim incell As DataGridCell
 
@@ -384,7 +384,7 @@ Partial Friend Class frmArtshow
         foundRow = -1
         ' Upper bound for the nearest-greater last name. A last name sorting at or after "ZZZZZ"
         ' is never picked as nearest.
-        lastnameStart = "ZZZZZ"
+        nearestname = "ZZZZZ"
         lastnameUp = lastname.ToUpper
         firstnameUp = firstname.ToUpper
 
@@ -400,7 +400,7 @@ Partial Friend Class frmArtshow
                 ' time on a non-string cell.
                 If (gAartists(iCount, 1).ToUpper = lastnameUp) Then
 
-                    lastnameStart = gAartists(iCount, 1).ToUpper
+                    nearestname = gAartists(iCount, 1).ToUpper
                     '
                     ' If the first name is null assign the first row on which
                     ' lastnameUp matches. If firstnameUp is not an empty string 
@@ -431,15 +431,15 @@ Partial Friend Class frmArtshow
                         foundRow = iCount
                     End If
                 ElseIf (gAartists(iCount, 1).ToUpper > lastnameUp) Then
-                    ' Once a same-last-name row has been seen, lastnameStart equals that name, so
+                    ' Once a same-last-name row has been seen, nearestname equals that name, so
                     ' later, greater last names replace foundRow only while no row is found.
-                    If (lastnameStart > gAartists(iCount, 1).ToUpper) Or foundRow = -1 Then
+                    If (nearestname > gAartists(iCount, 1).ToUpper) Or foundRow = -1 Then
                         '
                         ' This will make foundRow equal to the index of the row
                         ' which contains the last name that is closest to but 
                         ' greater than lastnameUp.
                         '
-                        lastnameStart = gAartists(iCount, 1).ToUpper
+                        nearestname = gAartists(iCount, 1).ToUpper
                         foundRow = iCount
                     End If
                 End If

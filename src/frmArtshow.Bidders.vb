@@ -90,7 +90,7 @@ Partial Friend Class frmArtshow
 	Private Sub UpdateBidderInfo()
 		Dim CurMgr As CurrencyManager
 		Dim retval As Integer
-		Dim bid As String = ""
+		Dim blast As String = ""
 		Dim bfirst As String = ""
 		Dim irow As Integer
 		Dim iTry As Integer
@@ -109,9 +109,9 @@ Partial Friend Class frmArtshow
 					' reloaded for the selected bidder, discarding the blank entry.
 					If dsArtshow.BidderInfo.Rows.Count > 0 Then
 						If Not dsArtshow.BidderInfo(0).IslastnameNull Then
-							bid = dsArtshow.BidderInfo(0).lastname
+							blast = dsArtshow.BidderInfo(0).lastname
 						End If
-						If bid <> "" Then
+						If blast <> "" Then
 							If Not dsArtshow.BidderInfo(0).IsfirstnameNull Then
 								bfirst = dsArtshow.BidderInfo(0).firstname
 							End If
@@ -129,7 +129,7 @@ Partial Friend Class frmArtshow
 							If bBAddingBidder Then
 								irow = 0
 								For irow = 0 To gBbnames.BindingContext(dsArtshow.BidderNames).Count - 1
-									If gBbnames.Item(irow, 1).ToString = bfirst And gBbnames.Item(irow, 2).ToString = bid Then
+									If gBbnames.Item(irow, 1).ToString = bfirst And gBbnames.Item(irow, 2).ToString = blast Then
 										gBbnames.CurrentRowIndex() = irow
 										Exit For
 									End If

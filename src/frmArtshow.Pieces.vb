@@ -453,18 +453,18 @@ Partial Friend Class frmArtshow
 		ct.SetParameterValue("showprintshop", pShowPrintshop)
 		ct.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
 		If km And Keys.Shift Then
-			Dim rptfrom As New frmReportViewer
-			rptfrom.Size = Size
-			rptfrom.DesktopLocation = DesktopLocation
+			Dim rptform As New frmReportViewer
+			rptform.Size = Size
+			rptform.DesktopLocation = DesktopLocation
 			If km And Keys.Alt Then
-				rptfrom.Text = pConName + " - All Control Sheets"
-				rptfrom.rvRptViewer.DisplayGroupTree = True
+				rptform.Text = pConName + " - All Control Sheets"
+				rptform.rvRptViewer.DisplayGroupTree = True
 			Else
-				rptfrom.Text = pConName + " - " + aid + " Control Sheet"
-				rptfrom.rvRptViewer.DisplayGroupTree = False
+				rptform.Text = pConName + " - " + aid + " Control Sheet"
+				rptform.rvRptViewer.DisplayGroupTree = False
 			End If
-			rptfrom.rvRptViewer.ReportSource = ct
-			rptfrom.Show()
+			rptform.rvRptViewer.ReportSource = ct
+			rptform.Show()
 		Else
 			' Prints pNumPrintControls copies of each control sheet.
 			ct.PrintToPrinter(pNumPrintControls, False, 0, 0)
@@ -502,18 +502,18 @@ Partial Friend Class frmArtshow
 		bs.SetParameterValue("showafterauction", pShowAfterAuction)
 		bs.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
 		If km And Keys.Shift Then
-			Dim rptfrom As New frmReportViewer
-			rptfrom.Size = Size
-			rptfrom.DesktopLocation = DesktopLocation
+			Dim rptform As New frmReportViewer
+			rptform.Size = Size
+			rptform.DesktopLocation = DesktopLocation
 			If km And Keys.Alt Then
-				rptfrom.Text = pConName + " - All Bid Sheets"
-				rptfrom.rvRptViewer.DisplayGroupTree = True
+				rptform.Text = pConName + " - All Bid Sheets"
+				rptform.rvRptViewer.DisplayGroupTree = True
 			Else
-				rptfrom.Text = pConName + " - " + aid + " Bid Sheets"
-				rptfrom.rvRptViewer.DisplayGroupTree = False
+				rptform.Text = pConName + " - " + aid + " Bid Sheets"
+				rptform.rvRptViewer.DisplayGroupTree = False
 			End If
-			rptfrom.rvRptViewer.ReportSource = bs
-			rptfrom.Show()
+			rptform.rvRptViewer.ReportSource = bs
+			rptform.Show()
 		Else
 			bs.PrintToPrinter(1, False, 0, 0)
 		End If
@@ -540,13 +540,13 @@ Partial Friend Class frmArtshow
 		al.SetParameterValue("conname", pConName)
 		al.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
 		If km And Keys.Shift Then
-			Dim rptfrom As New frmReportViewer
-			rptfrom.Size = Size
-			rptfrom.DesktopLocation = DesktopLocation
-			rptfrom.Text = pConName + " - Auction List"
-			rptfrom.rvRptViewer.DisplayGroupTree = False
-			rptfrom.rvRptViewer.ReportSource = al
-			rptfrom.Show()
+			Dim rptform As New frmReportViewer
+			rptform.Size = Size
+			rptform.DesktopLocation = DesktopLocation
+			rptform.Text = pConName + " - Auction List"
+			rptform.rvRptViewer.DisplayGroupTree = False
+			rptform.rvRptViewer.ReportSource = al
+			rptform.Show()
 		Else
 			al.PrintToPrinter(1, False, 0, 0)
 		End If
@@ -628,61 +628,60 @@ Partial Friend Class frmArtshow
 
 	Private Sub FindPieceArtist(ByVal lastname As String, Optional ByVal firstname As String = "")
 		' find artist for name passed, select the artist row for this app
-		Dim lowMaxmatch As Integer = 0
-		Dim maxmatch As Integer = -1
-		Dim maxvalue As String = "ZZZZZ"
-		Dim maxFldNbr As Object = 2
-		Dim map As String = lastname.ToUpper
-		Dim maf As String = firstname.ToUpper
+		Dim foundrow As Integer = -1
+		Dim nearestname As String = "ZZZZZ"
+		Dim searchcol As Integer = 2
+		Dim searchfor As String = lastname.ToUpper
+		Dim firstupper As String = firstname.ToUpper
 		' A second character that is a digit means the text is an artist ID, not a last name.
 		' Short IDs are padded to four characters, e.g. "A7" becomes "A007" and "A12" becomes
 		' "A012". The ID column 0 is then searched instead of last name column 2.
-		If map.Length > 1 AndAlso Char.IsDigit(map.Chars(1)) Then
-			If map.Length = 2 Then '  add 000
-				map = map.Substring(0, 1) + "00" + map.Substring(1)
-			ElseIf map.Length = 3 Then
-				map = map.Substring(0, 1) + "0" + map.Substring(1)
+		If searchfor.Length > 1 AndAlso Char.IsDigit(searchfor.Chars(1)) Then
+			If searchfor.Length = 2 Then '  add 000
+				searchfor = searchfor.Substring(0, 1) + "00" + searchfor.Substring(1)
+			ElseIf searchfor.Length = 3 Then
+				searchfor = searchfor.Substring(0, 1) + "0" + searchfor.Substring(1)
 			End If
-			maxFldNbr = 0
+			searchcol = 0
 		End If
-		For r As Integer = lowMaxmatch To gPsnames.BindingContext(Me.dsArtshow.ArtistShowNames).Count - 1
-			If gPsnames.Item(r, maxFldNbr).GetType IsNot GetType(System.DBNull) AndAlso gPsnames.Item(r, maxFldNbr).ToUpper = map Then
-				maxvalue = gPsnames.Item(r, maxFldNbr).ToUpper
-				If maxFldNbr = 0 Then
-					maxmatch = r
+		For r As Integer = 0 To gPsnames.BindingContext(Me.dsArtshow.ArtistShowNames).Count - 1
+			If gPsnames.Item(r, searchcol).GetType IsNot GetType(System.DBNull) AndAlso gPsnames.Item(r, searchcol).ToUpper = searchfor Then
+				nearestname = gPsnames.Item(r, searchcol).ToUpper
+				If searchcol = 0 Then
+					foundrow = r
 					Exit For	'	exit loop if id = name
 				ElseIf gPsnames.Item(r, 1).GetType Is GetType(System.DBNull) Then	' no first name, use if first desired is null
-					If maf.Length = 0 Then
-						maxmatch = r
+					If firstupper.Length = 0 Then
+						foundrow = r
 						Exit For
 					End If
 				Else
-					If gPsnames.Item(r, 1).ToUpper = maf Then	' exact match multiple name
-						maxmatch = r
+					If gPsnames.Item(r, 1).ToUpper = firstupper Then	' exact match multiple name
+						foundrow = r
 						Exit For
-					ElseIf maxmatch = -1 And gPsnames.Item(r, 1).ToUpper > maf Then	' append matching value
-						maxmatch = r	' use > match
+					ElseIf foundrow = -1 And gPsnames.Item(r, 1).ToUpper > firstupper Then	' append matching value
+						foundrow = r	' use > match
 					End If
 				End If
 			End If
 			' Tracks the smallest value that sorts after the search text, so partial input lands
-			' on the next name. Once an exact last-name match sets maxvalue to the search text, no
+			' on the next name. Once an exact last-name match sets nearestname to the search text, no
 			' greater name can replace it.
-			If gPsnames.Item(r, maxFldNbr).ToUpper > map Then
-				If maxvalue > gPsnames.Item(r, maxFldNbr).ToUpper Then
-					maxvalue = gPsnames.Item(r, maxFldNbr).ToUpper
-					maxmatch = r
+			If gPsnames.Item(r, searchcol).ToUpper > searchfor Then
+				If nearestname > gPsnames.Item(r, searchcol).ToUpper Then
+					nearestname = gPsnames.Item(r, searchcol).ToUpper
+					foundrow = r
 				End If
 			End If
 		Next
-		If maxmatch >= 0 Then
+		If foundrow >= 0 Then
 			' Called before the selection moves, so it runs while the previous artist is still
 			' current.
 			UpdateArtistPieces()
 			gPsnames.UnSelect(gPsnames.CurrentRowIndex)
-			gPsnames.CurrentRowIndex = maxmatch
-			gPsnames.Select(maxmatch)
-			UpdatePGrid(gPsnames.Item(maxmatch, 0))
+			gPsnames.CurrentRowIndex = foundrow
+			gPsnames.Select(foundrow)
+			UpdatePGrid(gPsnames.Item(foundrow, 0))
 		End If
 
 	End Sub

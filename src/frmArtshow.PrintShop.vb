@@ -239,7 +239,7 @@ Partial Friend Class frmArtshow
 		Dim lastrow As dsArtshow.ArtistPrintsRow
 		Dim iLastPrintno As Integer = 0
 		Dim i As Integer
-		Dim jcurcell As DataGridCell
+		Dim curcell As DataGridCell
 		Dim sPrintshopArtistID As String
 		sPrintshopArtistID = GetPrintshopArtistID()
 		lastrow = Nothing
@@ -278,8 +278,8 @@ Partial Friend Class frmArtshow
 		' Column 0 holds printno; the cursor is moved to column 1 of the new row.
 		For i = 0 To dvArtistPrints.Count - 1
 			If gPSprints.Item(i, 0) = iLastPrintno Then
-				jcurcell = New DataGridCell(i, 1)
-				gPSprints.CurrentCell = jcurcell
+				curcell = New DataGridCell(i, 1)
+				gPSprints.CurrentCell = curcell
 			End If
 		Next
 	End Sub
@@ -289,12 +289,12 @@ Partial Friend Class frmArtshow
 		Dim dsControlSheet As dsReportData
 		Dim rControlSheet As crPrintshopControl
 		Dim fReportView As frmReportViewer
-		Dim jKeyMask As Integer
+		Dim iKeyMask As Integer
 		Dim iTry As Integer
-		jKeyMask = System.Windows.Forms.Control.ModifierKeys
+		iKeyMask = System.Windows.Forms.Control.ModifierKeys
 		' The modifier keys are read once at the click. Ctrl means every artist (after a Yes), and
 		' Shift means preview instead of print, so Ctrl+Shift previews all sheets.
-		If (jKeyMask And (Keys.Control)) <> 0 Then
+		If (iKeyMask And (Keys.Control)) <> 0 Then
 			If MsgBox( _
 				"Are you sure you want print all Printshop Control Sheets?", _
 				MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -334,11 +334,11 @@ Partial Friend Class frmArtshow
 		rControlSheet.SetParameterValue("commissionrate", Format(pPrintshopCommission, "0%"))
 		rControlSheet.SetParameterValue("commissionpct", pPrintshopCommission)
 		rControlSheet.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
-		If (jKeyMask And (Keys.Shift)) <> 0 Then
+		If (iKeyMask And (Keys.Shift)) <> 0 Then
 			fReportView = New frmReportViewer
 			fReportView.Size = Me.Size
 			fReportView.DesktopLocation = Me.DesktopLocation
-			If (jKeyMask And (Keys.Control)) <> 0 Then
+			If (iKeyMask And (Keys.Control)) <> 0 Then
 				fReportView.Text = pConName & " - All Control Sheets"
 				fReportView.rvRptViewer.DisplayGroupTree = True
 			Else
@@ -358,10 +358,10 @@ Partial Friend Class frmArtshow
 		Dim dsDisplaySheet As dsReportData
 		Dim rDisplaySheet As crPrintshopDisplaySheet
 		Dim fReportView As frmReportViewer
-		Dim jKeyMask As Integer
+		Dim iKeyMask As Integer
 		Dim iTry As Integer
-		jKeyMask = System.Windows.Forms.Control.ModifierKeys
-		If (jKeyMask And (Keys.Control)) <> 0 Then
+		iKeyMask = System.Windows.Forms.Control.ModifierKeys
+		If (iKeyMask And (Keys.Control)) <> 0 Then
 			If MsgBox( _
 				"Are you sure you want print all Printshop Display Sheets?", _
 				MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -389,11 +389,11 @@ Partial Friend Class frmArtshow
 		rDisplaySheet.SetDataSource(dsDisplaySheet)
 		rDisplaySheet.SetParameterValue("conname", pConName)
 		rDisplaySheet.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
-		If (jKeyMask And (Keys.Shift)) <> 0 Then
+		If (iKeyMask And (Keys.Shift)) <> 0 Then
 			fReportView = New frmReportViewer
 			fReportView.Size = Me.Size
 			fReportView.DesktopLocation = Me.DesktopLocation
-			If (jKeyMask And (Keys.Control)) <> 0 Then
+			If (iKeyMask And (Keys.Control)) <> 0 Then
 				fReportView.Text = pConName & " - All Display Sheets"
 				fReportView.rvRptViewer.DisplayGroupTree = True
 			Else
@@ -453,50 +453,50 @@ Partial Friend Class frmArtshow
 	Private Sub FindPrintshopArtist(ByVal lastname As String, Optional ByVal firstname As String = "")
 		Dim counter As Integer = 0
 		Dim curRow As Integer = -1
-		Dim curlast As Object = "ZZZZZ"
-		Dim sle As String
-		Dim sfe As String
-		Dim collast As Object = 2
-		sle = lastname.ToUpper
-		sfe = firstname.ToUpper
+		Dim nearestname As Object = "ZZZZZ"
+		Dim searchfor As String
+		Dim firstupper As String
+		Dim searchcol As Integer = 2
+		searchfor = lastname.ToUpper
+		firstupper = firstname.ToUpper
 		' A second character that is a digit marks an artist ID, not a last name. The number is
 		' padded to three digits after the first character, so "A5" becomes "A005" and "A12"
 		' becomes "A012". Column 0 is then searched.
-		If sle.Length > 1 AndAlso Char.IsDigit(sle.Chars(1)) Then
-			If sle.Length = 2 Then
-				sle = sle.Substring(0, 1) & "00" & sle.Substring(1)
+		If searchfor.Length > 1 AndAlso Char.IsDigit(searchfor.Chars(1)) Then
+			If searchfor.Length = 2 Then
+				searchfor = searchfor.Substring(0, 1) & "00" & searchfor.Substring(1)
 			End If
-			If sle.Length = 3 Then
-				sle = sle.Substring(0, 1) & "0" & sle.Substring(1)
+			If searchfor.Length = 3 Then
+				searchfor = searchfor.Substring(0, 1) & "0" & searchfor.Substring(1)
 			End If
-			collast = 0
+			searchcol = 0
 		End If
 		For counter = 0 To gPSpsnames.BindingContext(dsArtshow.PrintshopArtists).Count - 1
-			If gPSpsnames.Item(counter, collast).GetType IsNot GetType(DBNull) AndAlso gPSpsnames.Item(counter, collast).ToUpper = sle Then
-				curlast = gPSpsnames.Item(counter, collast).ToUpper
+			If gPSpsnames.Item(counter, searchcol).GetType IsNot GetType(DBNull) AndAlso gPSpsnames.Item(counter, searchcol).ToUpper = searchfor Then
+				nearestname = gPSpsnames.Item(counter, searchcol).ToUpper
 				' An ID match is exact and final, so first names are not checked.
-				If collast = 0 Then
+				If searchcol = 0 Then
 					curRow = counter
 					Exit For
 				End If
 				If gPSpsnames.Item(counter, 1).GetType Is GetType(DBNull) Then ' there is no first name
-					If sfe.Length = 0 Then
+					If firstupper.Length = 0 Then
 						curRow = counter
 						Exit For
 					End If
-				ElseIf gPSpsnames.Item(counter, 1).ToUpper = sfe Then
+				ElseIf gPSpsnames.Item(counter, 1).ToUpper = firstupper Then
 					curRow = counter
 					Exit For
-				ElseIf curRow = -1 And gPSpsnames.Item(counter, 1).ToUpper > sfe Then
+				ElseIf curRow = -1 And gPSpsnames.Item(counter, 1).ToUpper > firstupper Then
 					curRow = counter
 				End If
 			End If
 			' With no exact last name, this keeps the row with the smallest last name after the
-			' search. Once any exact last-name match sets curlast to sle, this fires only while no
-		' row is found.
+			' search. Once any exact last-name match sets nearestname to searchfor, this fires only
+			' while no row is found.
 			' Names sorting at or after "ZZZZZ" are never picked here.
-			If gPSpsnames.Item(counter, collast).GetType IsNot GetType(DBNull) AndAlso gPSpsnames.Item(counter, collast).ToUpper > sle AndAlso (curlast > gPSpsnames.Item(counter, collast).ToUpper Or curRow = -1) Then
-				curlast = gPSpsnames.Item(counter, collast).ToUpper
+			If gPSpsnames.Item(counter, searchcol).GetType IsNot GetType(DBNull) AndAlso gPSpsnames.Item(counter, searchcol).ToUpper > searchfor AndAlso (nearestname > gPSpsnames.Item(counter, searchcol).ToUpper Or curRow = -1) Then
+				nearestname = gPSpsnames.Item(counter, searchcol).ToUpper
 				curRow = counter
 			End If
 		Next

@@ -83,7 +83,7 @@ Public Class frmBidderCheckout
     End Sub
 
     Private Sub bOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bOK.Click
-        Dim dvCollected As Decimal
+        Dim dCollected As Decimal
         Dim iRetries As Integer
         Dim cmCheckout As SqlClient.SqlCommand
         Dim sType As String
@@ -96,10 +96,10 @@ Public Class frmBidderCheckout
         End If
 
         ' Accepts the currency format written at load; text that is not a number throws here.
-        dvCollected = Decimal.Parse(tAmountCollected.Text, Globalization.NumberStyles.Currency, Nothing)
+        dCollected = Decimal.Parse(tAmountCollected.Text, Globalization.NumberStyles.Currency, Nothing)
 
         ' A zero amount records nothing and keeps the saved preferences, but still closes with OK.
-        If dvCollected <> 0 Then
+        If dCollected <> 0 Then
 
             sType = "P"
             If pArtshow.pShowQuicksale And chkQuicksale.Checked Then sType = "Q"
@@ -116,7 +116,7 @@ Public Class frmBidderCheckout
                     cmCheckout.Parameters.AddWithValue("@teller", tTellerID.Text)
                     cmCheckout.Parameters.AddWithValue("@buyerid", pBidderID)
                     ' Decimal.Round rounds half to even, so 12.345 is stored as 12.34.
-                    cmCheckout.Parameters.AddWithValue("@amount", Decimal.Round(dvCollected, 2))
+                    cmCheckout.Parameters.AddWithValue("@amount", Decimal.Round(dCollected, 2))
                     cmCheckout.Parameters.AddWithValue("@type", cbPaymentType.Text)
                     cmCheckout.Parameters.AddWithValue("@pieces", sPieces)
                     cmCheckout.ExecuteNonQuery()
