@@ -47,7 +47,7 @@ Partial Public Class frmArtistCheckout
                 ' Errors of severity 20 or above are retried, up to five attempts; lower
                 ' severities and the fifth failure are reported once and end the loop.
                 If (ex.Class < 20 Or i = 5) Then
-                    MsgBox("Caught exception: " & ex.Message & Chr(13) & Chr(10) & ex.StackTrace)
+                    MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
                     Exit For
                 End If
             Finally
@@ -76,7 +76,7 @@ Partial Public Class frmArtistCheckout
                 Exit For
             Catch ex As SqlClient.SqlException
                 If (ex.Class < 20 Or i = 5) Then
-                    MsgBox("Caught exception: " & ex.Message & Chr(13) & Chr(10) & ex.StackTrace)
+                    MsgBox("Caught exception: " & ex.Message & vbCrLf & ex.StackTrace)
                     Exit Sub
                 End If
             End Try

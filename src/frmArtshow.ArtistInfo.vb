@@ -495,7 +495,7 @@ Partial Friend Class frmArtshow
 	
 	Private Sub tAIsearch_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		If tAIsearch.Text = "" Then Exit Sub
-		FindInfoArtist((tAIsearch.Text))
+		FindInfoArtist(tAIsearch.Text)
 		' Focus returns to the search box after the grid selection moves, so typing can continue.
 		tAIsearch.Focus()
 	End Sub
@@ -510,7 +510,7 @@ Partial Friend Class frmArtshow
 		UpdateArtistInfo()
 		gAIanames.Select(iRow)
 		
-		UpdateAIFields((ainfoid))
+		UpdateAIFields(ainfoid)
 	End Sub
 	
 	Private Sub FindInfoArtist(ByVal lastname As String, Optional ByVal firstname As String = "")
@@ -571,7 +571,7 @@ Partial Friend Class frmArtshow
 			gAIanames.UnSelect(gAIanames.CurrentRowIndex)
 			gAIanames.CurrentRowIndex = firstmatch
 			gAIanames.Select(firstmatch)
-			UpdateAIFields((gAIanames.Item(firstmatch, 0)))
+			UpdateAIFields(gAIanames.Item(firstmatch, 0))
 		End If
 	End Sub
 	
@@ -623,7 +623,7 @@ Partial Friend Class frmArtshow
 				tAImailinfee.Text = ""
 			Else
 				tAIfees.Text = (dsArtshow.ArtistShowInfo(0).fees - pMailinFee).ToString("c")
-				tAImailinfee.Text = (pMailinFee).ToString("c")
+				tAImailinfee.Text = pMailinFee.ToString("c")
 			End If
 			' Errors of severity 20 or higher usually mean the connection broke, so they are
 			' retried silently up to five times. Lower severities and the fifth failure are shown
@@ -691,7 +691,7 @@ Partial Friend Class frmArtshow
 				retcnt = daArtistShowInfo.Fill(dsArtshow.ArtistShowInfo)
 				' When the artist has no show record, the show fields are hidden and the button
 				' offers to add the artist instead.
-				ShowAIShowFields((retcnt <> 0))
+				ShowAIShowFields(retcnt <> 0)
 				tAIlastname.Focus()
 			Catch e As System.Data.SqlClient.SqlException
 				If e.Class < 20 Or retry = 5 Then MsgBox("Caught exception: " & e.Message & vbNewLine & e.StackTrace) : Exit For
@@ -728,7 +728,7 @@ Partial Friend Class frmArtshow
 			gAIanames.CurrentRowIndex = 0
 			gAIanames.Select(gAIanames.CurrentRowIndex)
 			If gAIanames.Item(gAIanames.CurrentRowIndex, 0) >= 0 Then
-				UpdateAIFields((gAIanames.Item(gAIanames.CurrentRowIndex, 0)))
+				UpdateAIFields(gAIanames.Item(gAIanames.CurrentRowIndex, 0))
 				gAIanames.Select(gAIanames.CurrentRowIndex)
 			End If
 		End If

@@ -285,17 +285,14 @@ Partial Friend Class frmArtshow
 	End Sub
 	
 	Private Function GetBidderID() As String
-		Dim bidderID As String
-		
 		' Column 0 of the names grid holds the bidder ID.
-		bidderID = Me.gBbnames.Item(Me.gBbnames.CurrentRowIndex, 0)
-		GetBidderID = bidderID
+		Return Me.gBbnames.Item(Me.gBbnames.CurrentRowIndex, 0)
 	End Function
 	
 	Private Sub FindBidder(ByVal search As String)
 		Dim i, bestrow As Integer
 		Dim match As String
-		Dim col, r As Integer
+		Dim col As Integer
 		Dim bidderid As String
 		
 		If search = "" Then
@@ -345,8 +342,7 @@ Partial Friend Class frmArtshow
 			Me.gBbnames.UnSelect(Me.gBbnames.CurrentRowIndex)
 			Me.gBbnames.CurrentRowIndex = bestrow
 			Me.gBbnames.Select(bestrow)
-			r = bestrow
-			Me.UpdateBFields(Me.gBbnames.Item(r, 0))
+			Me.UpdateBFields(Me.gBbnames.Item(bestrow, 0))
 		End If
 	End Sub
 	

@@ -266,7 +266,6 @@ Partial Friend Class frmArtshow
             text = text.Substring(0, text.IndexOf("%"))
         End If
 
-        Dim value As Double = Double.Parse(text, Globalization.NumberStyles.Number) / 100
-        Return value
+        Return Double.Parse(text, Globalization.NumberStyles.Number) / 100
     End Function
 End Class

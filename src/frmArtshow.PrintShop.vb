@@ -443,11 +443,7 @@ Partial Friend Class frmArtshow
 	End Sub
 
 	Private Function GetPrintshopArtistID() As String
-		Dim sartistid As String
-
-		sartistid = CStr(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 0))
-		Return sartistid
-
+		Return CStr(gPSpsnames.Item(gPSpsnames.CurrentRowIndex, 0))
 	End Function
 
 	Private Sub FindPrintshopArtist(ByVal lastname As String, Optional ByVal firstname As String = "")

@@ -185,7 +185,6 @@ Partial Friend Class frmArtshow
 
         ' Load data into statistics page
 
-LoadStatsTryAgain:
         ' Mono's DataGrid keeps its selected rows when bound again, past the end of a shorter list;
         ' the lists are cleared while bound, which unselects them.
         dsArtshow.DisplayedArtists.Clear()
@@ -282,7 +281,6 @@ LoadStatsTryAgain:
         ' Fill up datasets for report
         rptdsStats = New dsReportData
 
-StatReportTryAgain:
         For i = 1 To 5
             Try
                 daArtshowStats.SelectCommand.Parameters(1).Value = pTaxRate
@@ -337,7 +335,6 @@ StatReportTryAgain:
         ' Fill up datasets for report
         rptdsArtist = New dsReportData
 
-TreasReportTryAgain:
         For i = 1 To 5
             Try
                 ' "%" is the SQL LIKE wildcard that matches any text.

@@ -15,16 +15,16 @@ Public Class frmDataConfig
     ''' <summary>
     ''' The caller sets these before showing the form and reads them back after it returns OK.
     ''' </summary>
-    Public pDatasource As Object
-    Public pDatabase As Object
-    Public pUsername As Object
-    Public pPassword As Object
+    Public pDatasource As String
+    Public pDatabase As String
+    Public pUsername As String
+    Public pPassword As String
 
     Private Sub frmDataConfig_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        tDatasource.Text = CStr(pDatasource)
-        tDatabase.Text = CStr(pDatabase)
-        tUsername.Text = CStr(pUsername)
-        tPassword.Text = CStr(pPassword)
+        tDatasource.Text = pDatasource
+        tDatabase.Text = pDatabase
+        tUsername.Text = pUsername
+        tPassword.Text = pPassword
     End Sub
 
     ''' <summary>
@@ -46,7 +46,7 @@ Public Class frmDataConfig
             ' The connection is opened only as a test and closed at once.
             conn.Open()
             conn.Close()
-            pDatasource = tDatasource.Text()
+            pDatasource = tDatasource.Text
             pDatabase = tDatabase.Text
             pUsername = tUsername.Text
             pPassword = tPassword.Text

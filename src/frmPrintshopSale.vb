@@ -250,7 +250,6 @@ Public Class frmPrintshopSale
                 If SQLexc.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
                     Exit For
-                Else
                 End If
             End Try
         Next
@@ -294,7 +293,6 @@ Public Class frmPrintshopSale
                 If SQLexc.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
                     Exit For
-                Else
                 End If
             End Try
         Next
@@ -362,7 +360,6 @@ Public Class frmPrintshopSale
                     If SQLexc.Class < 20 Or j = 5 Then
                         MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
                         Exit Sub
-                    Else
                     End If
                 End Try
             Next j
@@ -391,7 +388,6 @@ Public Class frmPrintshopSale
                 If SQLexc.Class < 20 Or i = 5 Then
                     MsgBox("Caught exception: " & SQLexc.Message & vbCrLf & SQLexc.StackTrace)
                     Exit Sub
-                Else
                 End If
             End Try
         Next i
@@ -441,7 +437,7 @@ Public Class frmPrintshopSale
         Row.artistid = artistid
         Row.printno = printno
         ' Trim drops the joining space when the first or last name is empty.
-        Row.name = Trim(CType(gPSnames(index, 1) & " " & gPSnames(index, 2), String))
+        Row.name = Trim(gPSnames(index, 1) & " " & gPSnames(index, 2))
         Row.description = CType(gPrints(index2, 1), String)
         ' With medium hidden, column 2 is numberofcopies, so it must not be read as medium.
         If Not pArtshow.pShowMedium OrElse gPrints(index2, 2) Is System.DBNull.Value Then
