@@ -30,7 +30,7 @@ Public Class BidderTests
     End Sub
 
     ' Types into a box and leaves it, which raises Validating (the bound row takes the text).
-    Private Sub Type(ByVal box As TextBox, ByVal text As String)
+    Private Sub TypeAndValidate(ByVal box As TextBox, ByVal text As String)
         box.Text = text
         GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {New System.ComponentModel.CancelEventArgs})
     End Sub
@@ -72,8 +72,8 @@ Public Class BidderTests
         ' The first bidder goes into an empty list; the second sorts before the one shown.
         For Each name As String() In {New String() {"Zed", "Zoe"}, New String() {"Abe", "Al"}}
             CallHandler("bBaddnew_Click")
-            Type(Form.tBlastname, name(0))
-            Type(Form.tBfirstname, name(1))
+            TypeAndValidate(Form.tBlastname, name(0))
+            TypeAndValidate(Form.tBfirstname, name(1))
             CallHandler("bBupdate_Click")
         Next
         Assert.AreEqual("Zed", Scalar("SELECT lastname FROM dbo.bidders WHERE bidderid = 'B0001'"))
@@ -91,8 +91,8 @@ Public Class BidderTests
         SeedBidders()
         Form.tBsearch.Text = "Smith"
         Pump()
-        Type(Form.tBcity, "Bergen")
-        Type(Form.tBemail, "ann@example.org")
+        TypeAndValidate(Form.tBcity, "Bergen")
+        TypeAndValidate(Form.tBemail, "ann@example.org")
         CallHandler("bBupdate_Click")
         Assert.AreEqual("B0001", Form.tBbidderid.Text)
         Assert.AreEqual("Bergen", Scalar("SELECT city FROM dbo.bidders WHERE bidderid = 'B0001'"))

@@ -42,7 +42,6 @@ Public Class ConfigurationTests
         Pump()
     End Sub
 
-    ' Job 1
     <Test>
     Public Sub StartWithSavedLocationOpensArtistInfoWithEveryTabLoaded()
         AddArtist(Db, "Smith")
@@ -66,7 +65,6 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 3: the page shows row 1
     <Test>
     Public Sub ConfigurationTabShowsRowOne()
         ShowConfiguration()
@@ -86,7 +84,6 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 3: Update saves, and the other tabs follow the options
     <Test>
     Public Sub UpdateSavesAndTheTabsFollowTheOptions()
         ShowConfiguration()
@@ -118,7 +115,6 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 4
     <Test>
     Public Sub LockNeedsMatchingPasswordsAndUnlockTheSamePassword()
         ShowConfiguration()
@@ -166,7 +162,6 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 5
     <Test>
     Public Sub ChangeDataLocationReconnectsReloadsAndIsSaved()
         Dim other As String = Harness.CreateDatabase()
@@ -183,7 +178,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 5: a database with no artists or bidders shows nothing of the one before
+    ' A database with no artists or bidders shows nothing of the one before
     <Test>
     Public Sub ConnectToAnEmptyDatabaseKeepsNoDetailsOfTheOneBefore()
         AddArtist(Db, "Brown")
@@ -209,7 +204,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 5: a data location that does not open keeps the one in use
+    ' A data location that does not open keeps the one in use
     <Test>
     Public Sub WrongDataLocationKeepsTheOneInUse()
         ShowConfiguration()
@@ -222,7 +217,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 5: a database with no configuration shows its errors and keeps the configuration in use
+    ' A database with no configuration shows its errors and keeps the configuration in use
     <Test>
     Public Sub ConnectToADatabaseWithoutConfigurationKeepsTheOneInUse()
         Exec(Db, "CREATE DATABASE [NoConfig]")
@@ -237,7 +232,6 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 6
     <Test>
     Public Sub DatabaseListShowsShowDatabasesWithLockStateAndSelectsTheOneInUse()
         Dim locked As String = Harness.CreateDatabase()
@@ -252,7 +246,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 7: create and delete
+    ' Create and delete
     <Test>
     Public Sub CreateAndDeleteADatabase()
         ShowConfiguration()
@@ -276,7 +270,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 7: export one database and import it into another
+    ' Export one database and import it into another
     <Test>
     Public Sub ExportAndImportADatabase()
         Dim target As String = Harness.CreateDatabase()
@@ -304,7 +298,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 7: which buttons UpdateCMButtons enables
+    ' Which buttons UpdateCMButtons enables
     <Test>
     Public Sub DatabaseButtonsFollowHostNameDatabaseInUseAndLock()
         Dim other As String = Harness.CreateDatabase()
@@ -324,7 +318,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 7: the Delete key on the last row leaves the new last row current, with its buttons
+    ' The Delete key on the last row leaves the new last row current, with its buttons
     <Test>
     Public Sub DeleteKeyOnTheLastDatabaseRowMakesTheRowAboveCurrent()
         Harness.RunTool("createdb", "zy" & Db)
@@ -341,7 +335,7 @@ Public Class ConfigurationTests
         Assert.IsEmpty(Errors)
     End Sub
 
-    ' Job 7: a name the command interpreter would read is refused
+    ' A name the command interpreter would read is refused
     <Test>
     Public Sub CreateRefusesANameWithShellCharacters()
         ShowConfiguration()

@@ -171,13 +171,13 @@ Public MustInherit Class ProgramTest
     ' Holds Shift, Control and Alt as Control.ModifierKeys reads them under Mono (its X11 keyboard's
     ' key state table), or releases them with Keys.None.
     ' </summary>
-    Protected Shared Sub HoldKeys(ByVal keys As Keys)
+    Protected Shared Sub HoldKeys(ByVal held As Keys)
         Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
         Dim board As Object = x11.GetField("Keyboard", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim table As Byte() = CType(board.GetType().GetField("key_state_table", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(board), Byte())
-        table(&H10) = If((keys And Windows.Forms.Keys.Shift) <> 0, CByte(&H80), CByte(0))
-        table(&H11) = If((keys And Windows.Forms.Keys.Control) <> 0, CByte(&H80), CByte(0))
-        table(&H12) = If((keys And Windows.Forms.Keys.Alt) <> 0, CByte(&H80), CByte(0))
+        table(&H10) = If((held And Keys.Shift) <> 0, CByte(&H80), CByte(0))
+        table(&H11) = If((held And Keys.Control) <> 0, CByte(&H80), CByte(0))
+        table(&H12) = If((held And Keys.Alt) <> 0, CByte(&H80), CByte(0))
     End Sub
 
     ''' <summary>Sends a window message to a control as X11 delivers it (exceptions go to ThreadException).</summary>
