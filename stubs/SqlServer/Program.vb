@@ -2,7 +2,7 @@
 ' 127.0.0.1 and keeps each database as the SQLite file <folder>/<name>.db.
 Module Program
     Public Folder, User, Pass As String
-    Public ReadOnly Lk As New Object   ' serializes all database work
+    Public ReadOnly DbLock As New Object   ' serializes all database work
     Private ReadOnly Dbs As New Dictionary(Of String, SqliteConnection)(StringComparer.OrdinalIgnoreCase)
 
     Sub Main(a As String())

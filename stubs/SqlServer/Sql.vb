@@ -99,7 +99,7 @@ Partial Class Session
     Private Function Exec(t As List(Of String), v As Dictionary(Of String, Object)) As Res
         Dim att As New List(Of String)
         Try
-            t = Names(t, att)
+            t = ResolveNames(t, att)
             Return Run(If(Kw(t(0), "CREATE") AndAlso Kw(t(1), "TABLE"), CreateTable(t), Expr(t, Funcs())), v)
         Finally
             For Each n In att
@@ -136,7 +136,7 @@ Partial Class Session
     End Function
 
     ' Drops "dbo."; a name db.dbo.x or db..x of another database attaches its file as db.
-    Private Function Names(t As List(Of String), att As List(Of String)) As List(Of String)
+    Private Function ResolveNames(t As List(Of String), att As List(Of String)) As List(Of String)
         Dim r As New List(Of String), i = 0
         While i < t.Count
             If i + 3 < t.Count AndAlso t(i + 1) = "." AndAlso (t(i + 2) = "." OrElse Kw(t(i + 2), "dbo") AndAlso t(i + 3) = ".") Then

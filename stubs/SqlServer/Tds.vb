@@ -3,7 +3,7 @@
 Partial Class Session
     Private ReadOnly C As TcpClient, S As NetworkStream
     Private ReadOnly Out As New MemoryStream, W As BinaryWriter
-    Private Shared Count As Integer = 50
+    Private Shared LastId As Integer = 50
     Private ReadOnly Id As Integer
     Private Ver As UInteger, V72 As Boolean, PSize As Integer = 4096
     Private DbName As String
@@ -13,7 +13,7 @@ Partial Class Session
         Me.C = c
         S = c.GetStream()
         W = New BinaryWriter(Out)
-        Id = Interlocked.Increment(Count)
+        Id = Interlocked.Increment(LastId)
     End Sub
 
     Sub Run()
@@ -21,7 +21,7 @@ Partial Class Session
             Do
                 Dim typ As Byte, d = ReadMsg(typ), ok = True
                 If d Is Nothing Then Exit Do
-                SyncLock Lk
+                SyncLock DbLock
                     Select Case typ
                         Case &H12 ' PRELOGIN: version 14.0.1000, ENCRYPT_NOT_SUP, no instance, no MARS
                             W.Write(New Byte() {0, 0, 21, 0, 6, 1, 0, 27, 0, 1, 2, 0, 28, 0, 1, 4, 0, 29, 0, 1, &HFF, 14, 0, 3, &HE8, 0, 0, 2, 0, 0})
@@ -39,7 +39,7 @@ Partial Class Session
             Console.Error.WriteLine(ex.Message)
         Finally
             If InTx Then
-                SyncLock Lk
+                SyncLock DbLock
                     Tm(8)
                 End SyncLock
             End If
@@ -97,11 +97,11 @@ Partial Class Session
             Dim x = d(i) Xor &HA5
             d(i) = CByte(((x << 4) Or (x >> 4)) And 255)
         Next
-        Dim F = Function(o As Integer) Encoding.Unicode.GetString(d, BitConverter.ToUInt16(d, o), BitConverter.ToUInt16(d, o + 2) * 2)
-        Dim db = F(68)
+        Dim loginText = Function(o As Integer) Encoding.Unicode.GetString(d, BitConverter.ToUInt16(d, o), BitConverter.ToUInt16(d, o + 2) * 2)
+        Dim db = loginText(68)
         If db = "" Then db = "master"
         Try
-            If Not F(40).Equals(User, StringComparison.OrdinalIgnoreCase) OrElse F(44) <> Pass Then Throw New SqlErr(18456, "Login failed for user '" & F(40) & "'.")
+            If Not loginText(40).Equals(User, StringComparison.OrdinalIgnoreCase) OrElse loginText(44) <> Pass Then Throw New SqlErr(18456, "Login failed for user '" & loginText(40) & "'.")
             If DbFile(db) Is Nothing Then Throw New SqlErr(4060, "Cannot open database """ & db & """ requested by the login. The login failed.")
         Catch ex As SqlErr
             Fault(ex, 14)
