@@ -1,10 +1,6 @@
 Partial Friend Class frmArtshow
 	Inherits System.Windows.Forms.Form
 
-	''' <summary>
-	''' Declared WithEvents so handlers in the partial class can bind with Handles clauses;
-	''' assigning a new control to one of these fields moves those handlers to the new instance.
-	''' </summary>
 	Public WithEvents bPcontrolsheet As System.Windows.Forms.Button
 	Public WithEvents tPmessage As System.Windows.Forms.TextBox
 	Public WithEvents bPcheckout As System.Windows.Forms.Button

@@ -9,8 +9,6 @@ Partial Friend Class frmArtshow
     'Required by the Windows Form Designer
 
     ''' <summary>
-    ''' Fields declared WithEvents are what Handles clauses attach to, so renaming one breaks every
-    ''' handler that names it. ToolTip1 is created on the components container, as Timer1 is.
     ''' Several of its texts tell users that Shift gives a preview and Alt covers all artists or
     ''' bidders, so if a button's key handling changes, its tooltip goes stale.
     ''' </summary>

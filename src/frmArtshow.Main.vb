@@ -21,11 +21,6 @@ Partial Friend Class frmArtshow
 	Dim bBPInUpdate As Boolean = False
 
 #Region "Windows Form Designer generated code "
-	''' <summary>
-	''' Windows Forms needs a single-threaded apartment for OLE features such as the clipboard,
-	''' drag-and-drop and common dialogs. Run blocks until this form closes, and closing it ends the
-	''' application's message loop.
-	''' </summary>
 	<System.STAThread()> Public Shared Sub Main()
 		' An exception that escapes an event handler is shown in the exception dialog, where the user
 		' can go on or quit, as on Windows; Mono would end the program.
@@ -33,7 +28,6 @@ Partial Friend Class frmArtshow
 		System.Windows.Forms.Application.Run(New frmArtshow)
 	End Sub
 	Public Sub New()
-		' The control fields stay Nothing until InitializeComponent has run.
 		MyBase.New()
 
 		'This call is required by the Windows Form Designer.
@@ -41,29 +35,18 @@ Partial Friend Class frmArtshow
 	End Sub
 	'Form overrides dispose to clean up the component list.
 	Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
-		' Disposing is True only on an explicit Dispose call. From a finalizer, other managed
-		' objects may already be collected, so they are left alone.
 		If Disposing Then
 			If Not components Is Nothing Then
 				components.Dispose()
 			End If
 		End If
-		' The base call runs on both paths so the form's own window handle is always released.
 		MyBase.Dispose(Disposing)
 	End Sub
 
-	''' <summary>
-	''' Assigning a new object to a WithEvents field detaches the Handles-bound handlers from the
-	''' old control and attaches them to the new one, so replacing a control keeps its event wiring.
-	''' </summary>
 	Public WithEvents tAIalley As System.Windows.Forms.TextBox
 	Public WithEvents tAIprints As System.Windows.Forms.TextBox
 	Public WithEvents tAIsearch As System.Windows.Forms.TextBox
 	Public WithEvents bAInameFilter As System.Windows.Forms.Button
-	''' <summary>
-	''' A Windows Forms timer raises Tick on the UI thread, so its handler can touch controls
-	''' directly but also blocks the form while it runs.
-	''' </summary>
 	Public WithEvents Timer1 As System.Windows.Forms.Timer
 	Public WithEvents tAIcommentsshow As System.Windows.Forms.TextBox
 	Public WithEvents tAIlocation As System.Windows.Forms.TextBox

@@ -3,11 +3,6 @@ Friend Partial Class frmArtshow
 
 #Region " Windows Form Designer generated code "
 
-    ''' <summary>
-    ''' WithEvents is what lets a method bind to these fields with a Handles clause. Renaming or
-    ''' deleting one of these fields breaks every Handles clause that names it at compile time.
-    ''' Assigning a new object to the field moves those handlers to the new object.
-    ''' </summary>
     Friend WithEvents Label31 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents Label28 As System.Windows.Forms.Label
@@ -109,11 +104,6 @@ Friend Partial Class frmArtshow
     Friend WithEvents tCcommission As System.Windows.Forms.TextBox
     Friend WithEvents zCLabel10 As System.Windows.Forms.Label
     Friend WithEvents SqlSelectPrintshopControlDetail As System.Data.SqlClient.SqlCommand
-    ''' <summary>
-    ''' Fill and Update open this connection if it is closed and close it again when done. If it is
-    ''' already open they leave it open. So an explicit Open changes how long the connection stays
-    ''' held.
-    ''' </summary>
     Friend WithEvents cnArtshow As System.Data.SqlClient.SqlConnection
     Friend WithEvents bPSsellprints As System.Windows.Forms.Button
     Friend WithEvents grpSartistwithpieces As System.Windows.Forms.GroupBox
@@ -192,10 +182,6 @@ Friend Partial Class frmArtshow
     Friend WithEvents SqlInsertArtistShowInfo As System.Data.SqlClient.SqlCommand
     Friend WithEvents SqlUpdateArtistShowInfo As System.Data.SqlClient.SqlCommand
     Friend WithEvents SqlDeleteArtistShowInfo As System.Data.SqlClient.SqlCommand
-    ''' <summary>
-    ''' Fill on a table with no primary key appends rows. Refilling it without Clear first
-    ''' duplicates them. With a primary key, rows that match are refreshed in place instead.
-    ''' </summary>
     Friend WithEvents dsArtshow As Artshow.dsArtshow
     Friend WithEvents dvArtistNames As System.Data.DataView
     Friend WithEvents gAIanames As System.Windows.Forms.DataGrid
@@ -245,9 +231,6 @@ Friend Partial Class frmArtshow
     Friend WithEvents tabArtshow_Statistics As System.Windows.Forms.TabPage
     Friend WithEvents grpCdataloc As System.Windows.Forms.GroupBox
     Friend WithEvents tabArtshow_Configuration As System.Windows.Forms.TabPage
-    ''' <summary>
-    ''' Components added to this container are disposed together when the form disposes it.
-    ''' </summary>
     Private components As System.ComponentModel.IContainer
 
 #End Region
@@ -255,33 +238,17 @@ Friend Partial Class frmArtshow
 #Region " Declarations "
 
     Private frmSplash As frmSplash
-    ''' <summary>
-    ''' Nothing until it is first assigned, so code reading it on the first tab change has to allow
-    ''' for that.
-    ''' </summary>
     Private tpPreviousTab As TabPage
 
-    ''' <summary>
-    ''' The class is Friend, so these Public fields can be read and written from anywhere in this
-    ''' assembly but from no other assembly. Nothing checks the values on assignment.
-    ''' </summary>
     Public pDataSource As String
     Public pDatabase As String
     Public pUsername As String
     Public pPassword As String
     Public pConfigUnlocked As Boolean
     Public pConName As String       'Convention name
-    ''' <summary>
-    ''' Short holds -32768 to 32767. With VB's default overflow checks, CShort of a larger count
-    ''' such as 40000 throws OverflowException instead of wrapping.
-    ''' </summary>
     Public pNumberBids As Short    'Number of bids per bid sheet
     Public pNumPrintControls As Integer
     Public pNumPrintReceipts As Integer
-    ''' <summary>
-    ''' The fees are Decimal, so money sums stay exact in base ten. For example, three panels at
-    ''' 12.50 come to exactly 37.50, with no binary rounding drift.
-    ''' </summary>
     Public pPanelFee As Decimal
     Public pTableFee As Decimal
     Public pMailinFee As Decimal
@@ -289,13 +256,6 @@ Friend Partial Class frmArtshow
     Public pAlleyFee As Decimal
     'Sales Tax
     Public pTaxRate As Double     'Sales tax rate
-    ''' <summary>
-    ''' The same Double-times-Decimal rule applies to both commission rates. A Decimal amount times
-    ''' one of these rates comes out as a Double, so it needs CDec and explicit rounding before it
-    ''' is stored or compared with Decimal money. For example, a 10 percent rate is held as the
-    ''' nearest binary value to 0.1, not 0.1 exactly, so 100.00 times it must be rounded back to
-    ''' 10.00.
-    ''' </summary>
     Public pCommission As Double
     Public pPrintshopCommission As Double
     Public pShowMedium As Boolean
@@ -304,9 +264,6 @@ Friend Partial Class frmArtshow
     Public pShowAfterAuction As Boolean
     Public pShowPrintshop As Boolean
     Public pShowArtistAlley As Boolean
-    ''' <summary>
-    ''' The allow-delete switches start False until a value is assigned.
-    ''' </summary>
     Public pAllowDeleteArtist As Boolean
     Public pAllowDeletePayment As Boolean
     Public pAllowDeletePiece As Boolean
