@@ -667,7 +667,7 @@ Partial Friend Class frmArtshow
 		If tAItables.Text = "" Then tablecnt = 0 Else tablecnt = CInt(tAItables.Text)
 		If tAIprints.Text = "" Then printcnt = 0 Else printcnt = CInt(tAIprints.Text)
 		If tAIalley.Text = "" Then alleycnt = 0 Else alleycnt = CInt(tAIalley.Text)
-		If cbAImailin.CheckState = 0 Then mailinfee = 0 Else mailinfee = pMailinFee
+		If cbAImailin.CheckState = CheckState.Unchecked Then mailinfee = 0 Else mailinfee = pMailinFee
 		fees = panelcnt * pPanelFee + tablecnt * pTableFee + printcnt * pPrintFee + alleycnt * pAlleyFee
 		tAIfees.Text = fees.ToString("c")
 		tAImailinfee.Text = mailinfee.ToString("c")
