@@ -93,8 +93,7 @@ Partial Public Class dsArtshow
             Me.columnamtquicksale = New Global.System.Data.DataColumn("amtquicksale", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnamtquicksale)
             ' amttaxcoll is Single, while the payment, fee and sales totals are Decimal. A Single
-            ' keeps only about seven significant digits. Option Strict Off here lets Visual Basic
-            ' convert between Single and Decimal implicitly wherever the two are mixed.
+            ' keeps only about seven significant digits.
             Me.columnamttaxcoll = New Global.System.Data.DataColumn("amttaxcoll", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnamttaxcoll)
             Me.columnamtcommission = New Global.System.Data.DataColumn("amtcommission", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
@@ -253,12 +252,6 @@ Partial Public Class dsArtshow
         ''' </summary>
         Private tableArtshowStats As ArtshowStatsDataTable
         
-        ''' <summary>
-        ''' Friend, so only code in this assembly can create rows; in the shown code only
-        ''' NewRowFromBuilder calls it. The builder has already linked the row to its table, which
-        ''' is why Me.Table is valid on the next line. The class is marked DebuggerStepThrough, so
-        ''' stepping into any of these accessors steps over them.
-        ''' </summary>
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
             ' The cast cannot fail, because rows are built only by
